@@ -1,0 +1,7 @@
+Option Strict On
+
+Namespace My
+    
+    Partial Friend Class MyApplication
+    End Class
+End Namespace
