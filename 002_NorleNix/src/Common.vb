@@ -15,6 +15,10 @@ Public Class Common
     Public Overridable Function LoadFile(ByVal FileName As String) As Boolean
         Return False
     End Function
+    ''' <summary>
+    ''' One pass of the controller's work loop, which the controller classes add after this. The base has no step of
+    ''' its own: the main window reopens the port when a loop asks for it through Com_Refresh.
+    ''' </summary>
     Public Overridable Sub Main_Cycle()
     End Sub
     Public Overridable Function ConvertConfigFile(ByVal Filename As String, ByVal tempStr As String) As Boolean
@@ -98,8 +102,26 @@ Public Class Common
     Public Shared ProgressBar As ToolStripProgressBar
     Public Shared TopLable, LableModeName As Label
     Public Shared userPagePic As Bitmap
+    ''' <summary>The main window's cancel button that ExitButtonShow shows and hides (set by FrmMain's start-up).</summary>
+    Public Shared ExitButton As Control
+    ''' <summary>The value the progress bar was last given (-1 = hidden).</summary>
+    Public Shared ProBarCurrentValue As Integer = -1
+    Private Shared ReadOnly LogLock As New Object
 
+    ''' <summary>
+    ''' Writes one line to the Debug output and, when debugLogFile is set, appends it to debug.log beside the
+    ''' program. flag puts the time in front; the callers that write the time themselves pass False.
+    ''' </summary>
     Public Shared Sub debugPrint(ByVal str As String, Optional ByVal flag As Boolean = True)
+        If flag Then str = Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & " " & str
+        Debug.WriteLine(str)
+        If Not debugLogFile Then Exit Sub
+        SyncLock LogLock
+            Try
+                IO.File.AppendAllText(IO.Path.Combine(Application.StartupPath, "debug.log"), str & vbCrLf)
+            Catch ex As Exception
+            End Try
+        End SyncLock
     End Sub
 
     ''' <summary>
@@ -119,20 +141,53 @@ Public Class Common
         Next
     End Sub
 
+    ''' <summary>Runs act on the main window's thread (at once when there is no main window or this is its thread).</summary>
+    Private Shared Sub OnUI(ByVal act As MethodInvoker)
+        If Frm_MDI IsNot Nothing AndAlso Frm_MDI.InvokeRequired Then
+            Frm_MDI.Invoke(act)
+        Else
+            act()
+        End If
+    End Sub
+
+    ''' <summary>The work loop's calls: each acts on the main window's controls on its thread.</summary>
     Public Shared Sub ProgressBarShow(Optional ByVal value As Integer = -1)
+        OnUI(Sub() UI_ProgressBarShow(value))
     End Sub
     Public Shared Sub ExitButtonShow(ByVal show As Boolean)
+        OnUI(Sub() If ExitButton IsNot Nothing Then ExitButton.Visible = show)
     End Sub
     Public Shared Sub MsgboxShow(ByVal str As String)
+        OnUI(Sub() UI_MsgboxShow(str))
     End Sub
     Public Shared Sub SetLabelText(ByVal lbl As Label, ByVal text As String)
+        OnUI(Sub() If lbl IsNot Nothing Then lbl.Text = text)
     End Sub
     Public Shared Sub FromRefresh()
+        OnUI(AddressOf UI_Set_fr_From)
     End Sub
+
     Public Shared Sub UI_MsgboxShow(ByVal str As String)
+        MsgBox(str)
     End Sub
+    ''' <summary>-1 hides the progress bar, 0..100 shows it at that value.</summary>
     Public Shared Sub UI_ProgressBarShow(ByVal value As Integer)
+        ProBarCurrentValue = value
+        If ProgressBar Is Nothing Then Exit Sub
+        If value < 0 Then
+            ProgressBar.Visible = False
+        Else
+            ProgressBar.Value = Math.Min(value, ProgressBar.Maximum)
+            ProgressBar.Visible = True
+        End If
     End Sub
+    ''' <summary>
+    ''' The pages read their values (ReadValueFlag True) or write them back (False) as they become visible, so the
+    ''' open page is hidden and shown again.
+    ''' </summary>
     Public Shared Sub UI_Set_fr_From()
+        If fr Is Nothing OrElse fr.IsDisposed OrElse Not fr.Visible Then Exit Sub
+        fr.Visible = False
+        fr.Visible = True
     End Sub
 End Class
