@@ -581,7 +581,9 @@ Module WorkMain_HAT600PT
         End Try
     End Sub
     '请在窗体中设置进度条的值
+    Public ProBarCurrentValue As Integer
     Public Sub SetProgressBarValue(ByVal value As Integer)
+        ProBarCurrentValue = value
         ProgressBarShow(value)
     End Sub
 
