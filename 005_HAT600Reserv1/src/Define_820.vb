@@ -131,6 +131,7 @@ Module Define_820
     Public ContrPassword As UShort = &H13EI
     Public IFWriteContrPassword As Boolean
     Public ModPassword As UShort
+    Public WriteModaddr As Byte = 0      '要写的配置的地址
     ''' <summary>
     ''' Each of these is assigned only in SetInitvalue.
     ''' </summary>

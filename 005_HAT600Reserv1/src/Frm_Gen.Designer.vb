@@ -29,24 +29,24 @@ Partial Class Frm_Gen
         Me.Panel6 = New System.Windows.Forms.Panel
         Me.ComboBox1 = New System.Windows.Forms.ComboBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.EditConfig_1 = New UserControl.EditConfig_
-        Me.EditConfig_2 = New UserControl.EditConfig_
-        Me.EditConfig_3 = New UserControl.EditConfig_
-        Me.EditConfig_4 = New UserControl.EditConfig_
-        Me.EditConfig_12 = New UserControl.EditConfig_
-        Me.EditConfig_5 = New UserControl.EditConfig_
+        Me.EditConfig_1 = New NorleNix.EditConfig_
+        Me.EditConfig_2 = New NorleNix.EditConfig_
+        Me.EditConfig_3 = New NorleNix.EditConfig_
+        Me.EditConfig_4 = New NorleNix.EditConfig_
+        Me.EditConfig_12 = New NorleNix.EditConfig_
+        Me.EditConfig_5 = New NorleNix.EditConfig_
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.Panel2 = New System.Windows.Forms.Panel
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
         Me.Panel5 = New System.Windows.Forms.Panel
-        Me.EditConfig_9 = New UserControl.EditConfig_
-        Me.EditConfig_10 = New UserControl.EditConfig_
+        Me.EditConfig_9 = New NorleNix.EditConfig_
+        Me.EditConfig_10 = New NorleNix.EditConfig_
         Me.CheckBox3 = New System.Windows.Forms.CheckBox
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
         Me.Panel4 = New System.Windows.Forms.Panel
-        Me.EditConfig_6 = New UserControl.EditConfig_
-        Me.EditConfig_7 = New UserControl.EditConfig_
+        Me.EditConfig_6 = New NorleNix.EditConfig_
+        Me.EditConfig_7 = New NorleNix.EditConfig_
         Me.CheckBox2 = New System.Windows.Forms.CheckBox
         Me.Panel1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
@@ -161,7 +161,7 @@ Partial Class Frm_Gen
         Me.EditConfig_1.CUnit = "s"
         Me.EditConfig_1.CValue = CType(1, Long)
         Me.EditConfig_1.CView = "CView"
-        Me.EditConfig_1.CViewStyle = UserControl.EditConfig_.CVType.IntNum
+        Me.EditConfig_1.CViewStyle = NorleNix.EditConfig_.CVType.IntNum
         Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_1.Location = New System.Drawing.Point(0, 37)
         Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(0)
@@ -185,7 +185,7 @@ Partial Class Frm_Gen
         Me.EditConfig_2.CUnit = "s"
         Me.EditConfig_2.CValue = CType(1, Long)
         Me.EditConfig_2.CView = "CView"
-        Me.EditConfig_2.CViewStyle = UserControl.EditConfig_.CVType.IntNum
+        Me.EditConfig_2.CViewStyle = NorleNix.EditConfig_.CVType.IntNum
         Me.EditConfig_2.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_2.Location = New System.Drawing.Point(0, 66)
         Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(0)
@@ -209,7 +209,7 @@ Partial Class Frm_Gen
         Me.EditConfig_3.CUnit = "min"
         Me.EditConfig_3.CValue = CType(1, Long)
         Me.EditConfig_3.CView = "CView"
-        Me.EditConfig_3.CViewStyle = UserControl.EditConfig_.CVType.UShortNum
+        Me.EditConfig_3.CViewStyle = NorleNix.EditConfig_.CVType.UShortNum
         Me.EditConfig_3.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_3.Location = New System.Drawing.Point(0, 95)
         Me.EditConfig_3.Margin = New System.Windows.Forms.Padding(0)
@@ -233,7 +233,7 @@ Partial Class Frm_Gen
         Me.EditConfig_4.CUnit = "min"
         Me.EditConfig_4.CValue = CType(1, Long)
         Me.EditConfig_4.CView = "CView"
-        Me.EditConfig_4.CViewStyle = UserControl.EditConfig_.CVType.UShortNum
+        Me.EditConfig_4.CViewStyle = NorleNix.EditConfig_.CVType.UShortNum
         Me.EditConfig_4.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_4.Location = New System.Drawing.Point(0, 124)
         Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(0)
@@ -257,7 +257,7 @@ Partial Class Frm_Gen
         Me.EditConfig_12.CUnit = "min"
         Me.EditConfig_12.CValue = CType(1, Long)
         Me.EditConfig_12.CView = "CView"
-        Me.EditConfig_12.CViewStyle = UserControl.EditConfig_.CVType.UShortNum
+        Me.EditConfig_12.CViewStyle = NorleNix.EditConfig_.CVType.UShortNum
         Me.EditConfig_12.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_12.Location = New System.Drawing.Point(0, 153)
         Me.EditConfig_12.Margin = New System.Windows.Forms.Padding(0)
@@ -282,7 +282,7 @@ Partial Class Frm_Gen
         Me.EditConfig_5.CUnit = "s"
         Me.EditConfig_5.CValue = CType(1, Long)
         Me.EditConfig_5.CView = "CView"
-        Me.EditConfig_5.CViewStyle = UserControl.EditConfig_.CVType.IntNum
+        Me.EditConfig_5.CViewStyle = NorleNix.EditConfig_.CVType.IntNum
         Me.EditConfig_5.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_5.Location = New System.Drawing.Point(0, 182)
         Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(0)
@@ -365,7 +365,7 @@ Partial Class Frm_Gen
         Me.EditConfig_9.CUnit = "V"
         Me.EditConfig_9.CValue = CType(0, Long)
         Me.EditConfig_9.CView = "CView"
-        Me.EditConfig_9.CViewStyle = UserControl.EditConfig_.CVType.UShortNum
+        Me.EditConfig_9.CViewStyle = NorleNix.EditConfig_.CVType.UShortNum
         Me.EditConfig_9.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_9.Location = New System.Drawing.Point(10, 8)
         Me.EditConfig_9.Margin = New System.Windows.Forms.Padding(0)
@@ -389,7 +389,7 @@ Partial Class Frm_Gen
         Me.EditConfig_10.CUnit = "V"
         Me.EditConfig_10.CValue = CType(0, Long)
         Me.EditConfig_10.CView = "CView"
-        Me.EditConfig_10.CViewStyle = UserControl.EditConfig_.CVType.UShortNum
+        Me.EditConfig_10.CViewStyle = NorleNix.EditConfig_.CVType.UShortNum
         Me.EditConfig_10.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_10.Location = New System.Drawing.Point(10, 37)
         Me.EditConfig_10.Margin = New System.Windows.Forms.Padding(0)
@@ -448,7 +448,7 @@ Partial Class Frm_Gen
         Me.EditConfig_6.CUnit = "V"
         Me.EditConfig_6.CValue = CType(0, Long)
         Me.EditConfig_6.CView = "CView"
-        Me.EditConfig_6.CViewStyle = UserControl.EditConfig_.CVType.UShortNum
+        Me.EditConfig_6.CViewStyle = NorleNix.EditConfig_.CVType.UShortNum
         Me.EditConfig_6.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_6.Location = New System.Drawing.Point(10, 8)
         Me.EditConfig_6.Margin = New System.Windows.Forms.Padding(0)
@@ -472,7 +472,7 @@ Partial Class Frm_Gen
         Me.EditConfig_7.CUnit = "V"
         Me.EditConfig_7.CValue = CType(0, Long)
         Me.EditConfig_7.CView = "CView"
-        Me.EditConfig_7.CViewStyle = UserControl.EditConfig_.CVType.UShortNum
+        Me.EditConfig_7.CViewStyle = NorleNix.EditConfig_.CVType.UShortNum
         Me.EditConfig_7.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_7.Location = New System.Drawing.Point(10, 37)
         Me.EditConfig_7.Margin = New System.Windows.Forms.Padding(0)
@@ -527,23 +527,23 @@ Partial Class Frm_Gen
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_4 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_3 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_2 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_1 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_5 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_4 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_3 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_2 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_1 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_5 As NorleNix.EditConfig_
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_6 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_7 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_6 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_7 As NorleNix.EditConfig_
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_9 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_10 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_9 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_10 As NorleNix.EditConfig_
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
-    Friend WithEvents EditConfig_12 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_12 As NorleNix.EditConfig_
     Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
 End Class

@@ -29,10 +29,10 @@ Partial Class Frm_Load
         Me.CheckBox5 = New System.Windows.Forms.CheckBox
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.Panel3 = New System.Windows.Forms.Panel
-        Me.EditConfig_9 = New UserControl.EditConfig_
-        Me.EditConfig_10 = New UserControl.EditConfig_
-        Me.EditConfig_12 = New UserControl.EditConfig_
-        Me.EditConfig_11 = New UserControl.EditConfig_
+        Me.EditConfig_9 = New NorleNix.EditConfig_
+        Me.EditConfig_10 = New NorleNix.EditConfig_
+        Me.EditConfig_12 = New NorleNix.EditConfig_
+        Me.EditConfig_11 = New NorleNix.EditConfig_
         Me.CheckBox3 = New System.Windows.Forms.CheckBox
         Me.ComboBox3 = New System.Windows.Forms.ComboBox
         Me.Label3 = New System.Windows.Forms.Label
@@ -42,23 +42,23 @@ Partial Class Frm_Load
         Me.Label2 = New System.Windows.Forms.Label
         Me.ComboBox1 = New System.Windows.Forms.ComboBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.EditConfig_6 = New UserControl.EditConfig_
-        Me.EditConfig_8 = New UserControl.EditConfig_
-        Me.EditConfig_7 = New UserControl.EditConfig_
+        Me.EditConfig_6 = New NorleNix.EditConfig_
+        Me.EditConfig_8 = New NorleNix.EditConfig_
+        Me.EditConfig_7 = New NorleNix.EditConfig_
         Me.CheckBox2 = New System.Windows.Forms.CheckBox
-        Me.EditConfig_5 = New UserControl.EditConfig_
-        Me.EditConfig_4 = New UserControl.EditConfig_
-        Me.EditConfig_3 = New UserControl.EditConfig_
-        Me.EditConfig_2 = New UserControl.EditConfig_
-        Me.EditConfig_1 = New UserControl.EditConfig_
+        Me.EditConfig_5 = New NorleNix.EditConfig_
+        Me.EditConfig_4 = New NorleNix.EditConfig_
+        Me.EditConfig_3 = New NorleNix.EditConfig_
+        Me.EditConfig_2 = New NorleNix.EditConfig_
+        Me.EditConfig_1 = New NorleNix.EditConfig_
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
         Me.Panel5 = New System.Windows.Forms.Panel
-        Me.EditConfig_13 = New UserControl.EditConfig_
-        Me.EditConfig_14 = New UserControl.EditConfig_
+        Me.EditConfig_13 = New NorleNix.EditConfig_
+        Me.EditConfig_14 = New NorleNix.EditConfig_
         Me.CheckBox4 = New System.Windows.Forms.CheckBox
         Me.GroupBox5 = New System.Windows.Forms.GroupBox
         Me.Panel6 = New System.Windows.Forms.Panel
-        Me.EditConfig_16 = New UserControl.EditConfig_
+        Me.EditConfig_16 = New NorleNix.EditConfig_
         Me.CheckBox6 = New System.Windows.Forms.CheckBox
         Me.Panel1.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -177,7 +177,7 @@ Partial Class Frm_Load
         Me.EditConfig_9.CUnit = "%"
         Me.EditConfig_9.CValue = CType(5, Long)
         Me.EditConfig_9.CView = "CView"
-        Me.EditConfig_9.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_9.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_9.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_9.Location = New System.Drawing.Point(8, 3)
         Me.EditConfig_9.Margin = New System.Windows.Forms.Padding(0)
@@ -201,7 +201,7 @@ Partial Class Frm_Load
         Me.EditConfig_10.CUnit = "s"
         Me.EditConfig_10.CValue = CType(5, Long)
         Me.EditConfig_10.CView = "CView"
-        Me.EditConfig_10.CViewStyle = UserControl.EditConfig_.CVType.CInputTime
+        Me.EditConfig_10.CViewStyle = NorleNix.EditConfig_.CVType.CInputTime
         Me.EditConfig_10.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_10.Location = New System.Drawing.Point(7, 32)
         Me.EditConfig_10.Margin = New System.Windows.Forms.Padding(0)
@@ -225,7 +225,7 @@ Partial Class Frm_Load
         Me.EditConfig_12.CUnit = "s"
         Me.EditConfig_12.CValue = CType(5, Long)
         Me.EditConfig_12.CView = "CView"
-        Me.EditConfig_12.CViewStyle = UserControl.EditConfig_.CVType.CInputTime
+        Me.EditConfig_12.CViewStyle = NorleNix.EditConfig_.CVType.CInputTime
         Me.EditConfig_12.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_12.Location = New System.Drawing.Point(8, 90)
         Me.EditConfig_12.Margin = New System.Windows.Forms.Padding(0)
@@ -249,7 +249,7 @@ Partial Class Frm_Load
         Me.EditConfig_11.CUnit = "%"
         Me.EditConfig_11.CValue = CType(5, Long)
         Me.EditConfig_11.CView = "CView"
-        Me.EditConfig_11.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_11.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_11.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_11.Location = New System.Drawing.Point(7, 61)
         Me.EditConfig_11.Margin = New System.Windows.Forms.Padding(0)
@@ -380,7 +380,7 @@ Partial Class Frm_Load
         Me.EditConfig_6.CUnit = "%"
         Me.EditConfig_6.CValue = CType(5, Long)
         Me.EditConfig_6.CView = "CView"
-        Me.EditConfig_6.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_6.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_6.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_6.Location = New System.Drawing.Point(8, 2)
         Me.EditConfig_6.Margin = New System.Windows.Forms.Padding(0)
@@ -404,7 +404,7 @@ Partial Class Frm_Load
         Me.EditConfig_8.CUnit = ""
         Me.EditConfig_8.CValue = CType(5, Long)
         Me.EditConfig_8.CView = "CView"
-        Me.EditConfig_8.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_8.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_8.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_8.Location = New System.Drawing.Point(7, 85)
         Me.EditConfig_8.Margin = New System.Windows.Forms.Padding(0)
@@ -428,7 +428,7 @@ Partial Class Frm_Load
         Me.EditConfig_7.CUnit = "s"
         Me.EditConfig_7.CValue = CType(5, Long)
         Me.EditConfig_7.CView = "CView"
-        Me.EditConfig_7.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_7.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_7.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_7.Location = New System.Drawing.Point(7, 85)
         Me.EditConfig_7.Margin = New System.Windows.Forms.Padding(0)
@@ -465,7 +465,7 @@ Partial Class Frm_Load
         Me.EditConfig_5.CUnit = "kW"
         Me.EditConfig_5.CValue = CType(5, Long)
         Me.EditConfig_5.CView = "CView"
-        Me.EditConfig_5.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_5.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_5.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_5.Location = New System.Drawing.Point(22, 121)
         Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(0)
@@ -489,7 +489,7 @@ Partial Class Frm_Load
         Me.EditConfig_4.CUnit = "kW"
         Me.EditConfig_4.CValue = CType(5, Long)
         Me.EditConfig_4.CView = "CView"
-        Me.EditConfig_4.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_4.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_4.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_4.Location = New System.Drawing.Point(22, 91)
         Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(0)
@@ -513,7 +513,7 @@ Partial Class Frm_Load
         Me.EditConfig_3.CUnit = "A"
         Me.EditConfig_3.CValue = CType(5, Long)
         Me.EditConfig_3.CView = "CView"
-        Me.EditConfig_3.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_3.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_3.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_3.Location = New System.Drawing.Point(22, 61)
         Me.EditConfig_3.Margin = New System.Windows.Forms.Padding(0)
@@ -537,7 +537,7 @@ Partial Class Frm_Load
         Me.EditConfig_2.CUnit = "A"
         Me.EditConfig_2.CValue = CType(5, Long)
         Me.EditConfig_2.CView = "CView"
-        Me.EditConfig_2.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_2.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_2.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_2.Location = New System.Drawing.Point(22, 32)
         Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(0)
@@ -561,7 +561,7 @@ Partial Class Frm_Load
         Me.EditConfig_1.CUnit = "/5"
         Me.EditConfig_1.CValue = CType(5, Long)
         Me.EditConfig_1.CView = "CView"
-        Me.EditConfig_1.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_1.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_1.Location = New System.Drawing.Point(22, 3)
         Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(0)
@@ -607,7 +607,7 @@ Partial Class Frm_Load
         Me.EditConfig_13.CUnit = "%"
         Me.EditConfig_13.CValue = CType(5, Long)
         Me.EditConfig_13.CView = "CView"
-        Me.EditConfig_13.CViewStyle = UserControl.EditConfig_.CVType.CInputNum
+        Me.EditConfig_13.CViewStyle = NorleNix.EditConfig_.CVType.CInputNum
         Me.EditConfig_13.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_13.Location = New System.Drawing.Point(8, 3)
         Me.EditConfig_13.Margin = New System.Windows.Forms.Padding(0)
@@ -631,7 +631,7 @@ Partial Class Frm_Load
         Me.EditConfig_14.CUnit = "s"
         Me.EditConfig_14.CValue = CType(5, Long)
         Me.EditConfig_14.CView = "CView"
-        Me.EditConfig_14.CViewStyle = UserControl.EditConfig_.CVType.CInputTime
+        Me.EditConfig_14.CViewStyle = NorleNix.EditConfig_.CVType.CInputTime
         Me.EditConfig_14.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_14.Location = New System.Drawing.Point(7, 32)
         Me.EditConfig_14.Margin = New System.Windows.Forms.Padding(0)
@@ -689,7 +689,7 @@ Partial Class Frm_Load
         Me.EditConfig_16.CUnit = "s"
         Me.EditConfig_16.CValue = CType(5, Long)
         Me.EditConfig_16.CView = "CView"
-        Me.EditConfig_16.CViewStyle = UserControl.EditConfig_.CVType.CInputTime
+        Me.EditConfig_16.CViewStyle = NorleNix.EditConfig_.CVType.CInputTime
         Me.EditConfig_16.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_16.Location = New System.Drawing.Point(23, 4)
         Me.EditConfig_16.Margin = New System.Windows.Forms.Padding(0)
@@ -743,38 +743,38 @@ Partial Class Frm_Load
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_1 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_2 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_5 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_4 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_3 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_1 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_2 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_5 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_4 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_3 As NorleNix.EditConfig_
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
-    Friend WithEvents EditConfig_6 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_6 As NorleNix.EditConfig_
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents EditConfig_7 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_8 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_7 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_8 As NorleNix.EditConfig_
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_9 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_10 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_11 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_9 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_10 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_11 As NorleNix.EditConfig_
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
-    Friend WithEvents EditConfig_12 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_12 As NorleNix.EditConfig_
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_13 As UserControl.EditConfig_
-    Friend WithEvents EditConfig_14 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_13 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_14 As NorleNix.EditConfig_
     Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
     Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_16 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_16 As NorleNix.EditConfig_
     Friend WithEvents CheckBox6 As System.Windows.Forms.CheckBox
 End Class

@@ -80,7 +80,7 @@ Partial Public Class frm_Adjust
 #Region "零漂校正"
 
     '零漂校准 电流1
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
 
 
         ' The password prompt is called before the pending-write check, so it runs even when the
@@ -118,7 +118,7 @@ Partial Public Class frm_Adjust
     End Sub
 
     '零漂校准 电流2
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
 
 
         ShowPassWordInPutAdjust()
@@ -145,7 +145,7 @@ Partial Public Class frm_Adjust
     End Sub
 
     '零漂校准 电流3
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
 
 
         ShowPassWordInPutAdjust()
@@ -170,7 +170,7 @@ Partial Public Class frm_Adjust
     End Sub
 
     '全部写入零漂校准值
-    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
 
 
         ShowPassWordInPutAdjust()
@@ -197,7 +197,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
 
 
         ShowPassWordInPutAdjust()
@@ -268,7 +268,7 @@ Partial Public Class frm_Adjust
 #Region " 传感器校正 "
 
     '电池电压校准
-    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
 
 
         ShowPassWordInPutAdjust()
@@ -293,7 +293,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
 
         ShowPassWordInPutAdjust()
 
@@ -312,7 +312,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
 
 
         ShowPassWordInPutAdjust()
@@ -339,7 +339,7 @@ Partial Public Class frm_Adjust
     End Sub
 
     '控制器编号
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
 
 
         ' Unlike the calibration buttons, this and the date write do not check JZCSFlag.
@@ -358,7 +358,7 @@ Partial Public Class frm_Adjust
     End Sub
 
     '控制器日期
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
 
         ShowPassWordInPutAdjust()
 
@@ -487,7 +487,7 @@ Partial Public Class frm_Adjust
 
 
     End Sub
-    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
 
         ShowPassWordInPutAdjust()
         ' This only refills the boxes. A write still needs one of the write buttons.
@@ -505,7 +505,7 @@ Partial Public Class frm_Adjust
     'A*B*X/Y-C =0
     '=================================
 
-    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
 
         ShowPassWordInPutAdjust()
 
@@ -571,7 +571,7 @@ Partial Public Class frm_Adjust
 
     End Sub
     '清除补偿
-    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
 
         ShowPassWordInPutAdjust()
 

@@ -9,7 +9,7 @@ Partial Public Class frm_Adjust
     '''-------------------------------------
     ''' S1
     ''' 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         ' S1 Default writes 1000 into the six channel slots and 65535 into the three between them.
         ShowPassWordInPutAdjust()
         ' A nonzero WriteJZData means a write is still queued. Any click while it is set does
@@ -40,7 +40,7 @@ Partial Public Class frm_Adjust
     ''' S1 Set All computes six factors from RealTimeData 0 to 5 and queues them as one nine-slot
     ''' write. A channel with a bad factor does not stop the others from being written.
     ''' </summary>
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         If JZCSFlag = False Then Exit Sub
@@ -140,7 +140,7 @@ Partial Public Class frm_Adjust
         ' failed above.
         ComCmd.WriteJZData = Addr_Adjust_9000 + 1
     End Sub
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         ShowPassWordInPutAdjust()
@@ -159,7 +159,7 @@ Partial Public Class frm_Adjust
             MsgBox(Info(ParaSet_820.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_820.info_Text.提示))
         End If
     End Sub
-    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         If (RealTimeData(1) = 0) Or (JZCSFlag = False) Then Exit Sub
@@ -174,7 +174,7 @@ Partial Public Class frm_Adjust
             MsgBox(Info(ParaSet_820.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_820.info_Text.提示))
         End If
     End Sub
-    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         If (RealTimeData(2) = 0) Or (JZCSFlag = False) Then Exit Sub
@@ -189,7 +189,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
     'S2
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         ' S2 live readings are RealTimeData 20 to 25. The write offset always equals the JZCSData
@@ -205,7 +205,7 @@ Partial Public Class frm_Adjust
             MsgBox(Info(ParaSet_820.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_820.info_Text.提示))
         End If
     End Sub
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         If (RealTimeData(24) = 0) Or (JZCSFlag = False) Then Exit Sub
@@ -219,7 +219,7 @@ Partial Public Class frm_Adjust
             MsgBox(Info(ParaSet_820.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_820.info_Text.提示))
         End If
     End Sub
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         If (RealTimeData(25) = 0) Or (JZCSFlag = False) Then Exit Sub
@@ -233,7 +233,7 @@ Partial Public Class frm_Adjust
             MsgBox(Info(ParaSet_820.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_820.info_Text.提示))
         End If
     End Sub
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         ShowPassWordInPutAdjust()
         If (RealTimeData(20) = 0) Or (JZCSFlag = False) Then Exit Sub
         ReDim JZDataBuf(0)
@@ -247,7 +247,7 @@ Partial Public Class frm_Adjust
             MsgBox(Info(ParaSet_820.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_820.info_Text.提示))
         End If
     End Sub
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         If (RealTimeData(21) = 0) Or (JZCSFlag = False) Then Exit Sub
@@ -261,7 +261,7 @@ Partial Public Class frm_Adjust
             MsgBox(Info(ParaSet_820.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(ParaSet_820.info_Text.提示))
         End If
     End Sub
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         If (RealTimeData(22) = 0) Or (JZCSFlag = False) Then Exit Sub
@@ -279,7 +279,7 @@ Partial Public Class frm_Adjust
     ''' S2 Set All works like Button11, but over RealTimeData 20 to 25 and the JZCSData entries 4 to
     ''' 6 and 10 to 12.
     ''' </summary>
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         If JZCSFlag = False Then Exit Sub
@@ -511,7 +511,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' S2 Default writes the same nine values as Button8, but starts at offset +4.
     ''' </summary>
-    Private Sub Button9_Click(sender As Object, e As EventArgs)
+    Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData Then Exit Sub
         If JZCSFlag = False Then Exit Sub
