@@ -535,6 +535,10 @@ L12:
         Return True
     End Function
 
+    Public Function DisplayTime_min(ByVal mins As Integer) As String
+        Return NorleNix.SharedFun.DisplayTime_min(mins)
+    End Function
+
     Enum ReadPWResult
         通讯失败
         密码正确

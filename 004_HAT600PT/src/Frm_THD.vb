@@ -1,0 +1,8 @@
+''' <summary>Harmonics: the monitor registers from 1000 (RealTimeData).</summary>
+Public Class Frm_THD
+    Inherits Frm_Registers
+    Public Sub New()
+        Live = Function() RealTimeData
+        LiveAddr = 1000
+    End Sub
+End Class
