@@ -32,6 +32,10 @@ Module Define_660
         Public Curve_Caption As String
     End Structure
     Public CurveDefine As _CurveDefine
+    ''' <summary>Starts the display curve with no points.</summary>
+    Public Sub Initial_CurvePoint()
+        DisCurve.Points = New Point() {}
+    End Sub
     Public Enum _Curve_Type
         温度
         油压
@@ -56,6 +60,8 @@ Module Define_660
     Public ContrPassword As UInt16 = 318
     Public IFWriteContrPassword As Boolean
     Public ModPassword As UInt16
+    ''' <summary>A new module address to write to register 3401 (0 = none).</summary>
+    Public WriteModaddr As Byte = 0
 
     ''' <summary>
     ''' Each of these stays Nothing until SetInitvalue in Initvalue_660 builds it. Code that reads

@@ -25,21 +25,21 @@ Partial Class Frm_ACVolt
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.Panel2 = New System.Windows.Forms.Panel()
-        Me.EditConfig_10 = New HAT660.EditConfig_()
+        Me.EditConfig_10 = New NorleNix.EditConfig_()
         Me.GroupBox3 = New System.Windows.Forms.GroupBox()
         Me.Panel4 = New System.Windows.Forms.Panel()
-        Me.EditConfig_4 = New HAT660.EditConfig_()
-        Me.EditConfig_5 = New HAT660.EditConfig_()
+        Me.EditConfig_4 = New NorleNix.EditConfig_()
+        Me.EditConfig_5 = New NorleNix.EditConfig_()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.GroupBox5 = New System.Windows.Forms.GroupBox()
         Me.Panel6 = New System.Windows.Forms.Panel()
-        Me.EditConfig_13 = New HAT660.EditConfig_()
-        Me.EditConfig_14 = New HAT660.EditConfig_()
+        Me.EditConfig_13 = New NorleNix.EditConfig_()
+        Me.EditConfig_14 = New NorleNix.EditConfig_()
         Me.CheckBox4 = New System.Windows.Forms.CheckBox()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.Panel3 = New System.Windows.Forms.Panel()
-        Me.EditConfig_1 = New HAT660.EditConfig_()
-        Me.EditConfig_2 = New HAT660.EditConfig_()
+        Me.EditConfig_1 = New NorleNix.EditConfig_()
+        Me.EditConfig_2 = New NorleNix.EditConfig_()
         Me.CheckBox1 = New System.Windows.Forms.CheckBox()
         Me.Panel1.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -103,7 +103,7 @@ Partial Class Frm_ACVolt
         Me.EditConfig_10.CUnit = "V"
         Me.EditConfig_10.CValue = CType(30, Long)
         Me.EditConfig_10.CView = "CView"
-        Me.EditConfig_10.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_10.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_10.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_10.Location = New System.Drawing.Point(19, 5)
         Me.EditConfig_10.Margin = New System.Windows.Forms.Padding(0)
@@ -149,7 +149,7 @@ Partial Class Frm_ACVolt
         Me.EditConfig_4.CUnit = "%"
         Me.EditConfig_4.CValue = CType(0, Long)
         Me.EditConfig_4.CView = "CView"
-        Me.EditConfig_4.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_4.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_4.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_4.Location = New System.Drawing.Point(10, 8)
         Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(0)
@@ -173,7 +173,7 @@ Partial Class Frm_ACVolt
         Me.EditConfig_5.CUnit = "%"
         Me.EditConfig_5.CValue = CType(0, Long)
         Me.EditConfig_5.CView = "CView"
-        Me.EditConfig_5.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_5.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_5.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_5.Location = New System.Drawing.Point(10, 37)
         Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(0)
@@ -231,7 +231,7 @@ Partial Class Frm_ACVolt
         Me.EditConfig_13.CUnit = "V"
         Me.EditConfig_13.CValue = CType(30, Long)
         Me.EditConfig_13.CView = "CView"
-        Me.EditConfig_13.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_13.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_13.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_13.Location = New System.Drawing.Point(10, 10)
         Me.EditConfig_13.Margin = New System.Windows.Forms.Padding(0)
@@ -255,7 +255,7 @@ Partial Class Frm_ACVolt
         Me.EditConfig_14.CUnit = "V"
         Me.EditConfig_14.CValue = CType(30, Long)
         Me.EditConfig_14.CView = "CView"
-        Me.EditConfig_14.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_14.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_14.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_14.Location = New System.Drawing.Point(10, 39)
         Me.EditConfig_14.Margin = New System.Windows.Forms.Padding(0)
@@ -313,7 +313,7 @@ Partial Class Frm_ACVolt
         Me.EditConfig_1.CUnit = "%"
         Me.EditConfig_1.CValue = CType(0, Long)
         Me.EditConfig_1.CView = "CView"
-        Me.EditConfig_1.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_1.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_1.Location = New System.Drawing.Point(10, 8)
         Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(0)
@@ -337,7 +337,7 @@ Partial Class Frm_ACVolt
         Me.EditConfig_2.CUnit = "%"
         Me.EditConfig_2.CValue = CType(0, Long)
         Me.EditConfig_2.CView = "CView"
-        Me.EditConfig_2.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_2.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_2.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_2.Location = New System.Drawing.Point(10, 37)
         Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(0)
@@ -387,17 +387,17 @@ Partial Class Frm_ACVolt
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
-    Friend WithEvents EditConfig_2 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_1 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_2 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_1 As NorleNix.EditConfig_
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_4 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_4 As NorleNix.EditConfig_
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
-    Friend WithEvents EditConfig_10 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_10 As NorleNix.EditConfig_
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_13 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_14 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_13 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_14 As NorleNix.EditConfig_
     Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
-    Friend WithEvents EditConfig_5 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_5 As NorleNix.EditConfig_
 End Class

@@ -25,7 +25,7 @@ Partial Class Frm_ATS
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
         Me.Panel2 = New System.Windows.Forms.Panel
-        Me.EditConfig_8 = New HAT660.EditConfig_
+        Me.EditConfig_8 = New NorleNix.EditConfig_
         Me.Label9 = New System.Windows.Forms.Label
         Me.NumericUpDown3 = New System.Windows.Forms.NumericUpDown
         Me.NumericUpDown4 = New System.Windows.Forms.NumericUpDown
@@ -54,15 +54,15 @@ Partial Class Frm_ATS
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel
         Me.FlowLayoutPanel2 = New System.Windows.Forms.FlowLayoutPanel
-        Me.EditConfig_1 = New HAT660.EditConfig_
-        Me.EditConfig_2 = New HAT660.EditConfig_
-        Me.EditConfig_4 = New HAT660.EditConfig_
-        Me.EditConfig_5 = New HAT660.EditConfig_
-        Me.EditConfig_12 = New HAT660.EditConfig_
-        Me.EditConfig_11 = New HAT660.EditConfig_
-        Me.EditConfig_3 = New HAT660.EditConfig_
-        Me.EditConfig_6 = New HAT660.EditConfig_
-        Me.EditConfig_7 = New HAT660.EditConfig_
+        Me.EditConfig_1 = New NorleNix.EditConfig_
+        Me.EditConfig_2 = New NorleNix.EditConfig_
+        Me.EditConfig_4 = New NorleNix.EditConfig_
+        Me.EditConfig_5 = New NorleNix.EditConfig_
+        Me.EditConfig_12 = New NorleNix.EditConfig_
+        Me.EditConfig_11 = New NorleNix.EditConfig_
+        Me.EditConfig_3 = New NorleNix.EditConfig_
+        Me.EditConfig_6 = New NorleNix.EditConfig_
+        Me.EditConfig_7 = New NorleNix.EditConfig_
         Me.Panel1.SuspendLayout()
         Me.GroupBox3.SuspendLayout()
         Me.Panel2.SuspendLayout()
@@ -137,7 +137,7 @@ Partial Class Frm_ATS
         Me.EditConfig_8.CUnit = "min"
         Me.EditConfig_8.CValue = CType(300, Long)
         Me.EditConfig_8.CView = "CView"
-        Me.EditConfig_8.CViewStyle = HAT660.EditConfig_.CVType.显示时间
+        Me.EditConfig_8.CViewStyle = NorleNix.EditConfig_.CVType.显示时间
         Me.EditConfig_8.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_8.Location = New System.Drawing.Point(8, 12)
         Me.EditConfig_8.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -489,7 +489,7 @@ Partial Class Frm_ATS
         Me.EditConfig_1.CUnit = "s"
         Me.EditConfig_1.CValue = CType(1, Long)
         Me.EditConfig_1.CView = "CView"
-        Me.EditConfig_1.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_1.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_1.Location = New System.Drawing.Point(10, 5)
         Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(10, 5, 0, 0)
@@ -513,7 +513,7 @@ Partial Class Frm_ATS
         Me.EditConfig_2.CUnit = "s"
         Me.EditConfig_2.CValue = CType(1, Long)
         Me.EditConfig_2.CView = "CView"
-        Me.EditConfig_2.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_2.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_2.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_2.Location = New System.Drawing.Point(10, 34)
         Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -537,7 +537,7 @@ Partial Class Frm_ATS
         Me.EditConfig_4.CUnit = "s"
         Me.EditConfig_4.CValue = CType(0, Long)
         Me.EditConfig_4.CView = "CView"
-        Me.EditConfig_4.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_4.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_4.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_4.Location = New System.Drawing.Point(10, 63)
         Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -561,7 +561,7 @@ Partial Class Frm_ATS
         Me.EditConfig_5.CUnit = "s"
         Me.EditConfig_5.CValue = CType(0, Long)
         Me.EditConfig_5.CView = "CView"
-        Me.EditConfig_5.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_5.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_5.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_5.Location = New System.Drawing.Point(10, 92)
         Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -585,7 +585,7 @@ Partial Class Frm_ATS
         Me.EditConfig_12.CUnit = "%"
         Me.EditConfig_12.CValue = CType(1, Long)
         Me.EditConfig_12.CView = "CView"
-        Me.EditConfig_12.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_12.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_12.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_12.Location = New System.Drawing.Point(10, 121)
         Me.EditConfig_12.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -609,7 +609,7 @@ Partial Class Frm_ATS
         Me.EditConfig_11.CUnit = "%"
         Me.EditConfig_11.CValue = CType(1, Long)
         Me.EditConfig_11.CView = "CView"
-        Me.EditConfig_11.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_11.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_11.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_11.Location = New System.Drawing.Point(10, 150)
         Me.EditConfig_11.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -633,7 +633,7 @@ Partial Class Frm_ATS
         Me.EditConfig_3.CUnit = "s"
         Me.EditConfig_3.CValue = CType(1, Long)
         Me.EditConfig_3.CView = "CView"
-        Me.EditConfig_3.CViewStyle = HAT660.EditConfig_.CVType.显示时间
+        Me.EditConfig_3.CViewStyle = NorleNix.EditConfig_.CVType.显示时间
         Me.EditConfig_3.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_3.Location = New System.Drawing.Point(10, 179)
         Me.EditConfig_3.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -657,7 +657,7 @@ Partial Class Frm_ATS
         Me.EditConfig_6.CUnit = "s"
         Me.EditConfig_6.CValue = CType(300, Long)
         Me.EditConfig_6.CView = "CView"
-        Me.EditConfig_6.CViewStyle = HAT660.EditConfig_.CVType.显示时间
+        Me.EditConfig_6.CViewStyle = NorleNix.EditConfig_.CVType.显示时间
         Me.EditConfig_6.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_6.Location = New System.Drawing.Point(10, 208)
         Me.EditConfig_6.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -681,7 +681,7 @@ Partial Class Frm_ATS
         Me.EditConfig_7.CUnit = "s"
         Me.EditConfig_7.CValue = CType(0, Long)
         Me.EditConfig_7.CView = "CView"
-        Me.EditConfig_7.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_7.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_7.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_7.Location = New System.Drawing.Point(10, 237)
         Me.EditConfig_7.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -718,11 +718,11 @@ Partial Class Frm_ATS
     End Sub
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents EditConfig_1 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_4 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_3 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_2 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_5 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_1 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_4 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_3 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_2 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_5 As NorleNix.EditConfig_
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
     Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
@@ -731,8 +731,8 @@ Partial Class Frm_ATS
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents EditConfig_12 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_11 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_12 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_11 As NorleNix.EditConfig_
     Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
@@ -740,13 +740,13 @@ Partial Class Frm_ATS
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents FlowLayoutPanel2 As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox
-    Friend WithEvents EditConfig_6 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_7 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_6 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_7 As NorleNix.EditConfig_
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox5 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_8 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_8 As NorleNix.EditConfig_
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents NumericUpDown3 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown4 As System.Windows.Forms.NumericUpDown

@@ -25,16 +25,16 @@ Partial Class Frm_GenAC_Frequency
         Me.Panel1 = New System.Windows.Forms.Panel
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.Panel2 = New System.Windows.Forms.Panel
-        Me.EditConfig_7 = New HAT660.EditConfig_
+        Me.EditConfig_7 = New NorleNix.EditConfig_
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
         Me.Panel4 = New System.Windows.Forms.Panel
-        Me.EditConfig_4 = New HAT660.EditConfig_
-        Me.EditConfig_5 = New HAT660.EditConfig_
+        Me.EditConfig_4 = New NorleNix.EditConfig_
+        Me.EditConfig_5 = New NorleNix.EditConfig_
         Me.CheckBox2 = New System.Windows.Forms.CheckBox
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.Panel3 = New System.Windows.Forms.Panel
-        Me.EditConfig_1 = New HAT660.EditConfig_
-        Me.EditConfig_2 = New HAT660.EditConfig_
+        Me.EditConfig_1 = New NorleNix.EditConfig_
+        Me.EditConfig_2 = New NorleNix.EditConfig_
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.Panel1.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -95,7 +95,7 @@ Partial Class Frm_GenAC_Frequency
         Me.EditConfig_7.CUnit = "Hz"
         Me.EditConfig_7.CValue = CType(500, Long)
         Me.EditConfig_7.CView = "CView"
-        Me.EditConfig_7.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_7.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_7.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_7.Location = New System.Drawing.Point(19, 5)
         Me.EditConfig_7.Margin = New System.Windows.Forms.Padding(0)
@@ -141,7 +141,7 @@ Partial Class Frm_GenAC_Frequency
         Me.EditConfig_4.CUnit = "%"
         Me.EditConfig_4.CValue = CType(0, Long)
         Me.EditConfig_4.CView = "CView"
-        Me.EditConfig_4.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_4.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_4.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_4.Location = New System.Drawing.Point(10, 3)
         Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(0)
@@ -165,7 +165,7 @@ Partial Class Frm_GenAC_Frequency
         Me.EditConfig_5.CUnit = "%"
         Me.EditConfig_5.CValue = CType(0, Long)
         Me.EditConfig_5.CView = "CView"
-        Me.EditConfig_5.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_5.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_5.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_5.Location = New System.Drawing.Point(10, 32)
         Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(0)
@@ -223,7 +223,7 @@ Partial Class Frm_GenAC_Frequency
         Me.EditConfig_1.CUnit = "%"
         Me.EditConfig_1.CValue = CType(0, Long)
         Me.EditConfig_1.CView = "CView"
-        Me.EditConfig_1.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_1.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_1.Location = New System.Drawing.Point(10, 3)
         Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(0)
@@ -247,7 +247,7 @@ Partial Class Frm_GenAC_Frequency
         Me.EditConfig_2.CUnit = "%"
         Me.EditConfig_2.CValue = CType(0, Long)
         Me.EditConfig_2.CView = "CView"
-        Me.EditConfig_2.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_2.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_2.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_2.Location = New System.Drawing.Point(10, 32)
         Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(0)
@@ -293,13 +293,13 @@ Partial Class Frm_GenAC_Frequency
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_4 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_5 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_4 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_5 As NorleNix.EditConfig_
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel3 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_1 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_2 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_1 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_2 As NorleNix.EditConfig_
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
-    Friend WithEvents EditConfig_7 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_7 As NorleNix.EditConfig_
 End Class

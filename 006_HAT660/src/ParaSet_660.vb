@@ -98,6 +98,8 @@ Module ParaSet_660
     Public Input_Type_E() As String = New String() {"Close to Activate", "Open to Activate"}
 
     '输入口功能设置（同步模式下）
+    ''' <summary>The input and output function lists of the model in use (HAT660.New picks the sync or non-sync ones).</summary>
+    Public Input_C(), Input_TW(), Input_E(), Output_C(), Output_TW(), Output_E() As String
     Public Input_Sync_C() As String = New String() {"00 未使用", "01 强制分断", _
                                         "02 远端开机带载", "03 远端开机不带载", "04 试灯输入", _
                                         "05 S1机组故障输入", "06 S2机组故障输入", "07 开机禁止输入", "08 开关脱扣输入", _

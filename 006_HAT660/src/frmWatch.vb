@@ -211,11 +211,11 @@ Partial Public Class frmWatch
         End If
 
         If RealTimeData(95) = 0 Then
-            lbl_Status_ATS.Text = GetDisplayStr(Status_ATS_C, Status_ATS_TW, Status_ATS_E, RealTimeData(94))
+            lbl_Status_ATS.Text = GetDisplayStr(Status_ATSM_C, Status_ATSM_TW, Status_ATSM_E, RealTimeData(94))
         ElseIf BitState(RealTimeData(95), 15) Then
-            lbl_Status_ATS.Text = GetDisplayStr(Status_ATS_C, Status_ATS_TW, Status_ATS_E, RealTimeData(94)) & " " & DisplayTime_min(RealTimeData(95) And &H7FFF)
+            lbl_Status_ATS.Text = GetDisplayStr(Status_ATSM_C, Status_ATSM_TW, Status_ATSM_E, RealTimeData(94)) & " " & DisplayTime_min(RealTimeData(95) And &H7FFF)
         Else
-            lbl_Status_ATS.Text = GetDisplayStr(Status_ATS_C, Status_ATS_TW, Status_ATS_E, RealTimeData(94)) & " " & DisplayTime_sec(RealTimeData(95))
+            lbl_Status_ATS.Text = GetDisplayStr(Status_ATSM_C, Status_ATSM_TW, Status_ATSM_E, RealTimeData(94)) & " " & DisplayTime_sec(RealTimeData(95))
         End If
 
 

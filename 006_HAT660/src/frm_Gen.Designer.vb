@@ -29,25 +29,25 @@ Partial Class Frm_Gen
         Me.Panel6 = New System.Windows.Forms.Panel
         Me.ComboBox1 = New System.Windows.Forms.ComboBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.EditConfig_1 = New HAT660.EditConfig_
-        Me.EditConfig_2 = New HAT660.EditConfig_
-        Me.EditConfig_3 = New HAT660.EditConfig_
-        Me.EditConfig_4 = New HAT660.EditConfig_
-        Me.EditConfig_5 = New HAT660.EditConfig_
+        Me.EditConfig_1 = New NorleNix.EditConfig_
+        Me.EditConfig_2 = New NorleNix.EditConfig_
+        Me.EditConfig_3 = New NorleNix.EditConfig_
+        Me.EditConfig_4 = New NorleNix.EditConfig_
+        Me.EditConfig_5 = New NorleNix.EditConfig_
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.Panel2 = New System.Windows.Forms.Panel
         Me.GroupBox4 = New System.Windows.Forms.GroupBox
         Me.Panel5 = New System.Windows.Forms.Panel
-        Me.EditConfig_9 = New HAT660.EditConfig_
-        Me.EditConfig_10 = New HAT660.EditConfig_
-        Me.EditConfig_11 = New HAT660.EditConfig_
+        Me.EditConfig_9 = New NorleNix.EditConfig_
+        Me.EditConfig_10 = New NorleNix.EditConfig_
+        Me.EditConfig_11 = New NorleNix.EditConfig_
         Me.CheckBox3 = New System.Windows.Forms.CheckBox
         Me.GroupBox3 = New System.Windows.Forms.GroupBox
         Me.Panel4 = New System.Windows.Forms.Panel
-        Me.EditConfig_6 = New HAT660.EditConfig_
-        Me.EditConfig_7 = New HAT660.EditConfig_
-        Me.EditConfig_8 = New HAT660.EditConfig_
+        Me.EditConfig_6 = New NorleNix.EditConfig_
+        Me.EditConfig_7 = New NorleNix.EditConfig_
+        Me.EditConfig_8 = New NorleNix.EditConfig_
         Me.CheckBox2 = New System.Windows.Forms.CheckBox
         Me.Panel1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
@@ -161,7 +161,7 @@ Partial Class Frm_Gen
         Me.EditConfig_1.CUnit = "s"
         Me.EditConfig_1.CValue = CType(1, Long)
         Me.EditConfig_1.CView = "CView"
-        Me.EditConfig_1.CViewStyle = HAT660.EditConfig_.CVType.显示时间
+        Me.EditConfig_1.CViewStyle = NorleNix.EditConfig_.CVType.显示时间
         Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_1.Location = New System.Drawing.Point(0, 37)
         Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(0)
@@ -185,7 +185,7 @@ Partial Class Frm_Gen
         Me.EditConfig_2.CUnit = "s"
         Me.EditConfig_2.CValue = CType(1, Long)
         Me.EditConfig_2.CView = "CView"
-        Me.EditConfig_2.CViewStyle = HAT660.EditConfig_.CVType.显示时间
+        Me.EditConfig_2.CViewStyle = NorleNix.EditConfig_.CVType.显示时间
         Me.EditConfig_2.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_2.Location = New System.Drawing.Point(0, 66)
         Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(0)
@@ -209,7 +209,7 @@ Partial Class Frm_Gen
         Me.EditConfig_3.CUnit = "min"
         Me.EditConfig_3.CValue = CType(1, Long)
         Me.EditConfig_3.CView = "CView"
-        Me.EditConfig_3.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_3.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_3.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_3.Location = New System.Drawing.Point(0, 95)
         Me.EditConfig_3.Margin = New System.Windows.Forms.Padding(0)
@@ -233,7 +233,7 @@ Partial Class Frm_Gen
         Me.EditConfig_4.CUnit = "min"
         Me.EditConfig_4.CValue = CType(1, Long)
         Me.EditConfig_4.CView = "CView"
-        Me.EditConfig_4.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_4.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_4.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_4.Location = New System.Drawing.Point(0, 124)
         Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(0)
@@ -257,7 +257,7 @@ Partial Class Frm_Gen
         Me.EditConfig_5.CUnit = "s"
         Me.EditConfig_5.CValue = CType(1, Long)
         Me.EditConfig_5.CView = "CView"
-        Me.EditConfig_5.CViewStyle = HAT660.EditConfig_.CVType.显示时间
+        Me.EditConfig_5.CViewStyle = NorleNix.EditConfig_.CVType.显示时间
         Me.EditConfig_5.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_5.Location = New System.Drawing.Point(0, 153)
         Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(0)
@@ -342,7 +342,7 @@ Partial Class Frm_Gen
         Me.EditConfig_9.CUnit = "V"
         Me.EditConfig_9.CValue = CType(0, Long)
         Me.EditConfig_9.CView = "CView"
-        Me.EditConfig_9.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_9.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_9.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_9.Location = New System.Drawing.Point(10, 8)
         Me.EditConfig_9.Margin = New System.Windows.Forms.Padding(0)
@@ -366,7 +366,7 @@ Partial Class Frm_Gen
         Me.EditConfig_10.CUnit = "V"
         Me.EditConfig_10.CValue = CType(0, Long)
         Me.EditConfig_10.CView = "CView"
-        Me.EditConfig_10.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_10.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_10.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_10.Location = New System.Drawing.Point(10, 37)
         Me.EditConfig_10.Margin = New System.Windows.Forms.Padding(0)
@@ -390,7 +390,7 @@ Partial Class Frm_Gen
         Me.EditConfig_11.CUnit = "s"
         Me.EditConfig_11.CValue = CType(1, Long)
         Me.EditConfig_11.CView = "CView"
-        Me.EditConfig_11.CViewStyle = HAT660.EditConfig_.CVType.显示时间
+        Me.EditConfig_11.CViewStyle = NorleNix.EditConfig_.CVType.显示时间
         Me.EditConfig_11.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_11.Location = New System.Drawing.Point(10, 66)
         Me.EditConfig_11.Margin = New System.Windows.Forms.Padding(0)
@@ -450,7 +450,7 @@ Partial Class Frm_Gen
         Me.EditConfig_6.CUnit = "V"
         Me.EditConfig_6.CValue = CType(0, Long)
         Me.EditConfig_6.CView = "CView"
-        Me.EditConfig_6.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_6.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_6.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_6.Location = New System.Drawing.Point(10, 8)
         Me.EditConfig_6.Margin = New System.Windows.Forms.Padding(0)
@@ -474,7 +474,7 @@ Partial Class Frm_Gen
         Me.EditConfig_7.CUnit = "V"
         Me.EditConfig_7.CValue = CType(0, Long)
         Me.EditConfig_7.CView = "CView"
-        Me.EditConfig_7.CViewStyle = HAT660.EditConfig_.CVType.正常显示
+        Me.EditConfig_7.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_7.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_7.Location = New System.Drawing.Point(10, 37)
         Me.EditConfig_7.Margin = New System.Windows.Forms.Padding(0)
@@ -498,7 +498,7 @@ Partial Class Frm_Gen
         Me.EditConfig_8.CUnit = "s"
         Me.EditConfig_8.CValue = CType(1, Long)
         Me.EditConfig_8.CView = "CView"
-        Me.EditConfig_8.CViewStyle = HAT660.EditConfig_.CVType.显示时间
+        Me.EditConfig_8.CViewStyle = NorleNix.EditConfig_.CVType.显示时间
         Me.EditConfig_8.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_8.Location = New System.Drawing.Point(10, 66)
         Me.EditConfig_8.Margin = New System.Windows.Forms.Padding(0)
@@ -554,24 +554,24 @@ Partial Class Frm_Gen
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_4 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_3 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_2 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_1 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_5 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_4 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_3 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_2 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_1 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_5 As NorleNix.EditConfig_
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_6 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_7 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_6 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_7 As NorleNix.EditConfig_
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents Panel5 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_9 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_10 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_9 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_10 As NorleNix.EditConfig_
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
     Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents Panel6 As System.Windows.Forms.Panel
-    Friend WithEvents EditConfig_8 As HAT660.EditConfig_
-    Friend WithEvents EditConfig_11 As HAT660.EditConfig_
+    Friend WithEvents EditConfig_8 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_11 As NorleNix.EditConfig_
 End Class
