@@ -3,7 +3,7 @@ Imports System.Threading
 Imports NorleNix.Common
 Imports NorleNix.SharedFun
 
-Module WorkMain_HAT600PT
+Public Module WorkMain_HAT600PT
     ''' <summary>
     ''' Number of passes between monitor refreshes in step 2, counted by ComCmd.times.
     ''' </summary>
