@@ -1,7 +1,7 @@
 Imports NorleNix
 Imports NorleNix.Common
 Imports System.Threading.Thread
-Module WorkMain_880
+Public Module WorkMain_880
 
     Public interval As UInt16 = 10
     Public Event ReadMoreOverEvent_Small()

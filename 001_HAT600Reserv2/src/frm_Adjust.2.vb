@@ -62,7 +62,7 @@ Partial Public Class frm_Adjust
     ''' Writes one correction factor for the second load current at adjust offset 14. It uses the
     ''' entered value and the live reading RealTimeData(41).
     ''' </summary>
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         ShowPassWordInPutAdjust()
 
         ' A nonzero WriteJZData is a queued write address. JZDataBuf must not be replaced until
@@ -87,7 +87,7 @@ Partial Public Class frm_Adjust
             MsgBox(Info(info_Text.误差太大_不能写入), MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Info(info_Text.提示))
         End If
     End Sub
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         ShowPassWordInPutAdjust()
 
         If ComCmd.WriteJZData Then Exit Sub
@@ -105,7 +105,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Resets the three load current factors at offsets 13 to 15 to 1000.
     ''' </summary>
-    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         ShowPassWordInPutAdjust()
 
         If ComCmd.WriteJZData Then Exit Sub
@@ -123,7 +123,7 @@ Partial Public Class frm_Adjust
     ''' Writes offsets 13 to 16 in one block. A slot with no live reading or an out-of-band factor
     ''' gets 65535 instead of a factor, and the write still goes ahead for the others.
     ''' </summary>
-    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         ShowPassWordInPutAdjust()
 
         If ComCmd.WriteJZData Then Exit Sub
@@ -183,7 +183,7 @@ Partial Public Class frm_Adjust
     ''' Battery voltage factor at offset 17, computed from RealTimeData(80) with the same formula
     ''' and band as the load currents.
     ''' </summary>
-    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         ShowPassWordInPutAdjust()
 
         If ComCmd.WriteJZData Then Exit Sub
@@ -201,7 +201,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Resets only the battery factor at offset 17.
     ''' </summary>
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         ShowPassWordInPutAdjust()
 
         If ComCmd.WriteJZData Then Exit Sub
@@ -213,7 +213,7 @@ Partial Public Class frm_Adjust
         ComCmd.WriteJZData = 17 + Addr_Adjust_9000
     End Sub
 
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         ShowPassWordInPutAdjust()
 
         If ComCmd.WriteJZData Then Exit Sub
@@ -228,7 +228,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         ShowPassWordInPutAdjust()
 
         If ComCmd.WriteJZData Then Exit Sub
@@ -239,7 +239,7 @@ Partial Public Class frm_Adjust
 
         ComCmd.WriteJZData = 10 + Addr_ModuleInfo
     End Sub
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         ShowPassWordInPutAdjust()
 
         If ComCmd.WriteJZData Then Exit Sub
@@ -346,7 +346,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         ShowPassWordInPutAdjust()
         InitXSValue()
         LoadXSValue()

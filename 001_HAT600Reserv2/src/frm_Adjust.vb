@@ -7,7 +7,7 @@ Partial Public Class frm_Adjust
     ''' Queues all six S1 factors at once. Each slot is computed on its own, so a rejected or
     ''' unreadable channel does not block the others from being queued.
     ''' </summary>
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         ShowPassWordInPutAdjust()
         ' A nonzero WriteJZData means a buffer is already queued. Returning here keeps a second
         ' click from replacing JZDataBuf before it has been sent.
@@ -26,7 +26,7 @@ Partial Public Class frm_Adjust
         ReDim JZDataBuf(8)
         ' A zero live reading would divide by zero. The slot gets &HFFFF instead of a factor.
         If (RealTimeData(3) = 0) Then
-            JZDataBuf(6) = &HFFFFS
+            JZDataBuf(6) = 65535
         Else
             ' New factor = entered value × current factor ÷ live reading. For example, 230
             ' entered, factor 1000 and a reading of 220 give about 1045.
@@ -40,11 +40,11 @@ Partial Public Class frm_Adjust
                 Err.SetIconAlignment(NumericUpDown1, ErrorIconAlignment.MiddleLeft)
                 ' A rejected factor is replaced by &HFFFF and the error icon stays on its box. The
                 ' remaining channels are still computed and queued.
-                JZDataBuf(6) = &HFFFFS
+                JZDataBuf(6) = 65535
             End If
         End If
         If (RealTimeData(4) = 0) Then
-            JZDataBuf(7) = &HFFFFS
+            JZDataBuf(7) = 65535
         Else
             JZDataBuf(7) = (NumericUpDown2.Value * JZCSData(8)) / RealTimeData(4)
             If ((JZDataBuf(7) >= 700) And (JZDataBuf(7) <= 1300)) Then
@@ -52,11 +52,11 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown2, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown2, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(7) = &HFFFFS
+                JZDataBuf(7) = 65535
             End If
         End If
         If (RealTimeData(5) = 0) Then
-            JZDataBuf(8) = &HFFFFS
+            JZDataBuf(8) = 65535
         Else
             JZDataBuf(8) = (NumericUpDown3.Value * JZCSData(9)) / RealTimeData(5)
             If ((JZDataBuf(8) >= 700) And (JZDataBuf(8) <= 1300)) Then
@@ -64,17 +64,17 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown3, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown3, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(8) = &HFFFFS
+                JZDataBuf(8) = 65535
             End If
         End If
         ' Slots 3 to 5 pair with JZCSData(4..6), which belong to S2. They are always filled with
         ' &HFFFF here.
-        JZDataBuf(3) = &HFFFFS
-        JZDataBuf(4) = &HFFFFS
-        JZDataBuf(5) = &HFFFFS
+        JZDataBuf(3) = 65535
+        JZDataBuf(4) = 65535
+        JZDataBuf(5) = 65535
 
         If (RealTimeData(0) = 0) Then
-            JZDataBuf(0) = &HFFFFS
+            JZDataBuf(0) = 65535
         Else
             JZDataBuf(0) = (NumericUpDown4.Value * JZCSData(1)) / RealTimeData(0)
             If ((JZDataBuf(0) >= 700) And (JZDataBuf(0) <= 1300)) Then
@@ -82,11 +82,11 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown4, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown4, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(0) = &HFFFFS
+                JZDataBuf(0) = 65535
             End If
         End If
         If (RealTimeData(1) = 0) Then
-            JZDataBuf(1) = &HFFFFS
+            JZDataBuf(1) = 65535
         Else
             JZDataBuf(1) = (NumericUpDown5.Value * JZCSData(2)) / RealTimeData(1)
             If ((JZDataBuf(1) >= 700) And (JZDataBuf(1) <= 1300)) Then
@@ -94,11 +94,11 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown5, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown5, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(1) = &HFFFFS
+                JZDataBuf(1) = 65535
             End If
         End If
         If (RealTimeData(2) = 0) Then
-            JZDataBuf(2) = &HFFFFS
+            JZDataBuf(2) = 65535
         Else
             JZDataBuf(2) = (NumericUpDown6.Value * JZCSData(3)) / RealTimeData(2)
             If ((JZDataBuf(2) >= 700) And (JZDataBuf(2) <= 1300)) Then
@@ -106,7 +106,7 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown6, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown6, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(2) = &HFFFFS
+                JZDataBuf(2) = 65535
             End If
         End If
 
@@ -121,7 +121,7 @@ Partial Public Class frm_Adjust
     ''' Single-channel set writes one factor at offset 1, the JZCSData index it was scaled from.
     ''' Each single "Set" handler below follows this pattern with its own index.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -150,7 +150,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -173,7 +173,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -195,7 +195,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -221,7 +221,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -245,7 +245,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -268,7 +268,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -290,7 +290,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -312,7 +312,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -338,7 +338,7 @@ Partial Public Class frm_Adjust
     ''' Queues all six S2 factors. Slot k pairs with JZCSData(4 + k), matching the offset of 4
     ''' written at the end.
     ''' </summary>
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -349,7 +349,7 @@ Partial Public Class frm_Adjust
         ReDim JZDataBuf(8)
 
         If (RealTimeData(23) = 0) Then
-            JZDataBuf(6) = &HFFFFS
+            JZDataBuf(6) = 65535
         Else
             JZDataBuf(6) = (NumericUpDown7.Value * JZCSData(10)) / RealTimeData(23)
             If ((JZDataBuf(6) >= 700) And (JZDataBuf(6) <= 1300)) Then
@@ -357,11 +357,11 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown7, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown7, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(6) = &HFFFFS
+                JZDataBuf(6) = 65535
             End If
         End If
         If (RealTimeData(24) = 0) Then
-            JZDataBuf(7) = &HFFFFS
+            JZDataBuf(7) = 65535
         Else
             JZDataBuf(7) = (NumericUpDown12.Value * JZCSData(11)) / RealTimeData(24)
             If ((JZDataBuf(7) >= 700) And (JZDataBuf(7) <= 1300)) Then
@@ -369,11 +369,11 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown12, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown12, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(7) = &HFFFFS
+                JZDataBuf(7) = 65535
             End If
         End If
         If (RealTimeData(25) = 0) Then
-            JZDataBuf(8) = &HFFFFS
+            JZDataBuf(8) = 65535
         Else
             JZDataBuf(8) = (NumericUpDown11.Value * JZCSData(12)) / RealTimeData(25)
             If ((JZDataBuf(8) >= 700) And (JZDataBuf(8) <= 1300)) Then
@@ -381,17 +381,17 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown11, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown11, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(8) = &HFFFFS
+                JZDataBuf(8) = 65535
             End If
         End If
         ' Slots 3 to 5 pair with JZCSData(7..9), which belong to S1. They are always filled with
         ' &HFFFF here.
-        JZDataBuf(3) = &HFFFFS
-        JZDataBuf(4) = &HFFFFS
-        JZDataBuf(5) = &HFFFFS
+        JZDataBuf(3) = 65535
+        JZDataBuf(4) = 65535
+        JZDataBuf(5) = 65535
 
         If (RealTimeData(20) = 0) Then
-            JZDataBuf(0) = &HFFFFS
+            JZDataBuf(0) = 65535
         Else
             JZDataBuf(0) = (NumericUpDown10.Value * JZCSData(4)) / RealTimeData(20)
             If ((JZDataBuf(0) >= 700) And (JZDataBuf(0) <= 1300)) Then
@@ -399,11 +399,11 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown10, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown10, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(0) = &HFFFFS
+                JZDataBuf(0) = 65535
             End If
         End If
         If (RealTimeData(21) = 0) Then
-            JZDataBuf(1) = &HFFFFS
+            JZDataBuf(1) = 65535
         Else
             JZDataBuf(1) = (NumericUpDown9.Value * JZCSData(5)) / RealTimeData(21)
             If ((JZDataBuf(1) >= 700) And (JZDataBuf(1) <= 1300)) Then
@@ -411,11 +411,11 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown9, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown9, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(1) = &HFFFFS
+                JZDataBuf(1) = 65535
             End If
         End If
         If (RealTimeData(22) = 0) Then
-            JZDataBuf(2) = &HFFFFS
+            JZDataBuf(2) = 65535
         Else
             JZDataBuf(2) = (NumericUpDown8.Value * JZCSData(6)) / RealTimeData(22)
             If ((JZDataBuf(2) >= 700) And (JZDataBuf(2) <= 1300)) Then
@@ -423,7 +423,7 @@ Partial Public Class frm_Adjust
             Else
                 Err.SetError(NumericUpDown8, Info(ParaSet_880.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown8, ErrorIconAlignment.MiddleLeft)
-                JZDataBuf(2) = &HFFFFS
+                JZDataBuf(2) = 65535
             End If
         End If
 
@@ -569,7 +569,7 @@ Partial Public Class frm_Adjust
     ''' Restores the S2 defaults using the same offset and layout as Button7's "Set All". Slots 3 to
     ''' 5 stay &amp;HFFFF, so the S1 factors 7 to 9 are left untouched.
     ''' </summary>
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return
@@ -582,9 +582,9 @@ Partial Public Class frm_Adjust
         JZDataBuf(0) = 1000
         JZDataBuf(1) = 1000
         JZDataBuf(2) = 1000
-        JZDataBuf(3) = &HFFFFS
-        JZDataBuf(4) = &HFFFFS
-        JZDataBuf(5) = &HFFFFS
+        JZDataBuf(3) = 65535
+        JZDataBuf(4) = 65535
+        JZDataBuf(5) = 65535
         JZDataBuf(6) = 1000
         JZDataBuf(7) = 1000
         JZDataBuf(8) = 1000
@@ -598,7 +598,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Current channel, factor index 13, compared against live reading 40.
     ''' </summary>
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData) Then
             Return

@@ -7,14 +7,15 @@ Module Define_820
     Public Tmr_Rxd_Flag As Boolean       '按实测时间设置的，放 1次/50ms
     Public ReadModdataCount As Integer   '完成上一轮读到当前《+
     ''' <summary>
-    ''' The number in brackets is the last index, not the length, so this holds 10 words (0 to 9).
+    ''' The number in brackets is the last index, not the length, so this holds 13 words (0 to 12):
+    ''' HAT820 reads 10 status words into it, HAT880 (001, which links this file) 13.
     ''' The same applies to every array declared here.
     ''' </summary>
-    Public RealTimeByteData(9) As UShort
+    Public RealTimeByteData(12) As UShort
     ''' <summary>
-    ''' 145 words, indexes 0 to 144.
+    ''' 160 words, indexes 0 to 159: HAT820 reads 145 monitor words, HAT880 160.
     ''' </summary>
-    Public RealTimeData(144) As UShort
+    Public RealTimeData(159) As UShort
     Public JZSJData(30) As UShort
     ''' <summary>
     ''' Declared Long rather than UShort, so entries can hold values outside the 0 to 65535 range of

@@ -6,7 +6,7 @@ Imports HAT600Reserv1.Mod_RWWord
 Imports HAT600Reserv1.Common_820
 Imports HAT600Reserv1.Define_820
 
-Module WorkMain_820
+Public Module WorkMain_820
     ''' <summary>
     ''' This is the number of passes skipped between ReadMonitorConfig calls in the monitor step.
     ''' </summary>

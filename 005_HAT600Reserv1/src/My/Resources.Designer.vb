@@ -13,7 +13,7 @@ Namespace My.Resources
         Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If Object.ReferenceEquals(resourceMan, Nothing) Then
-                    resourceMan = New Global.System.Resources.ResourceManager("HAT600Reserv1.Resources", GetType(Resources).Assembly)
+                    resourceMan = New Global.System.Resources.ResourceManager(GetType(Resources).Namespace.Replace(".My.Resources", ".Resources"), GetType(Resources).Assembly)
                 End If
                 Return resourceMan
             End Get
