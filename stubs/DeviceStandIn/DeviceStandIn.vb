@@ -1,7 +1,7 @@
 ' Stand-in for the genset/ATS controller (HAT600P family, HAT600PT, HAT660, HAT820, HAT880) the program talks to.
 ' It holds 65536 registers, 65536 coils and the flash pages in memory and answers the Modbus function codes
 ' 1, 3, 4, 5, 6, 16 and the flash codes 9, 10, 12 from what it holds, on:
-'   Modbus TCP at 127.0.0.1:502 (MBAP; PDU = the RTU frame without address byte and CRC),
+'   Modbus TCP at 127.0.0.1:502, or port MODBUS_TCP_PORT (MBAP; PDU = the RTU frame without address byte and CRC),
 '   the serial device given by --serial (RTU frames, e.g. one end of a socat pty pair),
 '   127.0.0.1:USB_LINK_PORT (default 5021), the end of the USB link stand-in (stubs/UsbLink): RTU frames.
 ' Start: mono DeviceStandIn.exe --model HAT660S [--serial /dev/pts/N]
@@ -31,14 +31,19 @@ Module DeviceStandIn
         Regs(9916) = 200 + Array.IndexOf(Models, model)
         i = Array.IndexOf(args, "--serial")
         If i >= 0 AndAlso i + 1 < args.Length Then
-            Dim port As New FileStream(args(i + 1), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
-            Start(Sub() ServeRtu(port))
+            Dim line As New FileStream(args(i + 1), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+            Start(Sub() ServeRtu(line))
         End If
-        Dim usb = Environment.GetEnvironmentVariable("USB_LINK_PORT")
-        Start(Sub() Listen(If(String.IsNullOrEmpty(usb), 5021, CInt(usb)), False))
+        Listen(Port("MODBUS_TCP_PORT", 502), True)
+        Listen(Port("USB_LINK_PORT", 5021), False)
         Console.WriteLine(model & " stand-in ready")
-        Listen(502, True)
+        Thread.Sleep(Timeout.Infinite)
     End Sub
+
+    Function Port(name As String, standard As Integer) As Integer
+        Dim v = Environment.GetEnvironmentVariable(name)
+        Return If(String.IsNullOrEmpty(v), standard, CInt(v))
+    End Function
 
     Sub Start(work As ThreadStart)
         Dim t As New Thread(work) With {.IsBackground = True}
@@ -50,10 +55,12 @@ Module DeviceStandIn
         listener.Server.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
         listener.Start()
         Console.WriteLine("listening on 127.0.0.1:" & port)
-        Do
-            Dim client = listener.AcceptTcpClient()
-            If mbap Then Start(Sub() ServeMbap(client.GetStream())) Else Start(Sub() ServeRtu(client.GetStream()))
-        Loop
+        Start(Sub()
+                  Do
+                      Dim client = listener.AcceptTcpClient()
+                      If mbap Then Start(Sub() ServeMbap(client.GetStream())) Else Start(Sub() ServeRtu(client.GetStream()))
+                  Loop
+              End Sub)
     End Sub
 
     ' Modbus TCP: 7-byte MBAP header (transaction, protocol, length, unit), then the PDU; the reply keeps
