@@ -41,9 +41,11 @@ Public Class BigConfig
 
     ''' <summary>
     ''' Writes each register whose IndataValue differs from the ModValue read before (FC 6), moving the progress bar
-    ''' from progressStart by progressStep over the block.
+    ''' from progressStart by progressStep over the block. Like the parts' own WriteConfig it writes nothing while
+    ''' another exchange holds the port (Com_Hold).
     ''' </summary>
     Public Function WriteConfig(ByVal progressStart As Integer, ByVal progressStep As Integer) As Boolean
+        If Common.Com_Hold Then Return False
         For i As Integer = 0 To ConfigList.Count - 1
             Dim c As Config = ConfigList(i)
             If c.IndataValue <> c.ModValue Then
