@@ -1,0 +1,80 @@
+Imports System.Windows.Forms
+Imports System.Xml
+
+''' <summary>The HAT600PT controller part (004): its tree, its .hgm files and its work loop's device checks.</summary>
+Public Class HAT600PTTests
+
+    <Fact>
+    Public Sub LoadTree_builds_the_HAT600PT_tree_in_the_current_language()
+        Dim tv As New TreeView
+        Common.Language = Common._Language.English
+        Dim contr As New HAT600PT.HAT600PT("HAT600PT")
+        contr.LoadTree(tv)
+        Assert.Equal({"Module", "Module Monitoring", "Module Calibrate"}, tv.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray)
+        Common.Language = Common._Language.Chinese_TW
+        contr.LoadTree(tv)
+        Assert.Equal("模塊配置", tv.Nodes("模块配置").Text)
+        Assert.Equal("HAT600PT", Common.ContrConfigName)
+    End Sub
+
+    <Fact>
+    Public Sub SaveFile_then_LoadFile_round_trips_a_changed_value()
+        Common.fr = New Form
+        Dim contr As New HAT600PT.HAT600PT("HAT600PT")
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "hat600pt_test.hgm")
+        Assert.True(contr.SaveFile(path))
+        Dim doc As New XmlDocument
+        doc.Load(path)
+        Dim rated As XmlAttribute = doc.SelectSingleNode("//Config_2000/N0013").Attributes("Value")
+        Assert.Equal("220", rated.Value)
+        rated.Value = "230"
+        doc.Save(path)
+
+        Assert.True(contr.LoadFile(path))
+        Assert.True(contr.SaveFile(path))
+        doc.Load(path)
+        Assert.Equal("230", doc.SelectSingleNode("//Config_2000/N0013").Attributes("Value").Value)
+        Assert.False(contr.SaveFile(IO.Path.ChangeExtension(path, ".xml")))
+    End Sub
+
+    <Fact>
+    Public Sub A_device_that_forbids_remote_configuration_refuses_the_write()
+        Dim port As Integer = 15502
+        Dim dev As New ProcessStartInfo("mono", """" & IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..\..\..\stubs\DeviceStandIn\bin\Debug\DeviceStandIn.exe".Replace("\", IO.Path.DirectorySeparatorChar))) & """ --model HAT600PT") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        dev.EnvironmentVariables("MODBUS_TCP_PORT") = port.ToString
+        dev.EnvironmentVariables("USB_LINK_PORT") = (port + 1).ToString
+        Using p As Process = Process.Start(dev)
+            Try
+                p.StandardOutput.ReadLine()
+                Common.USB_Com = False : Common.TCP_IP = True : Common.Com_Err = False
+                Common.TCPClient = New ModbusTCP("127.0.0.1", port)
+                Assert.True(Common.TCPClient.Connect())
+                Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
+                Common.ProgressBar = New ToolStripProgressBar
+                Dim contr As New HAT600PT.HAT600PT("HAT600PT")
+                Assert.True(New BigConfig({2}, 3408, 1, "RCC").WriteConfig(0, 0)) ' 2 = remote configuration not allowed
+
+                ' The refusal is told in a message box; close it as it comes up.
+                Dim closer As New Timer With {.Interval = 200, .Enabled = True}
+                AddHandler closer.Tick, Sub()
+                                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                                If f.Modal Then f.Close()
+                                            Next
+                                        End Sub
+                Common.ComCmd.WConfig = True
+                Common.WorkNum = 3
+                contr.Main_Cycle()
+                closer.Dispose()
+
+                Assert.False(Common.ComCmd.WConfig)
+                Dim rated As New BigConfig(Nothing, 2012, 1, "check")
+                Assert.True(rated.ReadModValue())
+                Assert.Equal(0, CInt(rated.ConfigList(0).ModValue)) ' the default 220 was not written
+            Finally
+                Common.TCPClient.DisConnect()
+                Common.TCP_IP = False
+                p.Kill()
+            End Try
+        End Using
+    End Sub
+End Class
