@@ -893,6 +893,27 @@ ReadWriteData_Error:
     ''' <summary>
     ''' Shifts the 16-bit pair VH:VL right by one bit, carrying VH's low bit into VL's top bit.
     ''' </summary>
+    ''' <summary>
+    ''' NorleNix.Common's CRC bytes under this module's name, as the linked 006 Mod_RWWord writes
+    ''' Common.CRCH / Common.CRCL.
+    ''' </summary>
+    Public Property CRCH As Byte
+        Get
+            Return NorleNix.Common.CRCH
+        End Get
+        Set(value As Byte)
+            NorleNix.Common.CRCH = value
+        End Set
+    End Property
+    Public Property CRCL As Byte
+        Get
+            Return NorleNix.Common.CRCL
+        End Get
+        Set(value As Byte)
+            NorleNix.Common.CRCL = value
+        End Set
+    End Property
+
     Sub ShiftR(ByRef VH As Byte, ByRef VL As Byte)
         VL = VL \ 2
         If (VH And &H1) = 1 Then VL = VL Or &H80
@@ -1523,6 +1544,30 @@ ReadWriteData_Error:
             ContrMonitorHardVersionDate = Format(ModuleData(12), "00") + "-" + Format(ModuleData(13), "00") + "-" + Format(ModuleData(14), "00")
         End If
     End Function
+
+    ''' <summary>
+    ''' Model name for the type code at register 9916 (ModuleData(16)): 200 + index into the table;
+    ''' any other code gives "".
+    ''' </summary>
+    Function getContrType(ByVal code As UShort) As String
+        Dim names() As String = {"HAT600PBI", "HAT600PI", "HAT600PB", "HAT600P", "HAT600PS", "HAT600PT", "HAT660B", "HAT660BI", "HAT660S", "HAT820", "HAT880"}
+        If code >= 200 AndAlso code - 200 < names.Length Then Return names(code - 200)
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' Fills InitConfig with the defaults of the linked 004 Initvalue_HAT600PT.vb, whose blocks
+    ''' 2000-3600 lie at PY_ACVolt..PY_Net in the same order; the 5000 block stays 0.
+    ''' </summary>
+    Sub IndataConfig_Init()
+        SetInitvalue()
+        ReDim InitConfig(PY_Total - 1)
+        Dim p As Integer = 0
+        For Each blk() As UShort In {InitValue_Config_2000, InitValue_Config_2200, InitValue_Config_2400, InitValue_Config_2600, InitValue_Config_2800, InitValue_Config_3000, InitValue_Config_3200, InitValue_Config_3400, InitValue_Config_3600}
+            blk.CopyTo(InitConfig, p)
+            p += blk.Length
+        Next
+    End Sub
 
     ''' <summary>
     ''' Prompts only when OperatePower is 0 or 2. Any other value returns True without a dialog.

@@ -13,8 +13,8 @@ Module Define
     ''' means raising this bound.
     ''' </summary>
     Public InitValue(6) As String
-    Public WithEvents CurrentContr As Common
-    Public WithEvents CurrentMonitorContr As New Common
+    Public WithEvents CurrentContr As NorleNix.Common
+    Public WithEvents CurrentMonitorContr As New NorleNix.Common
 
     Public RunTimeH As UShort
     Public RunTimeM As UShort
@@ -29,7 +29,7 @@ Module Define
     Public BitData(10) As UShort
 
     Public GetName() As String
-    Public COM As New SerialPort
+    Public COM As SerialPort = NorleNix.Common.COM
     Public InData() As UShort
     Public CancelFlag As Byte = 1
 
@@ -45,6 +45,14 @@ Module Define
         Public 控制器描述3 As String
     End Structure
     Public Config_string As _Config_string
+    ''' <summary>
+    ''' The blocks of the linked 004 Initvalue_HAT600PT.vb (defaults, IndataConfig_Init). BigConfig_3400
+    ''' is where the linked 006 Mod_RWWord packs the three descriptions (offsets 15, 25, 35);
+    ''' Main_Work copies them to and from IndataConfig.
+    ''' </summary>
+    Public BigConfig_2000, BigConfig_2200, BigConfig_2400, BigConfig_2600, BigConfig_2800, BigConfig_3000, BigConfig_3200, BigConfig_3400, BigConfig_3600 As BigConfig
+    ''' <summary>The 19 words of the identity block at 9900 (ReadMoudleInfo).</summary>
+    Public ModuleData(18) As UShort
     ''' <summary>
     ''' Start offsets of each section in the parameter table, in ascending order. A section's length
     ''' is the next offset minus its own, e.g. 35 − 0 = 35 entries for AC voltage.

@@ -310,7 +310,7 @@ Partial Public Class FrmMain
     ''' In KeyPress, Ctrl+J arrives as Chr(10) and Ctrl+Z as Chr(26). Pressing them in that order
     ''' toggles the hidden adjust node under calibration; any other key starts the sequence over.
     ''' </summary>
-    Private Sub FrmMain_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FrmMain_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = Chr(10) Then
             KeyName = KeyName & "J"
         ElseIf e.KeyChar = Chr(26) Then
@@ -365,7 +365,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub 写入语言包ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 写入语言包ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 写入语言包ToolStripMenuItem.Click
         ' The current child form is closed before fr is replaced, so only one child form is open
         ' at a time.
         NorleNix.Common.fr.Close()
@@ -405,7 +405,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub 繁体中文ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub 繁体中文ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 繁体中文ToolStripMenuItem.Click
         NorleNix.Common.Language = NorleNix.Common._Language.Traditional_C
         ChangeLanguage()
 
@@ -418,7 +418,7 @@ Partial Public Class FrmMain
         Define.Config_string.控制器描述2 = ""
         Define.Config_string.控制器描述3 = ""
     End Sub
-    Private Sub FrmMain_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FrmMain_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
     End Sub
 
     Public Sub ComTimer_Handler()
@@ -518,14 +518,14 @@ Partial Public Class FrmMain
                 contr = New HAT600PT.HAT600PT(NorleNix.Common.ContrMonitorName, ifSetContrName)
         End Select
     End Sub
-    Private Sub ToolStripComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
         ' Val reads only leading digits, so "9600bps" gives 9600 and text with no leading digits
         ' gives 0.
         NorleNix.Common._BaudRate = CInt(Val(ToolStripComboBox1.Text))
         NorleNix.Common.debugPrint("ToolStripComboBox1.SelectedItem:" & NorleNix.Common._BaudRate, False)
     End Sub
 
-    Private Sub ToolStripComboBox2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripComboBox2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ToolStripComboBox2.SelectedIndexChanged
         ' The list position is stored as the parity value, so items in Partial_C, Partial_TW and
         ' Partial_E must be in the order of the values it is compared with. With nothing selected
         ' this stores -1.
@@ -533,11 +533,11 @@ Partial Public Class FrmMain
         NorleNix.Common.debugPrint("@@@@@@@@@@@@切换Parity为" & NorleNix.Common._Parity, False)
     End Sub
 
-    Private Sub ToolStripLabel1_LocationChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolStripLabel1_LocationChanged(sender As System.Object, e As System.EventArgs) Handles ToolStripLabel1.LocationChanged
 
     End Sub
 
-    Private Sub IpAddr1_IpAddr_ValueChange(sender As System.Object, e As System.EventArgs)
+    Private Sub IpAddr1_IpAddr_ValueChange(sender As System.Object, e As System.EventArgs) Handles IpAddr1.IpAddr_ValueChange
         NorleNix.Common.ip1 = IpAddr1.Addr1
         NorleNix.Common.ip2 = IpAddr1.Addr2
         NorleNix.Common.ip3 = IpAddr1.Addr3
@@ -553,7 +553,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub NewToolStripButton_ButtonClick(sender As System.Object, e As System.EventArgs)
+    Private Sub NewToolStripButton_ButtonClick(sender As System.Object, e As System.EventArgs) Handles NewToolStripButton.ButtonClick
         ' Reuses the model box handler with e = Nothing, so that handler must not read e.
         ComboBox1_SelectedIndexChanged(ComboBox1, Nothing)
     End Sub

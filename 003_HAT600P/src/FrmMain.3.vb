@@ -11,7 +11,7 @@ Partial Public Class FrmMain
     Friend WithEvents 打印PToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         CheckBox1.Focus()
         ' Changes made while isLoad is False, such as filling the list at start-up, are ignored so
         ' no confirmation box appears before the form is ready.
@@ -49,13 +49,13 @@ Partial Public Class FrmMain
         ComboBox1.Text = Label2.Text
         ComboBox1.Tag = False
     End Sub
-    Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
         ' "New" runs the selection logic again with the list's current text, so it asks to start
         ' over on the loaded model.
         ComboBox1_SelectedIndexChanged(ComboBox1, Nothing)
     End Sub
 
-    Private Sub HAT660BToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HAT660BToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HAT660BToolStripMenuItem.Click
         ' Only OK replaces the controller. Cancel leaves the tree, the labels and the
         ' communication state as they were.
         If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
@@ -79,7 +79,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub HAT660BIToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HAT660BIToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HAT660BIToolStripMenuItem.Click
         If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
             打印PToolStripMenuItem.Visible = False
             If fr IsNot Nothing Then
@@ -98,7 +98,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub HAT660SToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HAT660SToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HAT660SToolStripMenuItem.Click
         If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
             打印PToolStripMenuItem.Visible = False
             If fr IsNot Nothing Then
@@ -117,7 +117,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub HAT600PTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HAT600PTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HAT600PTToolStripMenuItem.Click, HAT600PTToolStripMenuItem1.Click
         If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
             打印PToolStripMenuItem.Visible = False
             If fr IsNot Nothing Then

@@ -75,7 +75,7 @@ Partial Public Class FrmMain
         OpenCom()
     End Sub
 
-    Private Sub RefreshToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RefreshToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripButton.Click
         ' The error flag is cleared before the ports are scanned and reopened, so a failure from
         ' an earlier attempt is not kept.
         Com_Err = False
@@ -87,7 +87,7 @@ Partial Public Class FrmMain
     ''' picks the matching menu item. Changing that order in one list without the other checks the
     ''' wrong entry.
     ''' </summary>
-    Private Sub PortToolStripComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PortToolStripComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PortToolStripComboBox.SelectedIndexChanged
         '把菜单标为勾选
         Dim item As ToolStripMenuItem
         For Each item In PortToolStripMenuItem.DropDownItems
@@ -130,7 +130,7 @@ Partial Public Class FrmMain
         debugPrint("切换了通讯方式@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@@", False)
         OpenCom()
     End Sub
-    Private Sub PortToolStripMenuItem_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub PortToolStripMenuItem_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles PortToolStripMenuItem.DropDownItemClicked
         '把菜单标为勾选
         Dim item As ToolStripMenuItem
         For Each item In PortToolStripMenuItem.DropDownItems
@@ -142,7 +142,7 @@ Partial Public Class FrmMain
         PortToolStripComboBox.SelectedItem = e.ClickedItem.Text
     End Sub
 
-    Public Sub TmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TmrMain_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerMain.Tick
         Try
             ' Exceptions from a polling pass are swallowed, so a failed pass does not stop later
             ' ticks.
@@ -156,7 +156,7 @@ Partial Public Class FrmMain
     ''' modal and still lets timer ticks run, so without the stop each tick could open another
     ''' prompt.
     ''' </summary>
-    Public Sub TmrWork_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TmrWork_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrAlarm.Tick
         TmrAlarm.Stop()
         If ComData_Err Or Com_Err Then
             TmrAlarm.Interval = 500
@@ -255,7 +255,7 @@ Partial Public Class FrmMain
         TmrAlarm.Start()
     End Sub
 
-    Private Sub ReadToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReadToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadToolStripButton.Click
         '切换控制器
         Dim contrName As String
         ' Before reading, the configuration is switched to the connected model. An unknown model
@@ -294,21 +294,21 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub Label2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Label2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label2.TextChanged
         ComboBox1.Text = Label2.Text
     End Sub
 
 
-    Private Sub ReadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadToolStripMenuItem.Click
         ComCmd.RConfig = True
     End Sub
 
-    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
         CancelFlag = 0
     End Sub
 
 
-    Private Sub WriteToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WriteToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WriteToolStripButton.Click, WriteToolStripMenuItem.Click
         ' Writing is refused unless the configured model matches the connected one.
         If ContrConfigName <> ContrMonitorName Then
             MsgBox(Info(info_Text.请选择正确的控制器型号), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -328,8 +328,8 @@ Partial Public Class FrmMain
             ContrConfigName <> "HAT600PI" And ContrConfigName <> "HAT600PB" And _
             ContrConfigName <> "HAT600P" And ContrConfigName <> "HAT600PS" And _
             ContrConfigName <> "HAT600PT" Then '如果是厂家
-                inPw.TopMost = True
-                inPw.ShowDialog(Frm_MDI)
+                NorleNix.Common.inPw.TopMost = True
+                NorleNix.Common.inPw.ShowDialog(Frm_MDI)
             End If
         Else
             If MsgBox(Info(info_Text.确认将配置写入模块_非专业人员请勿操作), MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, Info(info_Text.警告)) = MsgBoxResult.Ok Then
@@ -346,7 +346,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub SaveToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripButton.Click
         Dim isSaveSuc As Boolean = False
 
         ' These five models are saved by this form's SaveFile. Any other model, HAT600PT included,
@@ -373,7 +373,7 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         Dim FileDialog As New SaveFileDialog
         Dim str As String
         FileDialog.FileName = ""
@@ -419,22 +419,22 @@ Partial Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
         SaveToolStripButton_Click(sender, e)
     End Sub
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         frmAbout.ShowDialog()
     End Sub
-    Private Sub IndexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub IndexToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndexToolStripMenuItem.Click
         Dim HelpFile As String = ""
         ' The Chinese help file is opened whatever Language is set.
         HelpFile = Application.StartupPath & "\Help_CN.chm"
         Help.ShowHelp(Me, HelpFile)
     End Sub
-    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 打印PToolStripMenuItem.Click
         PrintConfig.Print()
     End Sub
-    Private Sub 英文EnglishToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 英文EnglishToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 英文EnglishToolStripMenuItem.Click
         Language = _Language.English
         ChangeLanguage()
         ' After ChangeLanguage the tree must have a root node, otherwise Nodes(0) throws.
@@ -444,7 +444,7 @@ Partial Public Class FrmMain
         Config_string.控制器描述2 = ""
         Config_string.控制器描述3 = ""
     End Sub
-    Private Sub 简体中文CHSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 简体中文CHSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 简体中文CHSToolStripMenuItem.Click
         Language = _Language.简体中文
         ChangeLanguage()
         TreeView1.Nodes(0).Expand()

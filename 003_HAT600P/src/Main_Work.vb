@@ -173,6 +173,7 @@ Module Main_Work
                     If ReadModConfig(IndataConfig) = True Then
                         IndataConfig.CopyTo(ModConfig, 0)
                         IndataConfig(234) = 1234
+                        For k = 15 To 44 : BigConfig_3400.ConfigList(k).IndataValue = IndataConfig(PY_Module + k) : Next
                         Config_string_Conversion_B()
 
                         ' For the listed HAT600P variants, a mismatch is resolved in favour of
@@ -243,6 +244,7 @@ Module Main_Work
                             ' conversion.
                             ZK.WriteNewChinese = False
                             Config_string_Conversion_A()
+                            For k = 15 To 44 : IndataConfig(PY_Module + k) = BigConfig_3400.ConfigList(k).IndataValue : Next
 
                             '是否写FLASH字库
                             If ZK.WriteNewChinese = True Then

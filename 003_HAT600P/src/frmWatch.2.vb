@@ -162,12 +162,12 @@ Partial Public Class frmWatch
         Linguister()
         Label75.Text = ContrConfigName
         ' The raw value is in tenths and is shown with one decimal, so 123 becomes "V12.3".
-        Label66.Text = "V" + Format(ModuleData.Item(5) / 10, "0.0")
+        Label66.Text = "V" + Format(ModuleData(5) / 10, "0.0")
         ' Each of the three values is padded to two digits and joined with "-", so 7, 3 and 12
         ' become "07-03-12".
-        Label59.Text = Format(ModuleData.Item(7), "00") + "-" + Format(ModuleData.Item(8), "00") + "-" + Format(ModuleData.Item(9), "00")
-        Label58.Text = "V" + Format(ModuleData.Item(10) / 10, "0.0")
-        Label54.Text = Format(ModuleData.Item(12), "00") + "-" + Format(ModuleData.Item(13), "00") + "-" + Format(ModuleData.Item(14), "00")
+        Label59.Text = Format(ModuleData(7), "00") + "-" + Format(ModuleData(8), "00") + "-" + Format(ModuleData(9), "00")
+        Label58.Text = "V" + Format(ModuleData(10) / 10, "0.0")
+        Label54.Text = Format(ModuleData(12), "00") + "-" + Format(ModuleData(13), "00") + "-" + Format(ModuleData(14), "00")
         Label87.Tag = True
         Label88.Tag = True
     End Sub
@@ -540,7 +540,7 @@ Partial Public Class frmWatch
     ''' Both buttons of an output pair are shown only when that output's config value is exactly 53.
     ''' Any other value hides the pair, so that output's command cannot be sent from this screen.
     ''' </summary>
-    Private Sub RemoteOutput(Index As Config_Output, btn1 As Button, btn2 As Button)
+    Private Sub RemoteOutput(Index As Enums.Config_Output, btn1 As Button, btn2 As Button)
         If ModConfig(Index) = 53 Then
             btn1.Visible = True
             btn2.Visible = True

@@ -27,12 +27,12 @@ Partial Class Frm_Sync
         Me.ComboBox2 = New System.Windows.Forms.ComboBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.ComboBox1 = New System.Windows.Forms.ComboBox
-        Me.EditConfig_1 = New HAT600P.EditConfig_
+        Me.EditConfig_1 = New NorleNix.EditConfig_
         Me.Label3 = New System.Windows.Forms.Label
-        Me.EditConfig_2 = New HAT600P.EditConfig_
-        Me.EditConfig_3 = New HAT600P.EditConfig_
-        Me.EditConfig_4 = New HAT600P.EditConfig_
-        Me.EditConfig_5 = New HAT600P.EditConfig_
+        Me.EditConfig_2 = New NorleNix.EditConfig_
+        Me.EditConfig_3 = New NorleNix.EditConfig_
+        Me.EditConfig_4 = New NorleNix.EditConfig_
+        Me.EditConfig_5 = New NorleNix.EditConfig_
         Me.CheckBox4 = New System.Windows.Forms.CheckBox
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
         Me.CheckBox2 = New System.Windows.Forms.CheckBox
@@ -125,7 +125,7 @@ Partial Class Frm_Sync
         Me.EditConfig_1.CUnit = "V"
         Me.EditConfig_1.CValue = CType(1, Long)
         Me.EditConfig_1.CView = "CView"
-        Me.EditConfig_1.CViewStyle = HAT600P.EditConfig_.CVType.正常显示
+        Me.EditConfig_1.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_1.Location = New System.Drawing.Point(10, 141)
         Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -161,7 +161,7 @@ Partial Class Frm_Sync
         Me.EditConfig_2.CUnit = "Hz"
         Me.EditConfig_2.CValue = CType(50, Long)
         Me.EditConfig_2.CView = "CView"
-        Me.EditConfig_2.CViewStyle = HAT600P.EditConfig_.CVType.正常显示
+        Me.EditConfig_2.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_2.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_2.Location = New System.Drawing.Point(10, 170)
         Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -185,7 +185,7 @@ Partial Class Frm_Sync
         Me.EditConfig_3.CUnit = "°"
         Me.EditConfig_3.CValue = CType(1, Long)
         Me.EditConfig_3.CView = "CView"
-        Me.EditConfig_3.CViewStyle = HAT600P.EditConfig_.CVType.正常显示
+        Me.EditConfig_3.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_3.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_3.Location = New System.Drawing.Point(10, 199)
         Me.EditConfig_3.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -209,7 +209,7 @@ Partial Class Frm_Sync
         Me.EditConfig_4.CUnit = "s"
         Me.EditConfig_4.CValue = CType(1, Long)
         Me.EditConfig_4.CView = "CView"
-        Me.EditConfig_4.CViewStyle = HAT600P.EditConfig_.CVType.显示时间
+        Me.EditConfig_4.CViewStyle = NorleNix.EditConfig_.CVType.显示时间
         Me.EditConfig_4.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_4.Location = New System.Drawing.Point(10, 228)
         Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -233,7 +233,7 @@ Partial Class Frm_Sync
         Me.EditConfig_5.CUnit = "s"
         Me.EditConfig_5.CValue = CType(1, Long)
         Me.EditConfig_5.CView = "CView"
-        Me.EditConfig_5.CViewStyle = HAT600P.EditConfig_.CVType.正常显示
+        Me.EditConfig_5.CViewStyle = NorleNix.EditConfig_.CVType.正常显示
         Me.EditConfig_5.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_5.Location = New System.Drawing.Point(10, 257)
         Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -306,11 +306,11 @@ Partial Class Frm_Sync
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
-    Friend WithEvents EditConfig_1 As HAT600P.EditConfig_
-    Friend WithEvents EditConfig_2 As HAT600P.EditConfig_
-    Friend WithEvents EditConfig_3 As HAT600P.EditConfig_
-    Friend WithEvents EditConfig_4 As HAT600P.EditConfig_
-    Friend WithEvents EditConfig_5 As HAT600P.EditConfig_
+    Friend WithEvents EditConfig_1 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_2 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_3 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_4 As NorleNix.EditConfig_
+    Friend WithEvents EditConfig_5 As NorleNix.EditConfig_
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox

@@ -1,0 +1,166 @@
+Imports NorleNix.Common
+Partial Public Class FrmMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>Keys typed so far of the Ctrl+J, Ctrl+Z sequence (FrmMain_KeyPress).</summary>
+    Dim KeyName As String = ""
+    ''' <summary>The hidden calibration node; its key is the one the pages dispatch on.</summary>
+    Dim AdjustNode As New TreeNode With {.Name = "数据校准"}
+    ''' <summary>Poll countdown of ComTimer_Handler.</summary>
+    Dim times, tempInterval As Integer
+    ''' <summary>Set once the "connected, read the configuration?" prompt has been shown.</summary>
+    Dim FirstConnect As Boolean
+
+    Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        SysInit()
+        Main_Work.Works()
+        ReDim JZDataBuf(41)
+        Frm_MDI = Me
+        TopLable = Label1
+        LableModeName = Label2
+        NorleNix.Common.ProgressBar = ToolStripProgressBar1
+        ExitButton = BtnCancel
+        NorleNix.Common.inPw = New NorleNix.Frm_InputPassword
+        AddHandler Main_Work.Ev_MsgboxShow, AddressOf _MsgboxShow
+        AddHandler Main_Work.Ev_ProgressBarShow, AddressOf _ProgressBarShow
+        AddHandler Main_Work.Ev_Set_fr_From, AddressOf _Set_fr_Form
+        AddHandler Main_Work.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        InitValue(0) = ContrConfigName
+        ' SetContrClass builds the controller of ContrMonitorName; here the configured model's.
+        Dim monitorName As String = ContrMonitorName
+        ContrMonitorName = ContrConfigName
+        SetContrClass(Define.CurrentContr, True)
+        ContrMonitorName = monitorName
+        ChangeLanguage()
+        ComboBox1.Tag = True
+        Label2.Text = ContrConfigName
+        ComboBox1.Tag = False
+        ' Read all four first: setting Addr1 raises IpAddr_ValueChange, which copies the box back.
+        Dim ip() As Integer = {ip1, ip2, ip3, ip4}
+        IpAddr1.Addr1 = ip(0) : IpAddr1.Addr2 = ip(1) : IpAddr1.Addr3 = ip(2) : IpAddr1.Addr4 = ip(3)
+        ModAddrToolStripComboBox.SelectedItem = CShort(ModAddr)
+        ComCheck()
+        TmrAlarm.Start()
+        If TreeView1.Nodes.Count > 0 Then TreeView1.SelectedNode = TreeView1.Nodes(0)
+        isLoad = True
+    End Sub
+
+    Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        My.Settings.ModName = ContrConfigName
+        My.Settings.ModAddr = ModAddr
+        My.Settings.Language = Language
+        My.Settings.ComPort = ComPort
+        My.Settings.User1 = OperatePW(0, 0)
+        My.Settings.User2 = OperatePW(0, 1)
+        My.Settings.Admin = OperatePW(1, 0)
+        My.Settings.BaudRate = _BaudRate
+        My.Settings.Parity = _Parity
+        My.Settings.ip1 = ip1 : My.Settings.ip2 = ip2 : My.Settings.ip3 = ip3 : My.Settings.ip4 = ip4
+    End Sub
+
+    ''' <summary>
+    ''' Makes name the configured model of the HAT600P family (HAT600PT through its controller), as
+    ''' the HAT660 menu handlers do for theirs; ask shows the "new" confirmation first.
+    ''' </summary>
+    Private Sub NewContr(ByVal id As Enum_ContrName, ByVal name As String, ByVal ask As Boolean)
+        If ask AndAlso MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
+        If fr IsNot Nothing Then fr.Close()
+        InitValue(0) = name
+        ContrConfigName = name
+        If id = Enum_ContrName.HAT600PT Then
+            CurrentContr = New HAT600PT.HAT600PT(name, True)
+        Else
+            CurrentContr = Nothing
+            InitConfig.CopyTo(IndataConfig, 0)
+        End If
+        ChangeLanguage()
+        ComCheck()
+        ToolStripTextBox4.Visible = False
+        ToolStripLabel4.Visible = False
+        ToolStripTextBox4.Text = ""
+        Label2.Text = name
+        ComCmd.ReadUcode = True
+        WorkNum = 0
+    End Sub
+
+    Private Sub HAT600PFamilyToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HAT600PBIToolStripMenuItem.Click, HAT600PIToolStripMenuItem.Click, HAT600PBToolStripMenuItem.Click, HAT600PToolStripMenuItem.Click, HAT600PSToolStripMenuItem.Click, HAT600PBIToolStripMenuItem1.Click, HAT600PIToolStripMenuItem1.Click, HAT600PBToolStripMenuItem1.Click, HAT600PToolStripMenuItem1.Click, HAT600PSToolStripMenuItem1.Click
+        NewContr([Enum].Parse(GetType(Enum_ContrName), sender.Text), sender.Text, True)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the page of the selected node inside the main window: the HAT600P family's pages by
+    ''' their keys (as HAT600PT.TreeViewEvents does), every other model through its controller.
+    ''' </summary>
+    Private Sub TreeView1_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles TreeView1.AfterSelect
+        If Array.IndexOf(New String() {"HAT600PBI", "HAT600PI", "HAT600PB", "HAT600P", "HAT600PS"}, ContrConfigName) < 0 Then
+            If CurrentContr IsNot Nothing Then CurrentContr.TreeViewEvents(e)
+            Exit Sub
+        End If
+        If fr IsNot Nothing Then
+            fr.Close()
+            fr = Nothing
+        End If
+        TopLable.Text = e.Node.Text
+        Select Case e.Node.Name
+            Case "同步"
+                fr = Frm_Sync
+            Case "发电机组设置"
+                fr = Frm_Gen
+            Case "模块监控", "实时监控"
+                fr = frmWatch
+        End Select
+        If fr Is Nothing Then Exit Sub
+        fr.Text = e.Node.Text
+        fr.AutoScroll = True
+        fr.AutoSize = True
+        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
+        fr.MdiParent = Frm_MDI
+        fr.ControlBox = False
+        fr.WindowState = FormWindowState.Maximized
+        fr.Show()
+    End Sub
+
+    ''' <summary>Opens a .hgm file: the file's model becomes the configured one, then its values load.</summary>
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
+        Dim FileDialog As New OpenFileDialog With {.Filter = "Config Files (*.hgm)|*.hgm"}
+        If FileDialog.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+        Dim conName As String = LoadConfigsName(FileDialog.FileName)
+        If conName Is Nothing Then Exit Sub
+        If conName <> ContrConfigName Then
+            ComboBox1.Tag = True
+            Select Case conName
+                Case "HAT600PBI", "HAT600PI", "HAT600PB", "HAT600P", "HAT600PS", "HAT600PT"
+                    NewContr([Enum].Parse(GetType(Enum_ContrName), conName), conName, False)
+                Case Else
+                    Dim monitorName As String = ContrMonitorName
+                    ContrMonitorName = conName
+                    SetContrClass(Define.CurrentContr, True)
+                    ContrMonitorName = monitorName
+                    InitValue(0) = conName
+                    ChangeLanguage()
+                    Label2.Text = conName
+            End Select
+            ComboBox1.Tag = False
+        End If
+        Dim loaded As Boolean
+        If CurrentContr Is Nothing Then
+            loaded = LoadConfigs(FileDialog.FileName)
+        Else
+            loaded = CurrentContr.LoadFile(FileDialog.FileName)
+        End If
+        If Not loaded Then Exit Sub
+        ToolStripTextBox4.Text = FileDialog.FileName
+        ToolStripLabel4.Visible = True
+        ToolStripTextBox4.Visible = True
+        ReadValueFlag = True
+        UI_Set_fr_From()
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        Me.Close()
+    End Sub
+
+    Private Sub ModAddrToolStripComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ModAddrToolStripComboBox.SelectedIndexChanged
+        ModAddr = CByte(ModAddrToolStripComboBox.Text)
+    End Sub
+End Class
