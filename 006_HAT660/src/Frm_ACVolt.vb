@@ -161,7 +161,7 @@ Public Class Frm_ACVolt
     ''' On becoming visible, ReadValueFlag sets the direction: reload the controls from the shared
     ''' table, or push the current control values into it. Hiding the form does neither.
     ''' </summary>
-    Private Sub Frm_ACVolt_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub Frm_ACVolt_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged, Me.EnabledChanged
         If Me.Visible Then
             If ReadValueFlag Then
                 ReadValue()

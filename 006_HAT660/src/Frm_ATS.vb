@@ -265,7 +265,7 @@ Public Class Frm_ATS
         EditConfig_12.CView = EditConfig_12.CValue & "%(" & Int(EditConfig_12.CValue * BigConfig_2000.ConfigList(12).IndataValue / 100) & "V)"
     End Sub
 
-    Private Sub Frm_ATS_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub Frm_ATS_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged, Me.EnabledChanged
         If Me.Visible = True Then
             ' ReadValueFlag sets the direction each time the form is shown. When it is true, the
             ' config is loaded into the controls. When it is false, the current control values are

@@ -131,7 +131,7 @@ Public Class Frm_GenAC_Frequency
         End If
     End Sub
 
-    Private Sub Frm_GenAC_Frequency_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub Frm_GenAC_Frequency_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged, Me.EnabledChanged
         If Me.Visible Then
             ' This runs only when the page becomes visible. The shared flag decides whether the
             ' table overwrites the form or the form overwrites the table.

@@ -182,7 +182,7 @@ Public Class Frm_Network
     ''' On every show, Common.ReadValueFlag decides the direction: reload the fields from the table,
     ''' or push the fields into it.
     ''' </summary>
-    Private Sub Frm_Network_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub Frm_Network_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged, Me.EnabledChanged
         If Me.Visible Then
             If Common.ReadValueFlag Then
                 ReadValue()

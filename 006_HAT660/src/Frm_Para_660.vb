@@ -84,7 +84,7 @@ Public Class Frm_Para_660
         Linguister()
         ReadValue()
     End Sub
-    Private Sub Frm_Para_660_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+    Private Sub Frm_Para_660_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged, Me.EnabledChanged
         If Not Me.Visible Then Exit Sub
         If ReadValueFlag Then ReadValue() Else WriteValue()
     End Sub

@@ -114,7 +114,7 @@ Public Class HAT660
                 End With
             ' This branch shows Traditional Chinese text; any language other than the two Chinese
             ' ones falls to English below.
-            Case _Language.Chinese
+            Case _Language.TW
                 With TV.Nodes
                     .Add("模块配置", "模塊配置")
                     NodesValue = TV.Nodes("模块配置").Nodes
@@ -507,9 +507,9 @@ Public Class HAT660
             ' The descriptions have their own Try so a file without them still loads; on failure
             ' the texts set before it keep their new values and the rest keep their old ones.
             Try
-                Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes.Item("Value").Value
-                Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes.Item("Value").Value
-                Config_string.控制器描述3 = xmlDoc.SelectSingleNode("//Description3").Attributes.Item("Value").Value
+                Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes("Value").Value
+                Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes("Value").Value
+                Config_string.控制器描述3 = xmlDoc.SelectSingleNode("//Description3").Attributes("Value").Value
             Catch ex As Exception
 
             End Try
@@ -539,7 +539,7 @@ Public Class HAT660
         For Each xmlN In xmlNode.ChildNodes
             ' Matching is by position only. Val turns non-numeric text into 0. More children than
             ' ConfigList entries raises an error, which makes LoadFile return False.
-            BigCon.ConfigList(N).IndataValue = Val(xmlN.Attributes.Item("Value").Value)
+            BigCon.ConfigList(N).IndataValue = Val(xmlN.Attributes("Value").Value)
             N += 1
         Next
     End Sub

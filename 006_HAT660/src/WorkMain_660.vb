@@ -5,7 +5,7 @@ Imports HAT660.Common_660
 ''' Each call runs one step of a cycle chosen by WorkNum. Case Else wraps to 1. Setting WorkNum to 0
 ''' on a failure makes the next call run case 1, which drops the pending commands cleared there.
 ''' </summary>
-Module WorkMain_660
+Public Module WorkMain_660
     ''' <summary>
     ''' Sets how often the monitor values are refreshed in case 2. See the counter there.
     ''' </summary>

@@ -163,7 +163,7 @@ Public Class Frm_Gen
         EditConfig_4.CView = Common_660.DisplayTime_min(EditConfig_4.CValue)
     End Sub
 
-    Private Sub Frm_Gen_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
+    Private Sub Frm_Gen_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged, Me.EnabledChanged
         ' Each time the page is shown it either reloads from the shared list or pushes its current
         ' values into it, depending on Common.ReadValueFlag.
         If Me.Visible Then
