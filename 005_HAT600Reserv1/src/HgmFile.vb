@@ -63,17 +63,17 @@ Module HgmFile
             xmlDoc.Load(FileName)
             Define_820.IFWriteContrPassword = IIf(Val(xmlDoc.SelectSingleNode("//IFWriteContrPassword").InnerText) = 1, True, False)
             For Each block As BigConfig In blocks
-                Dim xmlNode As XmlNode = xmlDoc.SelectSingleNode("//" & block.Name)
-                If xmlNode Is Nothing Then Continue For
+                Dim blockNode As XmlNode = xmlDoc.SelectSingleNode("//" & block.Name)
+                If blockNode Is Nothing Then Continue For
                 Dim N As Integer = 0
-                For Each xmlN As XmlNode In xmlNode.ChildNodes
-                    block.ConfigList(N).IndataValue = Val(xmlN.Attributes.Item("Value").Value)
+                For Each xmlN As XmlNode In blockNode.ChildNodes
+                    block.ConfigList(N).IndataValue = Val(xmlN.Attributes("Value").Value)
                     N += 1
                 Next
             Next
             Try
-                Define_820.Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes.Item("Value").Value
-                Define_820.Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes.Item("Value").Value
+                Define_820.Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes("Value").Value
+                Define_820.Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes("Value").Value
             Catch ex As Exception
             End Try
             ReadValueFlag = True '设置为读回参数

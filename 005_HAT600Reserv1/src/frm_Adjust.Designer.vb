@@ -24,6 +24,7 @@ Partial Public Class frm_Adjust
 
     ' As 006's frmAdjust: the factors are read while the page is open; every button waits for JZCSFlag.
     Private Sub frm_Adjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Version_No = 0 Then InitXSValue() ' the shared reference values are unset (0) until the page first opens
         LoadXSValue()
         Linguister()
         If (NorleNix.Common.WorkNum <> 5) Then NorleNix.Common.WorkNum = 4
