@@ -146,6 +146,10 @@ UsbReTry:
                     debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteDataUSB发送数据失败", False)
                     GoTo ErrProcess
                 End If
+            ElseIf TCP_IP = True Then
+                ' Over TCP/IP the request goes as Modbus TCP (as 003's ReadWriteData sends it).
+                If TCPClient Is Nothing OrElse TCPClient.Connected = False Then GoTo ErrProcess
+                TCPClient.WriteAsyncData(StartAddr + ByteStart, tmplen, FunNum, Nothing)
             Else
                 debugPrint("发送波特率" & Common.COM.BaudRate, False)
                 Common.COM.WriteTimeout = 1000
@@ -179,6 +183,28 @@ UsbReTry:
                         Exit Do
                     End If
                 Loop
+            ElseIf TCP_IP = True Then
+                ' The TCP reply holds the data bytes alone; they take the place of the serial reply's data,
+                ' with its CRC, so the check below reads both the same way.
+                Do Until TCPClient.ReadSuccess OrElse TCPClient.Connected = False OrElse Now.Ticks - LongStart > 5 * 10000000
+                    System.Windows.Forms.Application.DoEvents()
+                Loop
+                If TCPClient.ReadSuccess AndAlso TCPClient.ReadData.Length = TmpDA Then
+                    Array.Copy(TCPClient.ReadData, 0, Data, ReCnt, TmpDA)
+                    CRCH = 255
+                    CRCL = 255
+                    For i = 0 To ByteNum - 3
+                        Calc_CRC(Data(i))
+                    Next
+                    Data(ByteNum - 2) = CRCL
+                    Data(ByteNum - 1) = CRCH
+                Else
+                    ReTryNum -= 1
+                    If ReTryNum <= 0 Then
+                        GoTo ErrProcess
+                    End If
+                    GoTo UsbReTry
+                End If
             Else
                 Do While True
                     ' This waits for exactly ByteNum bytes and pumps UI messages meanwhile. A
