@@ -1386,7 +1386,6 @@ Partial Public Class frm_Adjust
         Me.GroupBox5.TabIndex = 10
         Me.GroupBox5.TabStop = False
         Me.GroupBox5.Text = "电池电压"
-        Me.GroupBox5.Visible = False
         '
         'Button19
         '
@@ -1399,7 +1398,6 @@ Partial Public Class frm_Adjust
         Me.Button19.TabIndex = 4
         Me.Button19.Text = "一键设置"
         Me.Button19.UseVisualStyleBackColor = False
-        Me.Button19.Visible = False
         '
         'Label38
         '
@@ -1552,7 +1550,6 @@ Partial Public Class frm_Adjust
         Me.DateTimePicker1.Size = New System.Drawing.Size(89, 21)
         Me.DateTimePicker1.TabIndex = 172
         Me.DateTimePicker1.Value = New Date(2010, 7, 12, 0, 0, 0, 0)
-        Me.DateTimePicker1.Visible = False
         '
         'LblC_11
         '
@@ -1567,7 +1564,6 @@ Partial Public Class frm_Adjust
         Me.LblC_11.Size = New System.Drawing.Size(63, 14)
         Me.LblC_11.TabIndex = 171
         Me.LblC_11.Text = "发布日期"
-        Me.LblC_11.Visible = False
         '
         'Label204
         '
@@ -1579,7 +1575,6 @@ Partial Public Class frm_Adjust
         Me.Label204.Size = New System.Drawing.Size(31, 14)
         Me.Label204.TabIndex = 10
         Me.Label204.Text = "---"
-        Me.Label204.Visible = False
         '
         'Button26
         '
@@ -1591,7 +1586,6 @@ Partial Public Class frm_Adjust
         Me.Button26.TabIndex = 2
         Me.Button26.Text = "设置"
         Me.Button26.UseVisualStyleBackColor = True
-        Me.Button26.Visible = False
         'Err
         '
         Me.Err.ContainerControl = Me
