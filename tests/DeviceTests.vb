@@ -8,7 +8,7 @@ Imports System.Threading
 Public Class DeviceTests
     Implements IDisposable
 
-    Private Const TcpPort As Integer = 15502, UsbPort As Integer = 15021
+    Private Const TcpPort As Integer = 15530, UsbPort As Integer = 15531
     Private ReadOnly Started As New List(Of Process)
 
     ''' <summary>Starts the stand-in for HAT660S on test ports (and on a serial device when named).</summary>
