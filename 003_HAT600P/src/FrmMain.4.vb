@@ -9,7 +9,7 @@ Partial Public Class FrmMain
     ''' <summary>Poll countdown of ComTimer_Handler.</summary>
     Dim times, tempInterval As Integer
     ''' <summary>Set once the "connected, read the configuration?" prompt has been shown.</summary>
-    Dim FirstConnect As Boolean
+    Friend FirstConnect As Boolean
 
     Private Sub FrmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SysInit()
@@ -25,6 +25,14 @@ Partial Public Class FrmMain
         AddHandler Main_Work.Ev_ProgressBarShow, AddressOf _ProgressBarShow
         AddHandler Main_Work.Ev_Set_fr_From, AddressOf _Set_fr_Form
         AddHandler Main_Work.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT660.WorkMain_660.Ev_Set_fr_From, AddressOf _Set_fr_Form
+        AddHandler HAT660.WorkMain_660.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT600PT.WorkMain_HAT600PT.Ev_Set_fr_From, AddressOf _Set_fr_Form
+        AddHandler HAT600PT.WorkMain_HAT600PT.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT600Reserv2.WorkMain_880.Ev_Set_fr_From, AddressOf _Set_fr_Form
+        AddHandler HAT600Reserv2.WorkMain_880.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT600Reserv1.WorkMain_820.Ev_Set_fr_From, AddressOf _Set_fr_Form
+        AddHandler HAT600Reserv1.WorkMain_820.Ev_ChangeTreeview, AddressOf _ChangeTreeview
         InitValue(0) = ContrConfigName
         ' SetContrClass builds the controller of ContrMonitorName; here the configured model's.
         Dim monitorName As String = ContrMonitorName
@@ -62,7 +70,7 @@ Partial Public Class FrmMain
     ''' Makes name the configured model of the HAT600P family (HAT600PT through its controller), as
     ''' the HAT660 menu handlers do for theirs; ask shows the "new" confirmation first.
     ''' </summary>
-    Private Sub NewContr(ByVal id As Enum_ContrName, ByVal name As String, ByVal ask As Boolean)
+    Friend Sub NewContr(ByVal id As Enum_ContrName, ByVal name As String, ByVal ask As Boolean)
         If ask AndAlso MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
         If fr IsNot Nothing Then fr.Close()
         InitValue(0) = name

@@ -11,9 +11,24 @@ Partial Public Class frmWatch
     ''' Each of these three arrays is indexed by the ordinal of UseStr, so every array needs one
     ''' entry per member, in the same order as the enum.
     ''' </summary>
-    Dim UseStr_C As String()
-    Dim UseStr_TW As String()
-    Dim UseStr_E As String()
+    Dim UseStr_C As String() = {"警告报警", "一路电压正常", "二路电压正常", "可编程输入口1", "可编程输入口2", "可编程输入口3", "可编程输入口4", "故障报警", "S1负载过流警告", "S2负载过流警告", _
+                                "强制分断警告报警", "电池欠压警告", "电池过压警告", "同步失败警告", "开关输出电压异常故障", "S1合闸失败", "S1分闸失败", "S2合闸失败", "S2分闸失败", "S1负载过流跳闸", _
+                                "S2负载过流跳闸", "强制分断故障", "S1发电机组故障", "S2发电机组故障", "开关脱扣报警", "同步失败故障", "两路同时合闸故障", "S1负载端无电故障", "S2负载端无电故障", "开关输出电压异常警告", _
+                                "母线电压异常警告", "QS1开关合闸状态", "QS2开关合闸状态", "可编程输出口1", "可编程输出口2", "可编程输出口3", "可编程输出口4", "可编程输出口5", "可编程输出口6", "自投自复", _
+                                "自投不自复", "互为备用有效", "互为备用无效", "S1开关脱扣故障", "S2开关脱扣故障", "市电电压不平衡警告", "发电电压不平衡警告", "电流不平衡警告", "市电电压不平衡故障", "发电电压不平衡故障", _
+                                "电流不平衡故障"}
+    Dim UseStr_TW As String() = {"警告報警", "一路電壓正常", "二路電壓正常", "可編程輸入口1", "可編程輸入口2", "可編程輸入口3", "可編程輸入口4", "故障報警", "S1負載過流警告", "S2負載過流警告", _
+                                "强制分斷警告報警", "電池欠壓警告", "電池過壓警告", "同步失敗警告", "開關輸出電壓異常故障", "S1合閘失敗", "S1分閘失敗", "S2合閘失敗", "S2分閘失敗", "S1負載過流跳閘", _
+                                "S2負載過流跳閘", "强制分斷故障", "S1發電機組故障", "S2發電機組故障", "開關脫扣報警", "同步失敗故障", "兩路同時合閘故障", "S1負載端無電故障", "S2負載端無電故障", "開關輸出電壓異常警告", _
+                                "母線電壓異常警告", "QS1開關合閘狀態", "QS2開關合閘狀態", "可編程輸出口1", "可編程輸出口2", "可編程輸出口3", "可編程輸出口4", "可編程輸出口5", "可編程輸出口6", "自投自復", _
+                                "自投不自復", "互為備用有效", "互為備用無效", "S1開關脫扣故障", "S2開關脫扣故障", "市電電壓不平衡警告", "發電電壓不平衡警告", "電流不平衡警告", "市電電壓不平衡故障", "發電電壓不平衡故障", _
+                                "電流不平衡故障"}
+    Dim UseStr_E As String() = {"Warn Alarm", "S1 Voltage Normal", "S2 Voltage Normal", "Digital Input 1", "Digital Input 2", "Digital Input 3", "Digital Input 4", "Fault Alarm", "S1 Over Current Alarm", "S2 Over Current Alarm", _
+                                "Force Open Warning", "Battery Under Voltage", "Battery Over Voltage", "Sync Fail Warning", "SW Out Volt Fault", "S1 Close Fail", "S1 Open Fail", "S2 Close Fail", "S2 Open Fail", "S1 Over Current Trip", _
+                                "S2 Over Current Trip", "Force Open Fault", "S1 Genset Fault", "S2 Genset Fault", "Breaker Trip Alarm", "Sync Fail Fault", "Both Closed Fault", "S1 Load No Power", "S2 Load No Power", "SW Out Volt Warning", _
+                                "Bus Volt Abnormal", "QS1 Closed", "QS2 Closed", "Digital Output 1", "Digital Output 2", "Digital Output 3", "Digital Output 4", "Digital Output 5", "Digital Output 6", "Auto Trans/Restore", _
+                                "Auto Trans/No Restore", "Mutual Backup On", "Mutual Backup Off", "S1 Breaker Trip", "S2 Breaker Trip", "Mains Volt Imbalance Warning", "Gen Volt Imbalance Warning", "Current Imbalance Warning", "Mains Volt Imbalance Fault", "Gen Volt Imbalance Fault", _
+                                "Current Imbalance Fault"}
 
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox

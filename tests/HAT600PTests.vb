@@ -1,0 +1,132 @@
+Imports System.IO
+Imports System.Windows.Forms
+
+''' <summary>The program (003): its main window's start, model choice, tree, languages, status bar and detection.</summary>
+Public Class HAT600PTests
+    Implements IDisposable
+
+    Private ReadOnly Main As HAT600P.FrmMain
+    Private StandIn As Process
+
+    Public Sub New()
+        Common.Language = Common._Language.Simpfied_C
+        Common.ComPort = "USB" : Common.USB_Com = True : Common.TCP_IP = False
+        HAT600P.Main_Work.Works()
+        Main = New HAT600P.FrmMain
+        Common.Frm_MDI = Main : Common.TopLable = Main.Label1 : Common.ProgressBar = Main.ToolStripProgressBar1
+        Common.fr = Nothing
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Main.Dispose()
+        If StandIn IsNot Nothing Then StandIn.Kill() : StandIn.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub NewContr_builds_the_tree_of_the_chosen_model()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        Assert.Single(Main.TreeView1.Nodes.Find("同步", True))
+        Assert.Equal("HAT600PS", Main.Label2.Text)
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600P, "HAT600P", False)
+        Assert.Empty(Main.TreeView1.Nodes.Find("同步", True))
+        Assert.Empty(Main.TreeView1.Nodes.Find("网络设置", True))
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PT, "HAT600PT", False)
+        Assert.IsType(Of HAT600PT.HAT600PT)(HAT600P.Define.CurrentContr)
+        Assert.Equal("HAT600PT", Common.ContrConfigName)
+    End Sub
+
+    <Fact>
+    Public Sub Language_items_translate_the_menus_and_the_tree()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        Main.英文EnglishToolStripMenuItem.PerformClick()
+        Assert.Equal("&File", Main.FileMenu.Text)
+        Assert.Equal("Module", Main.TreeView1.Nodes(0).Text)
+        Main.繁体中文ToolStripMenuItem.PerformClick()
+        Assert.Equal("模塊配置", Main.TreeView1.Nodes(0).Text)
+        Main.简体中文CHSToolStripMenuItem.PerformClick()
+        Assert.Equal("文件(&F)", Main.FileMenu.Text)
+        Assert.Equal("模块配置", Main.TreeView1.Nodes(0).Text)
+    End Sub
+
+    <Fact>
+    Public Sub A_tree_node_opens_its_page_inside_the_main_window()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        Main.Show()
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes.Find("发电机组设置", True)(0)
+        Assert.IsType(Of HAT600P.Frm_Gen)(Common.fr)
+        Assert.Same(Main, Common.fr.MdiParent)
+        Assert.Equal(Main.TreeView1.SelectedNode.Text, Main.Label1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub getContrType_maps_the_model_code_at_9916()
+        Assert.Equal("HAT600PBI", HAT600P.Common.getContrType(200))
+        Assert.Equal("HAT600PT", HAT600P.Common.getContrType(205))
+        Assert.Equal("HAT880", HAT600P.Common.getContrType(210))
+        Assert.Equal("", HAT600P.Common.getContrType(199))
+        Assert.Equal("", HAT600P.Common.getContrType(211))
+    End Sub
+
+    <Fact>
+    Public Sub The_serial_port_of_the_work_loop_is_the_one_the_toolbar_sets()
+        Common._BaudRate = 19200
+        HAT600P.Main_Work.Works()
+        Assert.Equal(19200, Common.COM.BaudRate)
+        Common._BaudRate = 9600
+    End Sub
+
+    <Fact>
+    Public Sub The_status_bar_shows_the_link_the_model_and_blinks_on_a_mismatch()
+        Common.Com_Err = True
+        Main.TmrWork_Tick(Nothing, Nothing)
+        Assert.Equal(HAT600P.Common.Info(HAT600P.ParaSet_HAT600PT.info_Text.未连接), Main.TXTConnToolStripStatusLabel.Text)
+        Assert.False(Main.ReadToolStripButton.Enabled)
+
+        Common.Com_Err = False : Common.ComData_Err = False
+        Main.FirstConnect = True
+        Common.ContrConfigName = "HAT600PS" : Common.ContrMonitorName = "HAT600P"
+        Common.公共故障报警 = True
+        For i = 1 To 5
+            Main.TmrWork_Tick(Nothing, Nothing)
+        Next
+        Assert.Equal("HAT600P", Main.ModConnToolStripStatusLabel.Text)
+        Assert.Equal(Color.Yellow, Main.ModConnToolStripStatusLabel.BackColor)
+        Assert.Equal(HAT600P.Common.Info(HAT600P.ParaSet_HAT600PT.info_Text.严重故障), Main.Warn1.Text)
+        Assert.True(Main.ReadToolStripButton.Enabled)
+        Common.公共故障报警 = False
+        Main.TmrAlarm.Stop()
+    End Sub
+
+    <Fact>
+    Public Sub The_model_read_from_the_device_creates_its_controller()
+        Dim port As Integer = 15702
+        Dim dir = Path.GetDirectoryName(New Uri(GetType(HAT600PTests).Assembly.CodeBase).LocalPath)
+        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(dir, "DeviceStandIn.exe") & """ --model HAT660S") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        info.EnvironmentVariables("MODBUS_TCP_PORT") = CStr(port)
+        info.EnvironmentVariables("USB_LINK_PORT") = CStr(port + 1)
+        StandIn = Process.Start(info)
+        Do : Loop Until StandIn.StandardOutput.ReadLine().EndsWith("ready")
+        Common.USB_Com = False : Common.TCP_IP = True : Common.Com_Err = False : Common.TestConnect = False
+        Common.TCPClient = New ModbusTCP("127.0.0.1", port)
+        Common.TCPClient.Connect()
+        Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+
+        Main.ComTimer_Handler()
+        Assert.Equal("HAT660S", Common.ContrMonitorName)
+        Assert.IsType(Of HAT660.HAT660)(HAT600P.Define.CurrentContr)
+        Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub Exit_closes_the_window_and_keeps_the_settings()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600P, "HAT600P", False)
+        Common.ModAddr = 7
+        Main.Show()
+        Main.ExitToolStripMenuItem.PerformClick()
+        Assert.True(Main.IsDisposed)
+        Assert.Equal("HAT600P", HAT600P.My.MySettings.Default.ModName)
+        Assert.Equal(7, CInt(HAT600P.My.MySettings.Default.ModAddr))
+        Common.ModAddr = 1
+    End Sub
+End Class
