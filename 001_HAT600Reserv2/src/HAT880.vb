@@ -55,9 +55,7 @@ Public Class HAT880
         End Select
         If fr Is Nothing Then Exit Sub
         fr.Text = e.Node.Text
-        fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
+        fr.AutoScroll = True ' (no AutoSize: a maximized auto-sizing page never paints under Mono)
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
