@@ -1,0 +1,200 @@
+Imports System.Windows.Forms
+Imports System.Xml
+
+''' <summary>The HAT660 controller part (006): its tree and pages, its .hgm files, its work loop and its rules.</summary>
+Public Class HAT660Tests
+
+    <Fact>
+    Public Sub LoadTree_builds_the_HAT660_tree_in_the_current_language()
+        Dim tv As New TreeView
+        Common.Language = Common._Language.English
+        Dim contr As New HAT660.HAT660("HAT660S")
+        contr.LoadTree(tv)
+        Assert.Equal({"Module", "Module Monitoring", "Module Calibrate"}, tv.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray)
+        Assert.Equal("Network Settings", tv.Nodes("模块配置").Nodes("网络设置").Text)
+        Assert.Equal("Sync", tv.Nodes("模块配置").Nodes("开关设置").Nodes("同步").Text)
+        Common.Language = Common._Language.Chinese
+        contr = New HAT660.HAT660("HAT660B")
+        contr.LoadTree(tv)
+        Assert.Equal("模块配置", tv.Nodes(0).Text)
+        Assert.False(tv.Nodes("模块配置").Nodes.ContainsKey("网络设置"))
+    End Sub
+
+    <Fact>
+    Public Sub The_traditional_branch_of_LoadTree_gives_traditional_texts()
+        Dim tv As New TreeView
+        Common.Language = Common._Language.TW
+        Try
+            Call New HAT660.HAT660("HAT660S").LoadTree(tv)
+            Assert.Equal("模塊配置", tv.Nodes("模块配置").Text)
+            Assert.Equal("開關設置", tv.Nodes("模块配置").Nodes("开关设置").Text)
+        Finally
+            Common.Language = Common._Language.Chinese
+        End Try
+    End Sub
+
+    ''' <summary>A node opens its page inside the main window, maximised, as FrmMain's AfterSelect asks.</summary>
+    <Fact>
+    Public Sub TreeViewEvents_opens_the_page_of_a_node_inside_the_main_window()
+        Dim main As New Form With {.IsMdiContainer = True}
+        Common.Frm_MDI = main : Common.TopLable = New Label : Common.fr = Nothing
+        Dim contr As New HAT660.HAT660("HAT660S")
+        Dim tv As New TreeView
+        contr.LoadTree(tv)
+        main.Show()
+        Try
+            Dim node As TreeNode = tv.Nodes("模块配置").Nodes("交流设置").Nodes("电压")
+            contr.TreeViewEvents(New TreeViewEventArgs(node))
+            Assert.IsType(Of HAT660.Frm_ACVolt)(Common.fr)
+            Assert.Same(main, Common.fr.MdiParent)
+            Assert.Equal(FormWindowState.Maximized, Common.fr.WindowState)
+            Dim first As Form = Common.fr
+            contr.TreeViewEvents(New TreeViewEventArgs(tv.Nodes("模块监控").Nodes("历史记录")))
+            Assert.IsType(Of HAT660.Frm_Event)(Common.fr)
+            Assert.True(first.IsDisposed)
+        Finally
+            Common.fr = Nothing
+            main.Close()
+        End Try
+    End Sub
+
+    ''' <summary>The hidden calibration node opens frmAdjust, which asks the work loop for the calibration data.</summary>
+    <Fact>
+    Public Sub The_calibration_node_opens_frmAdjust_and_asks_for_the_calibration_data()
+        Dim main As New Form With {.IsMdiContainer = True}
+        Common.Frm_MDI = main : Common.TopLable = New Label : Common.fr = Nothing
+        Common.ComCmd.ReadJZData = False
+        Dim contr As New HAT660.HAT660("HAT660S")
+        main.Show()
+        Try
+            contr.TreeViewEvents(New TreeViewEventArgs(New TreeNode("数据校准") With {.Name = "数据校准"}))
+            Assert.IsType(Of HAT660.frmAdjust)(Common.fr)
+            Assert.True(Common.ComCmd.ReadJZData)
+        Finally
+            Common.fr.Close()
+            Common.fr = Nothing
+            main.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SaveFile_then_LoadFile_round_trips_a_changed_value()
+        Dim contr As New HAT660.HAT660("HAT660S")
+        Common.fr = New HAT660.Frm_ACVolt
+        Common.fr.Show()
+        Try
+            Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "hat660_test.hgm")
+            Assert.True(contr.SaveFile(path))
+            Dim doc As New XmlDocument
+            doc.Load(path)
+            Dim rated As XmlAttribute = doc.SelectSingleNode("//Config_2000/N0013").Attributes("Value")
+            Assert.Equal("220", rated.Value)
+            rated.Value = "230"
+            doc.SelectSingleNode("//Description1").Attributes("Value").Value = "ATS-1"
+            doc.Save(path)
+
+            Assert.True(contr.LoadFile(path))
+            Assert.Equal(230, CInt(HAT660.Define_660.BigConfig_2000.ConfigList(12).IndataValue))
+            Assert.Equal("ATS-1", HAT660.Define_660.Config_string.控制器描述1)
+            Assert.True(contr.SaveFile(path)) ' the open page now holds 230 and writes it back
+            doc.Load(path)
+            Assert.Equal("230", doc.SelectSingleNode("//Config_2000/N0013").Attributes("Value").Value)
+            Assert.False(contr.SaveFile(IO.Path.ChangeExtension(path, ".xml")))
+        Finally
+            Common.fr.Close()
+            Common.fr = Nothing
+        End Try
+    End Sub
+
+    ''' <summary>Main_Cycle runs one step of WorkMain_660.Main_BigCycle: after a failure (WorkNum 0) step 1 drops the pending commands.</summary>
+    <Fact>
+    Public Sub Main_Cycle_runs_a_step_of_the_work_loop()
+        Dim contr As New HAT660.HAT660("HAT660S")
+        Common.ComCmd.RConfig = True : Common.ComCmd.ReadUcode = False
+        Common.WorkNum = 0
+        contr.Main_Cycle()
+        Assert.Equal(1, Common.WorkNum)
+        Assert.False(Common.ComCmd.RConfig)
+        Assert.True(Common.ComCmd.ReadUcode)
+    End Sub
+
+    ''' <summary>"Read" on the event log page: step 7 reads the records from the device (here the stand-in over Modbus TCP).</summary>
+    <Fact>
+    Public Sub The_event_log_is_read_from_the_device_and_shown()
+        Dim port As Integer = 15602
+        Dim dev As New ProcessStartInfo("mono", """" & IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..\..\..\stubs\DeviceStandIn\bin\Debug\DeviceStandIn.exe".Replace("\", IO.Path.DirectorySeparatorChar))) & """ --model HAT660S") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        dev.EnvironmentVariables("MODBUS_TCP_PORT") = port.ToString
+        dev.EnvironmentVariables("USB_LINK_PORT") = (port + 1).ToString
+        Using p As Process = Process.Start(dev)
+            Try
+                p.StandardOutput.ReadLine()
+                Common.USB_Com = False : Common.TCP_IP = True : Common.Com_Err = False : Common.TestConnect = False
+                Common.TCPClient = New ModbusTCP("127.0.0.1", port)
+                Assert.True(Common.TCPClient.Connect())
+                Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
+                Common.ProgressBar = New ToolStripProgressBar
+                ' one record: fault 3 (S2 open failure) on 2026-12-15 08:30:45 with UA1 = 230 V
+                Assert.True(New BigConfig({1, 1, (2 << 8) Or 3, (12 << 8) Or 26, (8 << 8) Or 15, (45 << 8) Or 30, 230}, 10000, 7, "log").WriteConfig(0, 0))
+                Dim contr As New HAT660.HAT660("HAT660S")
+                Dim page As New HAT660.Frm_Event
+                Common.fr = page
+                page.Show()
+                ' The work loop tells the outcome in a message box; close it as it comes up.
+                Dim closer As New Timer With {.Interval = 200, .Enabled = True}
+                AddHandler closer.Tick, Sub()
+                                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                                If f.Modal Then f.Close()
+                                            Next
+                                        End Sub
+                Common.ComCmd.ReadEventLog = True
+                Common.WorkNum = 6
+                contr.Main_Cycle()
+                closer.Dispose()
+                Assert.False(Common.ComCmd.ReadEventLog)
+                Dim r = HAT660.Mod_Event.EventRecord(0)
+                Assert.Equal("故障事件", r.EventType)
+                Assert.Equal("S2分闸失败", r.EventItem)
+                Assert.Equal("2026-12-15 08:30:45", r.EventTime)
+                Assert.Equal("230", r.VA1)
+                Dim grid = page.Controls.OfType(Of DataGridView).Single
+                Assert.Equal("S2分闸失败", grid.Rows(0).Cells(1).Value)
+                page.Close()
+            Finally
+                Common.fr = Nothing
+                Common.TCPClient.DisConnect()
+                Common.TCP_IP = False
+                p.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BitState_reads_one_bit_and_wraps_past_15()
+        Assert.True(HAT660.Common_660.BitState(&H8000US, 15))
+        Assert.False(HAT660.Common_660.BitState(&H8000US, 14))
+        Assert.True(HAT660.Common_660.BitState(2, 17))
+    End Sub
+
+    <Fact>
+    Public Sub Info_gives_the_message_in_the_current_language()
+        Try
+            Common.Language = Common._Language.Chinese
+            Assert.Equal("通讯失败!", HAT660.Common_660.Info(0))
+            Common.Language = Common._Language.TW
+            Assert.Equal("通訊失敗!", HAT660.Common_660.Info(0))
+            Common.Language = Common._Language.English
+            Assert.Equal("The communication failure!", HAT660.Common_660.Info(0))
+        Finally
+            Common.Language = Common._Language.Chinese
+        End Try
+    End Sub
+
+    ''' <summary>Only HAT660S gets the input/output functions with synchronising.</summary>
+    <Fact>
+    Public Sub The_sync_function_lists_belong_to_HAT660S_only()
+        Dim s As New HAT660.HAT660("HAT660S")
+        Assert.Same(HAT660.ParaSet_660.Input_Sync_C, HAT660.ParaSet_660.Input_C)
+        Dim bi As New HAT660.HAT660("HAT660BI")
+        Assert.Same(HAT660.ParaSet_660.Output_NoSync_E, HAT660.ParaSet_660.Output_E)
+    End Sub
+End Class
