@@ -35,7 +35,29 @@ Partial Public Class frm_Adjust
 
     Private Sub frm_Adjust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         NorleNix.Common.ComCmd.ReadJZData = False
+        Timer1.Enabled = False
         SaveXSValue()
+    End Sub
+
+    ' As 006's frmAdjust: the live readings the factors are set against, "---" and no buttons while the link
+    ' fails or another model is connected.
+    Friend WithEvents Timer1 As New System.Windows.Forms.Timer With {.Interval = 500, .Enabled = True}
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        Dim ok As Boolean = Not (NorleNix.Common.ComData_Err Or NorleNix.Common.Com_Err Or (NorleNix.Common.ContrMonitorName <> NorleNix.Common.ContrConfigName))
+        FlowLayoutPanel1.Enabled = ok
+        Button26.Enabled = ok
+        Dim shown() As Label = {Label111, Label112, Label113, Label114, Label115, Label116, Label121, Label122, Label123, Label124, Label125, Label126}
+        Dim words() As Integer = {3, 4, 5, 0, 1, 2, 23, 24, 25, 20, 21, 22}
+        For i As Integer = 0 To shown.Length - 1
+            shown(i).Text = If(ok, CStr(RealTimeData(words(i))), "---")
+        Next
+        ' These words hold tenths, so a raw 4995 shows as 499.5.
+        Label131.Text = If(ok, Format(RealTimeData(40) / 10, "0.0"), "---")
+        Label132.Text = If(ok, Format(RealTimeData(41) / 10, "0.0"), "---")
+        Label133.Text = If(ok, Format(RealTimeData(42) / 10, "0.0"), "---")
+        Label202.Text = If(ok, Format(RealTimeData(80) / 10, "0.0"), "---")
+        Label203.Text = If(ok, NorleNix.Common.ContrMonitorHardVersion, "---")
+        Label204.Text = If(ok, NorleNix.Common.ContrMonitorHardVersionDate, "---")
     End Sub
 
     Private components As System.ComponentModel.IContainer
