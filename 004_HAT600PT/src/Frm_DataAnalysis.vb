@@ -6,15 +6,12 @@
 Public Class Frm_DataAnalysis
     Inherits Form
 
-    Private WithEvents DataGridView1 As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .RowHeadersVisible = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
-    Private WithEvents Button1 As New Button With {.AutoSize = True}
-    Private WithEvents Button2 As New Button With {.AutoSize = True}
+    Private WithEvents DataGridView1 As New DataGridView With {.Location = New Drawing.Point(10, 45), .Size = New Drawing.Size(1150, 700), .ReadOnly = True, .AllowUserToAddRows = False, .RowHeadersVisible = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+    Private WithEvents Button1 As New Button With {.Location = New Drawing.Point(10, 10), .Size = New Drawing.Size(140, 28)}
+    Private WithEvents Button2 As New Button With {.Location = New Drawing.Point(160, 10), .Size = New Drawing.Size(140, 28)}
 
     Public Sub New()
-        Dim bar As New FlowLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True}
-        bar.Controls.AddRange({Button1, Button2})
-        Controls.Add(DataGridView1)
-        Controls.Add(bar)
+        Controls.AddRange({Button1, Button2, DataGridView1})
         For Each c As String In {"EventType", "EventDate", "EventTime"}
             DataGridView1.Columns.Add(c, c)
         Next

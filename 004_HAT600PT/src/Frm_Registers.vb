@@ -1,5 +1,5 @@
 ''' <summary>
-''' The plainest page of a tree node whose layout no file gives: one field per register, named by its
+''' The plainest page of a tree node whose layout no file gives: one row per register, named by its
 ''' address. A configuration page edits entries First..Last of its block (ReadValue/WriteValue as the
 ''' other pages do); a monitoring page shows the live registers the work loop reads and asks for them
 ''' (RMonitorConfig) while it is open.
@@ -12,58 +12,42 @@ Public Class Frm_Registers
     Protected Live As Func(Of UShort())
     Protected LiveAddr As Integer
 
-    Private ReadOnly Panel1 As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True}
-    Private ReadOnly Fields As New List(Of Control)
+    Private ReadOnly DataGridView1 As New DataGridView With {.Location = New Drawing.Point(10, 10), .Size = New Drawing.Size(300, 700), .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill,
+        .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersVisible = False}
     Private WithEvents Timer1 As New Timer With {.Interval = 1000}
 
-    Public Sub New()
-        Controls.Add(Panel1)
-    End Sub
-
     Private Sub Frm_Registers_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        If Block IsNot Nothing Then
-            If Last < 0 Then Last = Block().ConfigList.Count - 1
-            For i As Integer = First To Last
-                Dim ed As New NorleNix.EditConfig_ With {.CNumMin = 0, .CNumMax = 65535, .CNumIncrement = 1}
-                Fields.Add(ed)
-            Next
-        Else
-            If Last < 0 Then Last = Live().Length - 1
-            For i As Integer = First To Last
-                Fields.Add(New Label With {.AutoSize = True, .Margin = New Padding(8)})
-            Next
+        DataGridView1.Columns.Add("Address", "")
+        DataGridView1.Columns.Add("Value", "")
+        DataGridView1.Columns(0).ReadOnly = True
+        DataGridView1.Columns(1).ReadOnly = Block Is Nothing
+        If Last < 0 Then Last = If(Block IsNot Nothing, Block().ConfigList.Count, Live().Length) - 1
+        For i As Integer = First To Last
+            DataGridView1.Rows.Add(If(Block IsNot Nothing, Block().ConfigList(i).Address, LiveAddr + i), "")
+        Next
+        Controls.Add(DataGridView1)
+        If Live IsNot Nothing Then
             ComCmd.RMonitorConfig = True
             Timer1.Enabled = True
         End If
-        Panel1.Controls.AddRange(Fields.ToArray)
         Linguister()
         ReadValue()
     End Sub
 
     Private Sub Linguister()
-        Dim word As String
         If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
-            word = "寄存器 "
+            DataGridView1.Columns(0).HeaderText = "寄存器" : DataGridView1.Columns(1).HeaderText = "数值"
         ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TW Then
-            word = "暫存器 "
+            DataGridView1.Columns(0).HeaderText = "暫存器" : DataGridView1.Columns(1).HeaderText = "數值"
         Else
-            word = "Register "
+            DataGridView1.Columns(0).HeaderText = "Register" : DataGridView1.Columns(1).HeaderText = "Value"
         End If
-        For k As Integer = 0 To Fields.Count - 1
-            If Block IsNot Nothing Then
-                CType(Fields(k), NorleNix.EditConfig_).CName = word & Block().ConfigList(First + k).Address
-            End If
-        Next
     End Sub
 
     Protected Sub ReadValue()
         Try
-            For k As Integer = 0 To Fields.Count - 1
-                If Block IsNot Nothing Then
-                    CType(Fields(k), NorleNix.EditConfig_).CValue = Block().ConfigList(First + k).IndataValue
-                Else
-                    Fields(k).Text = (LiveAddr + First + k) & ": " & Live()(First + k)
-                End If
+            For k As Integer = 0 To DataGridView1.Rows.Count - 1
+                DataGridView1.Item(1, k).Value = If(Block IsNot Nothing, Block().ConfigList(First + k).IndataValue, Live()(First + k))
             Next
         Catch ex As Exception
             MsgBox(Me.Text & " - " & "ReadValue() Error!", MsgBoxStyle.Information, "提示")
@@ -73,8 +57,8 @@ Public Class Frm_Registers
     Protected Sub WriteValue()
         If Block Is Nothing Then Exit Sub
         Try
-            For k As Integer = 0 To Fields.Count - 1
-                Block().ConfigList(First + k).IndataValue = CUShort(CType(Fields(k), NorleNix.EditConfig_).CValue)
+            For k As Integer = 0 To DataGridView1.Rows.Count - 1
+                Block().ConfigList(First + k).IndataValue = CUShort(Val(DataGridView1.Item(1, k).Value))
             Next
         Catch ex As Exception
             MsgBox(Me.Text & " - " & "WriteValue() Error!", MsgBoxStyle.Information, "提示")
@@ -86,7 +70,7 @@ Public Class Frm_Registers
     End Sub
 
     Private Sub Frm_Registers_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
-        If Me.Visible And Fields.Count > 0 Then
+        If Me.Visible And DataGridView1.Rows.Count > 0 Then
             If NorleNix.Common.ReadValueFlag Then
                 ReadValue()
             Else

@@ -319,7 +319,6 @@ Public Class HAT600PT
         fr.Text = e.Node.Text
         fr.AutoScroll = True
         fr.AutoSize = True
-        fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
