@@ -106,11 +106,11 @@ Public Class HAT600PTests
         info.EnvironmentVariables("USB_LINK_PORT") = CStr(port + 1)
         StandIn = Process.Start(info)
         Do : Loop Until StandIn.StandardOutput.ReadLine().EndsWith("ready")
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
         Common.USB_Com = False : Common.TCP_IP = True : Common.Com_Err = False : Common.TestConnect = False
         Common.TCPClient = New ModbusTCP("127.0.0.1", port)
         Common.TCPClient.Connect()
         Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
-        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
 
         Main.ComTimer_Handler()
         Assert.Equal("HAT660S", Common.ContrMonitorName)
@@ -120,9 +120,9 @@ Public Class HAT600PTests
 
     <Fact>
     Public Sub Exit_closes_the_window_and_keeps_the_settings()
+        Main.Show()
         Main.NewContr(HAT600P.Enum_ContrName.HAT600P, "HAT600P", False)
         Common.ModAddr = 7
-        Main.Show()
         Main.ExitToolStripMenuItem.PerformClick()
         Assert.True(Main.IsDisposed)
         Assert.Equal("HAT600P", HAT600P.My.MySettings.Default.ModName)

@@ -86,7 +86,10 @@ Partial Public Class FrmMain
         ToolStripTextBox4.Visible = False
         ToolStripLabel4.Visible = False
         ToolStripTextBox4.Text = ""
+        ' Label2_TextChanged copies the name into the model box; the Tag keeps that from asking again.
+        ComboBox1.Tag = True
         Label2.Text = name
+        ComboBox1.Tag = False
         ComCmd.ReadUcode = True
         WorkNum = 0
     End Sub
