@@ -318,7 +318,6 @@ Public Class HAT600PT
 
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
         fr.MdiParent = Frm_MDI
         fr.ControlBox = False
         fr.WindowState = FormWindowState.Maximized
