@@ -18,6 +18,35 @@ Public Class HAT600PTTests
     End Sub
 
     <Fact>
+    Public Sub Each_node_of_the_tree_opens_its_page_in_the_main_window()
+        Dim mdi As New Form With {.IsMdiContainer = True, .Width = 1200, .Height = 850}
+        mdi.Show()
+        Common.Frm_MDI = mdi : Common.TopLable = New Label
+        Dim tv As New TreeView
+        Dim contr As New HAT600PT.HAT600PT("HAT600PT")
+        contr.LoadTree(tv)
+        Dim nodes As New List(Of TreeNode)
+        Dim walk As Action(Of TreeNodeCollection) = Sub(ns)
+                                                         For Each n As TreeNode In ns
+                                                             nodes.Add(n) : walk(n.Nodes)
+                                                         Next
+                                                     End Sub
+        walk(tv.Nodes)
+        Try
+            For Each n As TreeNode In nodes
+                contr.TreeViewEvents(New TreeViewEventArgs(n))
+                Application.DoEvents()
+                Assert.True(Common.fr IsNot Nothing AndAlso Common.fr.Visible AndAlso Common.fr.MdiParent Is mdi, n.Name)
+                Assert.Equal(n.Text, Common.fr.Text)
+            Next
+        Finally
+            If Common.fr IsNot Nothing Then Common.fr.Close()
+            Common.fr = Nothing
+            mdi.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SaveFile_then_LoadFile_round_trips_a_changed_value()
         Common.fr = New Form
         Dim contr As New HAT600PT.HAT600PT("HAT600PT")
