@@ -6,11 +6,11 @@ Imports NorleNix.Common
 ''' </summary>
 Public Class Frm_DataAnalysis
     Inherits System.Windows.Forms.Form
-    Private WithEvents DataGridView1 As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .RowHeadersVisible = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+    Private WithEvents DataGridView1 As New DataGridView With {.Location = New Point(0, 32), .Size = New Size(880, 460), .ReadOnly = True, .AllowUserToAddRows = False, .RowHeadersVisible = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
     Private WithEvents Button1 As New Button With {.Width = 100}
     Private WithEvents Button2 As New Button With {.Width = 100}
     Public Sub New()
-        Dim p As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 32}
+        Dim p As New FlowLayoutPanel With {.Size = New Size(880, 32)}
         p.Controls.AddRange({Button1, Button2})
         Controls.Add(DataGridView1)
         Controls.Add(p)

@@ -14,10 +14,12 @@ Public Class Frm_Para_660
         Public Index As Integer
         Public Names() As String
         Public Table()() As String
-        Public Edit As Control
+        Public Edit As NorleNix.EditConfig_
+        Public Name As Label
+        Public Box As ComboBox
     End Class
     Private ReadOnly Rows As New List(Of Row)
-    Protected ReadOnly Panel1 As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
+    Protected ReadOnly Panel1 As New FlowLayoutPanel With {.AutoSize = True, .AutoSizeMode = AutoSizeMode.GrowAndShrink, .FlowDirection = FlowDirection.TopDown, .WrapContents = False}
 
     Public Sub New()
         Controls.Add(Panel1)
@@ -29,14 +31,15 @@ Public Class Frm_Para_660
         Dim r As New Row With {.Block = Block, .Index = Index, .Names = Names, .Table = Table}
         If Table Is Nothing Then
             r.Edit = New NorleNix.EditConfig_ With {.CNumMin = 0, .CNumMax = 65535, .CNumIncrement = 1}
+            Panel1.Controls.Add(r.Edit)
         Else
             Dim p As New Panel With {.Size = New Size(675, 29)}
-            p.Controls.Add(New Label With {.AutoSize = True, .Location = New Point(0, 6)})
-            p.Controls.Add(New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(200, 3), .Width = 260})
-            r.Edit = p
+            r.Name = New Label With {.AutoSize = True, .Location = New Point(0, 6)}
+            r.Box = New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(200, 3), .Width = 260}
+            p.Controls.AddRange({r.Name, r.Box})
+            Panel1.Controls.Add(p)
         End If
         Rows.Add(r)
-        Panel1.Controls.Add(r.Edit)
     End Sub
     ''' <summary>An editable text that is not a register (a description).</summary>
     Protected Sub AddText(ByVal Name As String, ByVal Box As TextBox)
@@ -52,10 +55,10 @@ Public Class Frm_Para_660
             Dim name As String = r.Block.Name & " [" & r.Block.ConfigList(r.Index).Address & "]"
             If r.Names IsNot Nothing Then name = Common_660.GetDisplayStr({r.Names(0)}, {r.Names(1)}, {r.Names(2)}, 0)
             If r.Table Is Nothing Then
-                CType(r.Edit, NorleNix.EditConfig_).CName = name
+                r.Edit.CName = name
             Else
-                r.Edit.Controls(0).Text = name
-                Common_660.AddComboItem(CType(r.Edit.Controls(1), ComboBox), r.Table(0), r.Table(1), r.Table(2))
+                r.Name.Text = name
+                Common_660.AddComboItem(r.Box, r.Table(0), r.Table(1), r.Table(2))
             End If
         Next
     End Sub
@@ -63,19 +66,18 @@ Public Class Frm_Para_660
         For Each r In Rows
             Dim v As UShort = r.Block.ConfigList(r.Index).IndataValue
             If r.Table Is Nothing Then
-                CType(r.Edit, NorleNix.EditConfig_).CValue = v
+                r.Edit.CValue = v
             Else
-                Dim c As ComboBox = r.Edit.Controls(1)
-                c.SelectedIndex = If(v < c.Items.Count, v, -1)
+                r.Box.SelectedIndex = If(v < r.Box.Items.Count, v, -1)
             End If
         Next
     End Sub
     Protected Overridable Sub WriteValue()
         For Each r In Rows
             If r.Table Is Nothing Then
-                r.Block.ConfigList(r.Index).IndataValue = CType(r.Edit, NorleNix.EditConfig_).CValue
-            ElseIf CType(r.Edit.Controls(1), ComboBox).SelectedIndex >= 0 Then
-                r.Block.ConfigList(r.Index).IndataValue = CType(r.Edit.Controls(1), ComboBox).SelectedIndex
+                r.Block.ConfigList(r.Index).IndataValue = r.Edit.CValue
+            ElseIf r.Box.SelectedIndex >= 0 Then
+                r.Block.ConfigList(r.Index).IndataValue = r.Box.SelectedIndex
             End If
         Next
     End Sub

@@ -7,7 +7,7 @@ Imports HAT660.Define_660
 Public Class Frm_Power
     Inherits System.Windows.Forms.Form
     Protected FirstIndex As Integer = 0, LastIndex As Integer = 87
-    Private ReadOnly ListView1 As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True}
+    Private ReadOnly ListView1 As New ListView With {.Size = New Size(480, 580), .View = View.Details, .FullRowSelect = True}
     Private WithEvents Timer1 As New Timer With {.Interval = 500}
     ''' <summary>The names the calibration page gives the readings it shows.</summary>
     Private Shared ReadOnly Names As New Dictionary(Of Integer, String) From {{0, "S1 UA"}, {1, "S1 UB"}, {2, "S1 UC"}, {3, "S1 UAB"}, {4, "S1 UBC"}, {5, "S1 UCA"},

@@ -6,8 +6,8 @@ Imports NorleNix.Common
 ''' </summary>
 Public Class Frm_WriteLanguage
     Inherits System.Windows.Forms.Form
-    Private ReadOnly TextBox1 As New TextBox With {.Dock = DockStyle.Fill, .Multiline = True, .ScrollBars = ScrollBars.Both, .WordWrap = False}
-    Private WithEvents Button1 As New Button With {.Dock = DockStyle.Top, .Height = 30}
+    Private ReadOnly TextBox1 As New TextBox With {.Location = New Point(0, 32), .Size = New Size(500, 460), .Multiline = True, .ScrollBars = ScrollBars.Both, .WordWrap = False}
+    Private WithEvents Button1 As New Button With {.Size = New Size(200, 28)}
     Public Sub New()
         Controls.Add(TextBox1)
         Controls.Add(Button1)

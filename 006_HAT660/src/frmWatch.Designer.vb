@@ -28,7 +28,7 @@ Partial Class frmWatch
         Me.components = New System.ComponentModel.Container
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Timer1.Interval = 500
-        Me.Panel11 = New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}
+        Me.Panel11 = New Panel With {.Size = New Size(1100, 440)}
         Me.Controls.Add(Me.Panel11)
         Dim p As Panel = Me.Panel11
         'S1 / S2 sources, switches and mode
