@@ -368,7 +368,7 @@ Partial Public Class FrmMain
     Private Sub 写入语言包ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles 写入语言包ToolStripMenuItem.Click
         ' The current child form is closed before fr is replaced, so only one child form is open
         ' at a time.
-        NorleNix.Common.fr.Close()
+        If NorleNix.Common.fr IsNot Nothing Then NorleNix.Common.fr.Close()
         ' The writer form is chosen from Define.InitValue(0), not from the model names used by the
         ' tree.
         If Define.InitValue(0) = "HAT880" Or Define.InitValue(0) = "HAT880S" Then
@@ -383,8 +383,6 @@ Partial Public Class FrmMain
             NorleNix.Common.fr = Frm_WriteLanguage
         End If
         NorleNix.Common.fr.AutoScroll = True
-        NorleNix.Common.fr.AutoSize = True
-        NorleNix.Common.fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         NorleNix.Common.fr.MdiParent = Me
         NorleNix.Common.fr.ControlBox = False
         NorleNix.Common.fr.WindowState = System.Windows.Forms.FormWindowState.Maximized
