@@ -129,6 +129,14 @@ Module DeviceStandIn
         Return c
     End Function
 
+    ' The character table the program writes to flash at &H803C000 (two bytes a character, low byte first)
+    ' reads back as the registers from 20004 on, after the counts at 20000 and 20001.
+    Function Reg(a As Integer) As UShort
+        If a < 20004 OrElse a >= 20004 + 1024 Then Return Regs(a)
+        Dim f = &H3C000 + 2 * (a - 20004)
+        Return Flash(f) Or (CUShort(Flash(f + 1)) << 8)
+    End Function
+
     ' Answers one PDU (function code first) from what the device holds; returns the reply PDU.
     Function Answer(p() As Byte) As Byte()
         Dim r As New List(Of Byte) From {p(0)}
@@ -147,7 +155,8 @@ Module DeviceStandIn
                 Case 3, 4, 12 ' read n registers, high byte first; 12 gives them without the byte count
                     If p(0) <> 12 Then r.Add((2 * n) And &HFF)
                     For i = 0 To n - 1
-                        r.Add(Regs((a + i) And &HFFFF) >> 8) : r.Add(Regs((a + i) And &HFFFF) And &HFF)
+                        Dim v = Reg((a + i) And &HFFFF)
+                        r.Add(v >> 8) : r.Add(v And &HFF)
                     Next
                 Case 5 ' write one coil: &HFF00 sets it, anything else clears it; echo
                     Coils(a) = (n = &HFF00) : r.AddRange(p.Skip(1).Take(4))
