@@ -146,7 +146,7 @@ Partial Public Class frmWatch
     ''' This has no Handles clause, so it only runs where it is wired up elsewhere. Any sender other
     ''' than PicLed1 or PicLed2 gets an empty tooltip.
     ''' </summary>
-    Private Sub PicLed2_MouseEnter(sender As Object, e As EventArgs)
+    Private Sub PicLed2_MouseEnter(sender As Object, e As EventArgs) Handles PicLed1.MouseEnter, PicLed2.MouseEnter
         Dim ts As String = ""
         ' The sender's name is read late-bound, so this only compiles with Option Strict Off.
         Select Case sender.name
@@ -158,7 +158,7 @@ Partial Public Class frmWatch
         ToolTip1.SetToolTip(CType(sender, System.Windows.Forms.Control), ts)
     End Sub
 
-    Private Sub PicLed4_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub PicLed4_MouseLeave(sender As Object, e As EventArgs) Handles PicLed1.MouseLeave, PicLed2.MouseLeave
         ToolTip1.Hide(CType(sender, System.Windows.Forms.IWin32Window))
     End Sub
     ''' <summary>
