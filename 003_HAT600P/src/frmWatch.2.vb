@@ -143,8 +143,7 @@ Partial Public Class frmWatch
     End Enum
 
     ''' <summary>
-    ''' This has no Handles clause, so it only runs where it is wired up elsewhere. Any sender other
-    ''' than PicLed1 or PicLed2 gets an empty tooltip.
+    ''' Any sender other than PicLed1 or PicLed2 gets an empty tooltip.
     ''' </summary>
     Private Sub PicLed2_MouseEnter(sender As Object, e As EventArgs) Handles PicLed1.MouseEnter, PicLed2.MouseEnter
         Dim ts As String = ""
