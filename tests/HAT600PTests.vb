@@ -37,6 +37,7 @@ Public Class HAT600PTests
 
     <Fact>
     Public Sub Language_items_translate_the_menus_and_the_tree()
+        Common._BaudRate = 9600 : Common._Parity = 0
         Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
         Main.英文EnglishToolStripMenuItem.PerformClick()
         Assert.Equal("&File", Main.FileMenu.Text)
@@ -46,6 +47,8 @@ Public Class HAT600PTests
         Main.简体中文CHSToolStripMenuItem.PerformClick()
         Assert.Equal("文件(&F)", Main.FileMenu.Text)
         Assert.Equal("模块配置", Main.TreeView1.Nodes(0).Text)
+        Assert.Equal(9600, Common._BaudRate)
+        Assert.Equal(0, Common._Parity)
     End Sub
 
     <Fact>
