@@ -122,12 +122,8 @@ Public Class HAT660Tests
     <Fact>
     Public Sub The_event_log_is_read_from_the_device_and_shown()
         Dim port As Integer = 15602
-        Dim dev As New ProcessStartInfo("mono", """" & IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..\..\..\stubs\DeviceStandIn\bin\Debug\DeviceStandIn.exe".Replace("\", IO.Path.DirectorySeparatorChar))) & """ --model HAT660S") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        dev.EnvironmentVariables("MODBUS_TCP_PORT") = port.ToString
-        dev.EnvironmentVariables("USB_LINK_PORT") = (port + 1).ToString
-        Using p As Process = Process.Start(dev)
+        Using p As Process = StartStandIn(port)
             Try
-                p.StandardOutput.ReadLine()
                 Common.USB_Com = False : Common.TCP_IP = True : Common.Com_Err = False : Common.TestConnect = False
                 Common.TCPClient = New ModbusTCP("127.0.0.1", port)
                 Assert.True(Common.TCPClient.Connect())
@@ -165,6 +161,63 @@ Public Class HAT660Tests
                 Common.TCP_IP = False
                 p.Kill()
             End Try
+        End Using
+    End Sub
+
+    ''' <summary>Starts the device stand-in for HAT660S (stubs/DeviceStandIn, built beside the tests) on Modbus TCP port and USB link port + 1.</summary>
+    Private Shared Function StartStandIn(ByVal port As Integer, Optional ByVal serial As String = "") As Process
+        Dim dir = IO.Path.GetDirectoryName(New Uri(GetType(HAT660Tests).Assembly.CodeBase).LocalPath)
+        Dim info As New ProcessStartInfo("mono", """" & IO.Path.Combine(dir, "DeviceStandIn.exe") & """ --model HAT660S" & If(serial = "", "", " --serial " & serial)) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        info.EnvironmentVariables("MODBUS_TCP_PORT") = CStr(port)
+        info.EnvironmentVariables("USB_LINK_PORT") = CStr(port + 1)
+        Dim p As Process = Process.Start(info)
+        Dim line As String
+        Do
+            line = p.StandardOutput.ReadLine()
+        Loop Until line Is Nothing OrElse line.EndsWith("ready")
+        Common.Com_Err = False : Common.TestConnect = False
+        Return p
+    End Function
+
+    ''' <summary>HAT660's own transport (Common_660.ReadWriteData; USB through USB_HID_660): a register written with FC6 reads back with FC3.</summary>
+    <Fact>
+    Public Sub ReadWriteData_over_USB_reaches_the_device()
+        Environment.SetEnvironmentVariable("USB_LINK_PORT", "15611")
+        Using p As Process = StartStandIn(15610)
+            Try
+                Common.USB_Com = True : Common.TCP_IP = False
+                Assert.True(HAT660.Common_660.ReadWriteData(1, 6, 3000, 4660))
+                Assert.True(HAT660.Common_660.ReadWriteData(1, 3, 3000, 1))
+                Assert.Equal(4660, CInt(HAT660.Define_660.InData(0)))
+            Finally
+                Common.USB_Com = False
+                p.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ReadWriteData_over_a_serial_port_reaches_the_device()
+        Dim pair = IO.Path.Combine(IO.Path.GetTempPath(), "HAT660Tests" & Process.GetCurrentProcess().Id)
+        Using socat = Process.Start(New ProcessStartInfo("socat", $"pty,raw,echo=0,link={pair}a pty,raw,echo=0,link={pair}b") With {.UseShellExecute = False})
+            For i = 1 To 50
+                If IO.File.Exists(pair & "b") Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Using p As Process = StartStandIn(15620, pair & "a")
+                Try
+                    Common.USB_Com = False : Common.TCP_IP = False
+                    Common.COM.PortName = pair & "b"
+                    Common.COM.Open()
+                    Assert.True(HAT660.Common_660.ReadWriteData(1, 6, 3001, 1234))
+                    Assert.True(HAT660.Common_660.ReadWriteData(1, 3, 3000, 2))
+                    Assert.Equal(1234, CInt(HAT660.Define_660.InData(1)))
+                Finally
+                    Common.COM.Close()
+                    p.Kill()
+                    socat.Kill()
+                End Try
+            End Using
         End Using
     End Sub
 

@@ -324,8 +324,6 @@ Public Class HAT660
         If fr Is Nothing Then Exit Sub
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
-        fr.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         ' The page must be attached to Frm_MDI before Show so it opens inside the main window;
         ' with no control box and maximized it fills the client area.
         fr.MdiParent = Frm_MDI
