@@ -221,6 +221,23 @@ Public Class HAT660Tests
         End Using
     End Sub
 
+    ''' <summary>Curve analysis (Frm_Data's button): the chosen rows become curves and the left axis spans them with margin.</summary>
+    <Fact>
+    Public Sub Frm_ReadLog_draws_the_chosen_rows_as_curves()
+        Dim s = HAT660.My.MySettings.Default
+        s.Series0 = 0 : s.Series1 = 1 : s.Series2 = -1
+        Dim d(12, 19) As Double
+        For i = 0 To 12 : For j = 0 To 19 : d(i, j) = 100 + i * 10 + j : Next : Next
+        Using f As New HAT660.Frm_ReadLog With {.Tag = d}
+            f.Show()
+            Dim chart = f.Controls.OfType(Of AxTeeChart.AxTChart).Single
+            Assert.Equal("UB1", chart.Series(1).Title)
+            Assert.Equal(129.0, chart.Series(1).PointValue(19))
+            Assert.Equal(-18.0, chart.Axis.Left.Minimum, 3)
+            Assert.Equal(330.0, chart.Axis.Left.Maximum, 3)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub BitState_reads_one_bit_and_wraps_past_15()
         Assert.True(HAT660.Common_660.BitState(&H8000US, 15))

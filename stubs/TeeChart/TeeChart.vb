@@ -17,7 +17,9 @@ Namespace TeeChart
             Next
             If Owner IsNot Nothing Then Owner.Invalidate()
         End Sub
+        ''' <summary>The Y value of point Index; 0 past the last point (a series not loaded yet).</summary>
         Public Function PointValue(ByVal Index As Integer) As Double
+            If Index < 0 OrElse Index >= Points.Count Then Return 0
             Return Points(Index).Y
         End Function
     End Class
