@@ -80,6 +80,7 @@ Public Class HAT660Tests
     <Fact>
     Public Sub SaveFile_then_LoadFile_round_trips_a_changed_value()
         Dim contr As New HAT660.HAT660("HAT660S")
+        HAT660.Define_660.Config_string = New HAT660.Define_660._Config_string With {.控制器描述1 = "", .控制器描述2 = "", .控制器描述3 = ""}
         Common.fr = New HAT660.Frm_ACVolt
         Common.fr.Show()
         Try
@@ -219,6 +220,84 @@ Public Class HAT660Tests
                 End Try
             End Using
         End Using
+    End Sub
+
+
+    ''' <summary>With the stand-in on Modbus TCP: before, then one work-loop step (closing the message box it ends with), then after.</summary>
+    Private Shared Sub RunStepOverTcp(ByVal port As Integer, ByVal before As Action, ByVal [step] As Integer, ByVal after As Action)
+        Dim contr As New HAT660.HAT660("HAT660S")
+        HAT660.Mod_RWWord.ZK.StrWord = "中" ' the character table was read (step 13)
+        Using p As Process = StartStandIn(port)
+            Try
+                Common.USB_Com = False : Common.TCP_IP = True
+                Common.TCPClient = New ModbusTCP("127.0.0.1", port)
+                Assert.True(Common.TCPClient.Connect())
+                Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
+                Common.ProgressBar = New ToolStripProgressBar
+                before()
+                Dim closer As New Timer With {.Interval = 200, .Enabled = True}
+                AddHandler closer.Tick, Sub()
+                                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                                If f.Modal Then f.Close()
+                                            Next
+                                        End Sub
+                Common.WorkNum = [step] - 1
+                contr.Main_Cycle()
+                closer.Dispose()
+                after()
+            Finally
+                Common.TCPClient.DisConnect()
+                Common.TCP_IP = False
+                p.Kill()
+            End Try
+        End Using
+    End Sub
+
+    ''' <summary>Reading the configuration (step 3) fills the blocks with what the device holds.</summary>
+    <Fact>
+    Public Sub Reading_the_configuration_fills_the_blocks_from_the_device()
+        RunStepOverTcp(15630, Sub()
+                                  Assert.True(New BigConfig({230}, 2012, 1, "rated").WriteConfig(0, 0))
+                                  Common.ComCmd.RConfig = True
+                              End Sub, 3,
+                       Sub()
+                           Assert.False(Common.ComCmd.RConfig)
+                           Assert.Equal(230, CInt(HAT660.Define_660.BigConfig_2000.ConfigList(12).IndataValue))
+                           Assert.True(Common.ReadValueFlag)
+                       End Sub)
+    End Sub
+
+    ''' <summary>Writing the configuration (step 4) puts the changed values into the device.</summary>
+    <Fact>
+    Public Sub Writing_the_configuration_puts_the_blocks_into_the_device()
+        Dim rated As New BigConfig(Nothing, 2012, 1, "rated")
+        RunStepOverTcp(15640, Sub()
+                                  HAT660.Define_660.BigConfig_2000.ConfigList(12).IndataValue = 240
+                                  Common.OperatePower = 1
+                                  Common.ComCmd.WConfig = True
+                              End Sub, 4,
+                       Sub()
+                           Assert.False(Common.ComCmd.WConfig)
+                           Assert.True(rated.ReadModValue())
+                           Assert.Equal(240, CInt(rated.ConfigList(0).ModValue))
+                       End Sub)
+    End Sub
+
+    ''' <summary>Without configuration rights (OperatePower 3) the write request is dropped and the device keeps its value.</summary>
+    <Fact>
+    Public Sub Writing_the_configuration_needs_configuration_rights()
+        Dim rated As New BigConfig(Nothing, 2012, 1, "rated")
+        RunStepOverTcp(15650, Sub()
+                                  HAT660.Define_660.BigConfig_2000.ConfigList(12).IndataValue = 240
+                                  Common.OperatePower = 3
+                                  Common.ComCmd.WConfig = True
+                              End Sub, 4,
+                       Sub()
+                           Assert.False(Common.ComCmd.WConfig)
+                           Assert.True(rated.ReadModValue())
+                           Assert.Equal(0, CInt(rated.ConfigList(0).ModValue))
+                       End Sub)
+        Common.OperatePower = 0
     End Sub
 
     ''' <summary>Curve analysis (Frm_Data's button): the chosen rows become curves and the left axis spans them with margin.</summary>
