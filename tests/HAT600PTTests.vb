@@ -68,6 +68,21 @@ Public Class HAT600PTTests
 
     <Fact>
     Public Sub A_device_that_forbids_remote_configuration_refuses_the_write()
+        Assert.False(WriteConfigThroughTheWorkLoop(2, 318)) ' 3408 = 2: remote configuration not allowed
+    End Sub
+
+    <Fact>
+    Public Sub A_wrong_device_password_left_unconfirmed_refuses_the_write()
+        Common.inPw = New Frm_InputPassword
+        Assert.False(WriteConfigThroughTheWorkLoop(0, 999)) ' the password dialog is cancelled
+    End Sub
+
+    ''' <summary>
+    ''' Sets the device stand-in's permission (3408) and password (3403) registers, asks the work loop of a new
+    ''' HAT600PT to write its configuration (ComCmd.WConfig, step 4) and tells whether the rated voltage (2012,
+    ''' 220 by default) reached the device. Message boxes and dialogs that come up are closed (cancelled).
+    ''' </summary>
+    Private Function WriteConfigThroughTheWorkLoop(ByVal rcc As UShort, ByVal password As UShort) As Boolean
         Dim port As Integer = 15502
         Dim dev As New ProcessStartInfo("mono", """" & IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..\..\..\stubs\DeviceStandIn\bin\Debug\DeviceStandIn.exe".Replace("\", IO.Path.DirectorySeparatorChar))) & """ --model HAT600PT") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         dev.EnvironmentVariables("MODBUS_TCP_PORT") = port.ToString
@@ -81,9 +96,9 @@ Public Class HAT600PTTests
                 Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
                 Common.ProgressBar = New ToolStripProgressBar
                 Dim contr As New HAT600PT.HAT600PT("HAT600PT")
-                Assert.True(New BigConfig({2}, 3408, 1, "RCC").WriteConfig(0, 0)) ' 2 = remote configuration not allowed
+                Assert.True(New BigConfig({rcc}, 3408, 1, "RCC").WriteConfig(0, 0))
+                Assert.True(New BigConfig({password}, 3403, 1, "PW").WriteConfig(0, 0))
 
-                ' The refusal is told in a message box; close it as it comes up.
                 Dim closer As New Timer With {.Interval = 200, .Enabled = True}
                 AddHandler closer.Tick, Sub()
                                             For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
@@ -94,16 +109,16 @@ Public Class HAT600PTTests
                 Common.WorkNum = 3
                 contr.Main_Cycle()
                 closer.Dispose()
-
                 Assert.False(Common.ComCmd.WConfig)
+
                 Dim rated As New BigConfig(Nothing, 2012, 1, "check")
                 Assert.True(rated.ReadModValue())
-                Assert.Equal(0, CInt(rated.ConfigList(0).ModValue)) ' the default 220 was not written
+                Return rated.ConfigList(0).ModValue = 220
             Finally
                 Common.TCPClient.DisConnect()
                 Common.TCP_IP = False
                 p.Kill()
             End Try
         End Using
-    End Sub
+    End Function
 End Class
