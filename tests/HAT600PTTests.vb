@@ -21,6 +21,7 @@ Public Class HAT600PTTests
     Public Sub Each_node_of_the_tree_opens_its_page_in_the_main_window()
         Dim mdi As New Form With {.IsMdiContainer = True, .Width = 1200, .Height = 850}
         mdi.Show()
+        Dim oldMdi As Form = Common.Frm_MDI, oldTop As Label = Common.TopLable
         Common.Frm_MDI = mdi : Common.TopLable = New Label
         Dim tv As New TreeView
         Dim contr As New HAT600PT.HAT600PT("HAT600PT")
@@ -43,6 +44,7 @@ Public Class HAT600PTTests
             If Common.fr IsNot Nothing Then Common.fr.Close()
             Common.fr = Nothing
             mdi.Close()
+            Common.Frm_MDI = oldMdi : Common.TopLable = oldTop
         End Try
     End Sub
 
@@ -90,7 +92,7 @@ Public Class HAT600PTTests
         Using p As Process = Process.Start(dev)
             Try
                 p.StandardOutput.ReadLine()
-                Common.USB_Com = False : Common.TCP_IP = True : Common.Com_Err = False
+                Common.USB_Com = False : Common.TCP_IP = True : Common.Com_Err = False : Common.Com_Hold = False
                 Common.TCPClient = New ModbusTCP("127.0.0.1", port)
                 Assert.True(Common.TCPClient.Connect())
                 Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
