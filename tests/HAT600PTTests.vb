@@ -119,7 +119,7 @@ Public Class HAT600PTTests
             Finally
                 Common.TCPClient.DisConnect()
                 Common.TCP_IP = False
-                p.Kill()
+                p.Kill() : p.WaitForExit()
             End Try
         End Using
     End Function
