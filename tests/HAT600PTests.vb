@@ -13,6 +13,7 @@ Public Class HAT600PTests
         Common.ComPort = "USB" : Common.USB_Com = True : Common.TCP_IP = False
         HAT600P.Main_Work.Works()
         Main = New HAT600P.FrmMain
+        Main.TimerMain.Enabled = False ' the tests run the polling themselves
         Common.Frm_MDI = Main : Common.TopLable = Main.Label1 : Common.ProgressBar = Main.ToolStripProgressBar1
         Common.fr = Nothing
     End Sub
@@ -100,20 +101,43 @@ Public Class HAT600PTests
         Main.TmrAlarm.Stop()
     End Sub
 
-    <Fact>
-    Public Sub The_model_read_from_the_device_creates_its_controller()
-        Dim port As Integer = 15702
+    ''' <summary>Starts the device stand-in for a model on test ports and talks to it over Modbus TCP.</summary>
+    Private Sub ConnectStandIn(ByVal model As String, ByVal port As Integer)
         Dim dir = Path.GetDirectoryName(New Uri(GetType(HAT600PTests).Assembly.CodeBase).LocalPath)
-        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(dir, "DeviceStandIn.exe") & """ --model HAT660S") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(dir, "DeviceStandIn.exe") & """ --model " & model) With {.UseShellExecute = False, .RedirectStandardOutput = True}
         info.EnvironmentVariables("MODBUS_TCP_PORT") = CStr(port)
         info.EnvironmentVariables("USB_LINK_PORT") = CStr(port + 1)
         StandIn = Process.Start(info)
         Do : Loop Until StandIn.StandardOutput.ReadLine().EndsWith("ready")
-        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
         Common.USB_Com = False : Common.TCP_IP = True : Common.Com_Err = False : Common.TestConnect = False
         Common.TCPClient = New ModbusTCP("127.0.0.1", port)
         Common.TCPClient.Connect()
         Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
+    End Sub
+
+    <Fact>
+    Public Sub Read_config_fills_the_HAT600P_family_configuration_from_the_device()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        ConnectStandIn("HAT600PS", 15712)
+        Assert.True(HAT600P.Common.ReadWriteData(1, 6, 2400, 33))      ' genset start delay
+        HAT600P.Mod_RWWord.ZK.StrWord = "中"                              ' the font table as read from the device
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True} ' closes the "read complete" message
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Main).ToList.ForEach(Sub(f) f.Close())
+        Common.ComCmd.RConfig = True : Common.WorkNum = 2
+        For i = 1 To 40
+            If Not Common.ComCmd.RConfig Then Exit For
+            HAT600P.Main_Work.Main_Cycle()
+        Next
+        Assert.False(Common.ComCmd.RConfig)
+        Assert.Equal(33, CInt(HAT600P.Define.IndataConfig(HAT600P.Define.PY_Gens)))
+        Assert.Equal(1234, CInt(HAT600P.Define.IndataConfig(234)))     ' the device password stays hidden
+        Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub The_model_read_from_the_device_creates_its_controller()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        ConnectStandIn("HAT660S", 15702)
 
         Main.ComTimer_Handler()
         Assert.Equal("HAT660S", Common.ContrMonitorName)
