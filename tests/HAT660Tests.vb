@@ -300,6 +300,29 @@ Public Class HAT660Tests
         Common.OperatePower = 0
     End Sub
 
+    ''' <summary>"Read" on the data analysis page: step 14 reads the recorded transfers from the device and lists them.</summary>
+    <Fact>
+    Public Sub Data_analysis_lists_the_recorded_transfers_of_the_device()
+        Dim page As New HAT660.Frm_DataAnalysis
+        RunStepOverTcp(15660, Sub()
+                                  ' one record: MS2 closed automatically on 2026-12-15 08:30:45
+                                  Assert.True(New BigConfig({1, 0, 1, (12 << 8) Or 26, (8 << 8) Or 15, (45 << 8) Or 30}, 30000, 6, "analysis").WriteConfig(0, 0))
+                                  Common.fr = page
+                                  page.Show()
+                                  Common.ComCmd.ReadMoreEventLog_Big = True
+                              End Sub, 14,
+                       Sub()
+                           Application.DoEvents()
+                           Dim grid = page.Controls.OfType(Of DataGridView).Single
+                           Assert.Equal(1, grid.Rows.Count)
+                           Assert.Equal("自动执行MS2合闸", grid.Rows(0).Cells(0).Value)
+                           Assert.Equal("2026-12-15", grid.Rows(0).Cells(1).Value)
+                           Assert.Equal("08:30:45", grid.Rows(0).Cells(2).Value)
+                       End Sub)
+        page.Close()
+        Common.fr = Nothing
+    End Sub
+
     ''' <summary>Curve analysis (Frm_Data's button): the chosen rows become curves and the left axis spans them with margin.</summary>
     <Fact>
     Public Sub Frm_ReadLog_draws_the_chosen_rows_as_curves()
