@@ -63,6 +63,18 @@ Public Class HAT600PTests
     End Sub
 
     <Fact>
+    Public Sub A_register_page_edits_the_configuration_that_Write_sends()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        Main.Show()
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes.Find("负载设置", True)(0)
+        Dim grid As DataGridView = Common.fr.Controls.OfType(Of DataGridView).Single
+        Assert.Equal("2803", CStr(grid.Item(0, 3).Value))
+        grid.Item(1, 3).Value = "77"
+        Common.fr.Close()
+        Assert.Equal(77, CInt(HAT600P.Define.IndataConfig(HAT600P.Define.PY_Load + 3)))
+    End Sub
+
+    <Fact>
     Public Sub getContrType_maps_the_model_code_at_9916()
         Assert.Equal("HAT600PBI", HAT600P.Common.getContrType(200))
         Assert.Equal("HAT600PT", HAT600P.Common.getContrType(205))

@@ -49,8 +49,12 @@ Partial Public Class FrmMain
         ModAddrToolStripComboBox.SelectedItem = CShort(ModAddr)
         ComCheck()
         TmrAlarm.Start()
-        If TreeView1.Nodes.Count > 0 Then TreeView1.SelectedNode = TreeView1.Nodes(0)
         isLoad = True
+    End Sub
+
+    ''' <summary>The first tree node opens its page once the window is there to hold it.</summary>
+    Private Sub FrmMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If TreeView1.Nodes.Count > 0 Then TreeView1.SelectedNode = TreeView1.Nodes(0)
     End Sub
 
     Private Sub FrmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
@@ -119,6 +123,24 @@ Partial Public Class FrmMain
                 fr = Frm_Gen
             Case "模块监控", "实时监控"
                 fr = frmWatch
+            Case "模块配置", "交流设置", "交流设置选项", "交流设置延时", "交流设置电压", "交流设置频率"
+                fr = New Frm_Config(PY_ACVolt, PY_ATS - PY_ACVolt)
+            Case "开关设置", "开关"
+                fr = New Frm_Config(PY_ATS, PY_Gens - PY_ATS)
+            Case "定时开停机设置"
+                fr = New Frm_Config(PY_Timer, PY_Load - PY_Timer)
+            Case "负载设置"
+                fr = New Frm_Config(PY_Load, PY_Input - PY_Load)
+            Case "输入口"
+                fr = New Frm_Config(PY_Input, PY_Output - PY_Input)
+            Case "输出口", "输出口设置", "自定义组合输出1-2", "自定义组合输出3-4", "自定义组合输出5-6"
+                fr = New Frm_Config(PY_Output, PY_Module - PY_Output)
+            Case "模块设置"
+                fr = New Frm_Config(PY_Module, PY_Net - PY_Module)
+            Case "网络设置"
+                fr = New Frm_Config(PY_Net, PY_Reserved - PY_Net)
+            Case "电力监控1", "电力监控2", "谐波分析"
+                fr = New Frm_Config(0, RealTimeData.Length, True)
         End Select
         If fr Is Nothing Then Exit Sub
         fr.Text = e.Node.Text
