@@ -139,6 +139,8 @@ Partial Public Class FrmMain
                 fr = New Frm_Config(PY_Module, PY_Net - PY_Module)
             Case "网络设置"
                 fr = New Frm_Config(PY_Net, PY_Reserved - PY_Net)
+            Case "历史记录"
+                fr = New Frm_Event
             Case "电力监控1", "电力监控2", "谐波分析"
                 fr = New Frm_Config(0, RealTimeData.Length, True)
         End Select
