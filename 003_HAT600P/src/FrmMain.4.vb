@@ -135,7 +135,7 @@ Partial Public Class FrmMain
                 fr = New Frm_Config(PY_Input, PY_Output - PY_Input)
             Case "输出口", "输出口设置", "自定义组合输出1-2", "自定义组合输出3-4", "自定义组合输出5-6"
                 fr = New Frm_Config(PY_Output, PY_Module - PY_Output)
-            Case "模块设置"
+            Case "模块设置", "通讯设置"
                 fr = New Frm_Config(PY_Module, PY_Net - PY_Module)
             Case "网络设置"
                 fr = New Frm_Config(PY_Net, PY_Reserved - PY_Net)
@@ -143,6 +143,8 @@ Partial Public Class FrmMain
                 fr = New Frm_Event
             Case "电力监控1", "电力监控2", "谐波分析"
                 fr = New Frm_Config(0, RealTimeData.Length, True)
+            Case "模块校准", "日期/时间及累计数据"
+                fr = New Frm_Config(100, 7, True) ' the controller's clock, 1100-1106
         End Select
         If fr Is Nothing Then Exit Sub
         fr.Text = e.Node.Text
