@@ -19,7 +19,7 @@ Public Class HAT600PTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Main.Dispose()
+        Main.Close() : Main.Dispose()
         If StandIn IsNot Nothing Then StandIn.Kill() : StandIn.Dispose()
     End Sub
 

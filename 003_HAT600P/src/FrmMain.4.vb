@@ -70,6 +70,22 @@ Partial Public Class FrmMain
         My.Settings.ip1 = ip1 : My.Settings.ip2 = ip2 : My.Settings.ip3 = ip3 : My.Settings.ip4 = ip4
     End Sub
 
+    ''' <summary>The work loops outlive the window: a closed window is no longer called from them.</summary>
+    Private Sub FrmMain_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        RemoveHandler Main_Work.Ev_MsgboxShow, AddressOf _MsgboxShow
+        RemoveHandler Main_Work.Ev_ProgressBarShow, AddressOf _ProgressBarShow
+        RemoveHandler Main_Work.Ev_Set_fr_From, AddressOf _Set_fr_Form
+        RemoveHandler Main_Work.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        RemoveHandler HAT660.WorkMain_660.Ev_Set_fr_From, AddressOf _Set_fr_Form
+        RemoveHandler HAT660.WorkMain_660.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        RemoveHandler HAT600PT.WorkMain_HAT600PT.Ev_Set_fr_From, AddressOf _Set_fr_Form
+        RemoveHandler HAT600PT.WorkMain_HAT600PT.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        RemoveHandler HAT600Reserv2.WorkMain_880.Ev_Set_fr_From, AddressOf _Set_fr_Form
+        RemoveHandler HAT600Reserv2.WorkMain_880.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        RemoveHandler HAT600Reserv1.WorkMain_820.Ev_Set_fr_From, AddressOf _Set_fr_Form
+        RemoveHandler HAT600Reserv1.WorkMain_820.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+    End Sub
+
     ''' <summary>
     ''' Makes name the configured model of the HAT600P family (HAT600PT through its controller), as
     ''' the HAT660 menu handlers do for theirs; ask shows the "new" confirmation first.
