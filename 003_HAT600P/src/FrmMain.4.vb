@@ -84,6 +84,12 @@ Partial Public Class FrmMain
         RemoveHandler HAT600Reserv2.WorkMain_880.Ev_ChangeTreeview, AddressOf _ChangeTreeview
         RemoveHandler HAT600Reserv1.WorkMain_820.Ev_Set_fr_From, AddressOf _Set_fr_Form
         RemoveHandler HAT600Reserv1.WorkMain_820.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        ' Mono's DoEvents (the work loop's waits) swallows the quit message of the closing main window, so
+        ' the program (when it runs as itself) would keep running without it: it ends here, keeping the settings as on exit.
+        If Reflection.Assembly.GetEntryAssembly() Is GetType(FrmMain).Assembly Then
+            My.Settings.Save()
+            Environment.Exit(0)
+        End If
     End Sub
 
     ''' <summary>
