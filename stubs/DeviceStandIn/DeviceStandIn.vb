@@ -1,5 +1,6 @@
 ' Stand-in for the genset/ATS controller (HAT600P family, HAT600PT, HAT660, HAT820, HAT880) the program talks to.
-' It holds 65536 registers, 65536 coils and the flash pages in memory and answers the Modbus function codes
+' It holds 65536 registers, 65536 coils and the flash pages in memory (all 0 but the identity block at 9900 and the
+' built-in character table) and answers the Modbus function codes
 ' 1, 3, 4, 5, 6, 16 and the flash codes 9, 10, 12 from what it holds, on:
 '   Modbus TCP at 127.0.0.1:502, or port MODBUS_TCP_PORT (MBAP; PDU = the RTU frame without address byte and CRC),
 '   the serial device given by --serial (RTU frames, e.g. one end of a socat pty pair),
@@ -29,6 +30,12 @@ Module DeviceStandIn
         Regs(9905) = 10 : Regs(9907) = 24 : Regs(9908) = 1 : Regs(9909) = 1
         Regs(9910) = 10 : Regs(9912) = 24 : Regs(9913) = 1 : Regs(9914) = 1
         Regs(9916) = 200 + Array.IndexOf(Models, model)
+        ' The controller's built-in character set, printable ASCII, as its flash holds it from the factory: the
+        ' work loops read this table at every connection and cannot go on while it is empty.
+        For c = 32 To 126
+            Flash(&H3C000 + 2 * (c - 32)) = c
+        Next
+        Regs(20000) = 95 : Regs(20001) = 95
         i = Array.IndexOf(args, "--serial")
         If i >= 0 AndAlso i + 1 < args.Length Then
             Dim line As New FileStream(args(i + 1), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
