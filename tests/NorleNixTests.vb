@@ -53,4 +53,22 @@ Public Class NorleNixTests
             Assert.Equal(DialogResult.OK, f.DialogResult)
         End Using
     End Sub
+
+    ''' <summary>With the shipped settings (no engineer password) an empty entry is the engineer's, who then sets the technician's password.</summary>
+    <Fact>
+    Public Sub An_empty_entry_matches_the_empty_engineer_password_and_OperateSet_sets_the_technicians()
+        Common.OperatePW(0, 0) = "0" : Common.OperatePW(0, 1) = "0" : Common.OperatePW(1, 0) = "" : Common.OperatePower = 0
+        Using f As New Frm_InputPassword
+            f.Show()
+            TypePassword(f, "")
+            Assert.Equal(4, Common.OperatePower)
+        End Using
+        Using s As New HAT600P.OperateSet
+            s.Show()
+            s.CheckBox3.Checked = True
+            s.MaskedTextBox1.Text = "abc" : s.MaskedTextBox2.Text = "abc"
+            s.OK_Button.PerformClick()
+        End Using
+        Assert.Equal("676869", Common.OperatePW(0, 0))
+    End Sub
 End Class

@@ -1,8 +1,8 @@
-''' <summary>
+﻿''' <summary>
 ''' The password dialog behind Common.inPw. The typed password, encoded as OperateSet stores passwords (each character
 ''' as Hex(Asc(c) + 6)), is compared with OperatePW: the engineer's (1, 0) gives OperatePower 4, the technician's
 ''' (0, 0) gives 1, 2 or 3 for the rights (0, 1) holds (0 configuration and calibration, 1 configuration, 2
-''' calibration). A match returns OK; a wrong password or Cancel leaves OperatePower as it was.
+''' calibration). A stored password matches as it is stored, the empty one included. A match returns OK; a wrong password or Cancel leaves OperatePower as it was.
 ''' </summary>
 Public Class Frm_InputPassword
 
@@ -15,9 +15,9 @@ Public Class Frm_InputPassword
         For i As Integer = 1 To MaskedTextBox1.Text.Length
             typed = typed & Hex(Asc(Mid(MaskedTextBox1.Text, i, 1)) + 6)
         Next i
-        If typed <> "" AndAlso typed = Common.OperatePW(1, 0) Then
+        If typed = Common.OperatePW(1, 0) Then
             Common.OperatePower = 4
-        ElseIf typed <> "" AndAlso typed = Common.OperatePW(0, 0) Then
+        ElseIf typed = Common.OperatePW(0, 0) Then
             Common.OperatePower = CInt(Val(Common.OperatePW(0, 1))) + 1
         Else
             MaskedTextBox1.Text = ""

@@ -40,6 +40,7 @@ Partial Class FrmMain
     Friend WithEvents ConnectMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents 写入语言包ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 修改密码ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 系统工具TToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 简体中文CHSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 繁体中文ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -130,6 +131,7 @@ Partial Class FrmMain
         Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
         Me.ReadToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.WriteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.修改密码ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.写入语言包ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.系统工具TToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.简体中文CHSToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -360,7 +362,7 @@ Partial Class FrmMain
         '
         'ConnectMenu
         '
-        Me.ConnectMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PortToolStripMenuItem, Me.ToolStripSeparator6, Me.ReadToolStripMenuItem, Me.WriteToolStripMenuItem})
+        Me.ConnectMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PortToolStripMenuItem, Me.ToolStripSeparator6, Me.ReadToolStripMenuItem, Me.WriteToolStripMenuItem, Me.修改密码ToolStripMenuItem})
         Me.ConnectMenu.Name = "ConnectMenu"
         Me.ConnectMenu.Size = New System.Drawing.Size(68, 22)
         Me.ConnectMenu.Text = "连接(&E)"
@@ -398,6 +400,12 @@ Partial Class FrmMain
         Me.WriteToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.W), System.Windows.Forms.Keys)
         Me.WriteToolStripMenuItem.Size = New System.Drawing.Size(200, 22)
         Me.WriteToolStripMenuItem.Text = "写入配置(&W)"
+        '
+        '修改密码ToolStripMenuItem
+        '
+        Me.修改密码ToolStripMenuItem.Name = "修改密码ToolStripMenuItem"
+        Me.修改密码ToolStripMenuItem.Size = New System.Drawing.Size(200, 22)
+        Me.修改密码ToolStripMenuItem.Text = "修改密码"
         '
         '写入语言包ToolStripMenuItem
         '
