@@ -113,6 +113,24 @@ Public Class HAT600PTests
         Main.TmrAlarm.Stop()
     End Sub
 
+    ''' <summary>The value typed on the open page reaches the data before the write's first dialog, which toggles the page.</summary>
+    <Fact>
+    Public Sub Write_takes_the_value_typed_on_the_open_page_before_its_dialog()
+        Main.Show()
+        HAT600P.Define.CurrentContr = New HAT660.HAT660("HAT660S")
+        Main.ChangeLanguage()
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes.Find("电压", True)(0)
+        Dim edit = CType(Common.fr.Controls.Find("EditConfig_13", True)(0), EditConfig_)
+        Dim typed As Integer = edit.CValue + 1
+        edit.CValue = typed
+        Common.ReadValueFlag = True : Common.ContrMonitorName = "HAT660S"
+        Dim closer As New Timer With {.Interval = 300, .Enabled = True} ' cancels the write's dialog
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Main AndAlso f.MdiParent Is Nothing).ToList.ForEach(Sub(f) f.Close())
+        Main.WriteToolStripButton.PerformClick()
+        closer.Dispose()
+        Assert.Equal(typed, CInt(HAT660.Define_660.BigConfig_2000.ConfigList(10).IndataValue))
+    End Sub
+
     ''' <summary>Starts the device stand-in for a model on test ports and talks to it over Modbus TCP.</summary>
     Private Sub ConnectStandIn(ByVal model As String, ByVal port As Integer)
         Dim dir = Path.GetDirectoryName(New Uri(GetType(HAT600PTests).Assembly.CodeBase).LocalPath)

@@ -309,6 +309,10 @@ Partial Public Class FrmMain
 
 
     Private Sub WriteToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WriteToolStripButton.Click, WriteToolStripMenuItem.Click
+        ' The value typed on the open page reaches the data first: a modal dialog toggles the page, which
+        ' would read the stored values back over it while ReadValueFlag is set. WConfig is raised last.
+        ReadValueFlag = False
+        UI_Set_fr_From()
         ' Writing is refused unless the configured model matches the connected one.
         If ContrConfigName <> ContrMonitorName Then
             MsgBox(Info(info_Text.请选择正确的控制器型号), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -337,9 +341,6 @@ Partial Public Class FrmMain
                 Exit Sub
             End If
         End If
-        ' The flag and UI_Set_fr_From come first, and WConfig is raised last.
-        ReadValueFlag = False
-        UI_Set_fr_From()
         ComCmd.WConfig = True
         If WorkNum <> 3 Then
             WorkNum = 3
@@ -347,6 +348,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub SaveToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripButton.Click
+        ReadValueFlag = False : UI_Set_fr_From() ' the open page's edit reaches the data before any dialog
         Dim isSaveSuc As Boolean = False
 
         ' These five models are saved by this form's SaveFile. Any other model, HAT600PT included,
@@ -374,6 +376,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
+        ReadValueFlag = False : UI_Set_fr_From() ' the open page's edit reaches the data before any dialog
         Dim FileDialog As New SaveFileDialog
         Dim str As String
         FileDialog.FileName = ""
