@@ -476,6 +476,13 @@ Partial Public Class FrmMain
                 ' The first poll only creates the controller and runs no cycle for it.
                 If Define.CurrentContr Is Nothing Then
                     SetContrClass(Define.CurrentContr, True)
+                    ' The device's model is now the configured one: its data, the label and the tree follow it.
+                    If Define.CurrentContr IsNot Nothing Then
+                        If NorleNix.Common.fr IsNot Nothing Then NorleNix.Common.fr.Close() : NorleNix.Common.fr = Nothing
+                        InitValue(0) = NorleNix.Common.ContrConfigName
+                        ChangeLanguage()
+                        ComboBox1.Tag = True : Label2.Text = NorleNix.Common.ContrConfigName : ComboBox1.Tag = False
+                    End If
                 Else
                     ' While the configured and monitored names differ, this runs on every poll, so
                     ' CurrentMonitorContr is rebuilt before each Main_Cycle.
