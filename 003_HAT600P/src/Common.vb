@@ -1612,12 +1612,13 @@ ReadWriteData_Error:
         '检测用户密码
         If ContrPassword <> SoftPassword Then
             ' The result here rests only on the dialog's OK.
-            Dim inpw As New InPW
+            Using inpw As New InPW
             If (inpw.ShowDialog() = DialogResult.OK) Then
                 ReadModulePassword = ReadPWResult.密码正确
             Else
                 ReadModulePassword = ReadPWResult.密码错误
             End If
+            End Using
         Else
             ReadModulePassword = ReadPWResult.密码正确
         End If

@@ -179,7 +179,7 @@ Partial Public Class FrmMain
 
     ''' <summary>Opens a .hgm file: the file's model becomes the configured one, then its values load.</summary>
     Private Sub OpenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
-        Dim FileDialog As New OpenFileDialog With {.Filter = "Config Files (*.hgm)|*.hgm"}
+        Using FileDialog As New OpenFileDialog With {.Filter = "Config Files (*.hgm)|*.hgm"} ' disposed at End Using: a dropped dialog dies on Mono's finalizer thread
         If FileDialog.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
         Dim conName As String = LoadConfigsName(FileDialog.FileName)
         If conName Is Nothing Then Exit Sub
@@ -211,6 +211,7 @@ Partial Public Class FrmMain
         ToolStripTextBox4.Visible = True
         ReadValueFlag = True
         UI_Set_fr_From()
+        End Using
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click

@@ -319,12 +319,9 @@ Partial Public Class FrmMain
             Exit Sub
         End If
         If writePicFunc Then
-            Dim Frm As Form
-            Frm = New FrmWarning()
-            If Frm.ShowDialog() = DialogResult.OK Then
-            Else
-                Exit Sub
-            End If
+            Using Frm As New FrmWarning() ' disposed here: a dropped form dies on Mono's finalizer thread
+                If Frm.ShowDialog() <> DialogResult.OK Then Exit Sub
+            End Using
             ' The password dialog appears only for OperatePower 0 or 3 and a configured model
             ' outside this list.
             If (OperatePower = 0 Or OperatePower = 3) And _
@@ -420,6 +417,7 @@ Partial Public Class FrmMain
             ToolStripLabel4.Visible = False
             ToolStripTextBox4.Visible = False
         End Try
+        FileDialog.Dispose()
     End Sub
 
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click

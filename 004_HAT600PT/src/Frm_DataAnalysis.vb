@@ -60,6 +60,7 @@ Public Class Frm_DataAnalysis
         Dim f As New Form With {.Text = MoreEventRecord_Big(selectID).EventType & " " & MoreEventRecord_Big(selectID).EventDate & " " & MoreEventRecord_Big(selectID).EventTime, .Width = 1000, .Height = 600}
         f.Controls.Add(g)
         f.ShowDialog(Me)
+        f.Dispose()
     End Sub
 
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick

@@ -218,6 +218,7 @@ Public Class Frm_Data
         Dim frm As New Frm_ReadLog
         frm.Tag = Points
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
     Private Sub Linguister()
         '
