@@ -10,6 +10,7 @@ Public Class HAT880
         End If
         ContrMonitorName = _Name
         Initvalue_820.SetInitvalue()
+        SetSyncTables(ContrConfigName = "HAT880S") ' the input/output names frmWatch820 shows, as HAT820 has them
     End Sub
 
     Private Shared Function NodeText(ByVal c As String, ByVal tw As String, ByVal e As String) As String
@@ -23,8 +24,12 @@ Public Class HAT880
     ''' </summary>
     Public Overrides Sub LoadTree(ByRef TV As System.Windows.Forms.TreeView)
         TV.Nodes.Clear()
-        TV.Nodes.Add("模块配置", NodeText("模块配置", "模塊配置", "Module"))
+        With TV.Nodes.Add("模块配置", NodeText("模块配置", "模塊配置", "Module")).Nodes
+            .Add("发电机设置", NodeText("发电机设置", "發電機設置", "Generator"))
+            .Add("负载设置", NodeText("负载设置", "負載設置", "Load"))
+        End With
         With TV.Nodes.Add("模块监控", NodeText("模块监控", "模塊監控", "Module Monitoring")).Nodes
+            .Add("实时监控", NodeText("实时监控", "實時監控", "Monitoring"))
             .Add("电力监控2", NodeText("电力监控2", "電力監控2", "Electricity Display 2"))
             .Add("历史记录", NodeText("历史记录", "歷史記錄", "Event Log"))
             .Add("数据分析", NodeText("数据分析", "數據分析", "Data Analysis"))
@@ -44,7 +49,13 @@ Public Class HAT880
         End If
         TopLable.Text = e.Node.Text
         Select Case e.Node.Name
-            Case "模块监控", "电力监控2"
+            Case "模块配置", "发电机设置"
+                fr = New Frm_Gen()
+            Case "负载设置"
+                fr = New Frm_Load()
+            Case "模块监控", "实时监控"
+                fr = New frmWatch820()
+            Case "电力监控2"
                 fr = New Frm_Power_880_2()
             Case "历史记录"
                 fr = New Frm_Event()

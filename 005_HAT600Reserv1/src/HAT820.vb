@@ -11,14 +11,7 @@ Public Class HAT820
         End If
         ContrMonitorName = _Name
         Initvalue_820.SetInitvalue()
-        ' HAT820S gets the sync input/output tables, as HAT660S does.
-        If ContrConfigName = "HAT820S" Then
-            Input_C = Input_Sync_C : Input_TW = Input_Sync_TW : Input_E = Input_Sync_E
-            Output_C = Output_Sync_C : Output_TW = Output_Sync_TW : Output_E = Output_Sync_E
-        Else
-            Input_C = Input_NoSync_C : Input_TW = Input_NoSync_TW : Input_E = Input_NoSync_E
-            Output_C = Output_NoSync_C : Output_TW = Output_NoSync_TW : Output_E = Output_NoSync_E
-        End If
+        SetSyncTables(ContrConfigName = "HAT820S") ' HAT820S gets the sync input/output tables, as HAT660S does.
     End Sub
 
     ' The node text in the current language (keys stay the simplified Chinese names).

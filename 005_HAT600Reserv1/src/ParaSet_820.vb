@@ -251,6 +251,17 @@ Module ParaSet_820
     Public Output_TW As String()
     Public Output_E As String()
 
+    ''' <summary>Points Input_* and Output_* at the sync lists (the S models) or at the others.</summary>
+    Sub SetSyncTables(ByVal Sync As Boolean)
+        If Sync Then
+            Input_C = Input_Sync_C : Input_TW = Input_Sync_TW : Input_E = Input_Sync_E
+            Output_C = Output_Sync_C : Output_TW = Output_Sync_TW : Output_E = Output_Sync_E
+        Else
+            Input_C = Input_NoSync_C : Input_TW = Input_NoSync_TW : Input_E = Input_NoSync_E
+            Output_C = Output_NoSync_C : Output_TW = Output_NoSync_TW : Output_E = Output_NoSync_E
+        End If
+    End Sub
+
 #Region "输出-有同步"
     ''' <summary>
     ''' There are 93 entries, 00 to 92, and each printed number equals the array index. This list
