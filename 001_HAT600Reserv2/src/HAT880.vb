@@ -34,7 +34,7 @@ Public Class HAT880
             .Add("历史记录", NodeText("历史记录", "歷史記錄", "Event Log"))
             .Add("数据分析", NodeText("数据分析", "數據分析", "Data Analysis"))
         End With
-        TV.Nodes.Add("模块校准", NodeText("模块校准", "模塊校準", "Module Calibrate"))
+        TV.Nodes.Add("模块校准", NodeText("模块校准", "模塊校準", "Module Calibrate")).Nodes.Add("通讯设置", NodeText("通讯设置", "通訊設置", "Communication"))
         TV.ExpandAll() '展开所有配置树
         TV.SelectedNode = TV.Nodes(0) '选前第一个节点
     End Sub
@@ -57,6 +57,8 @@ Public Class HAT880
                 fr = New frmWatch820()
             Case "电力监控2"
                 fr = New Frm_Power_880_2()
+            Case "模块校准", "通讯设置"
+                fr = New Frm_Communication()
             Case "历史记录"
                 fr = New Frm_Event()
             Case "数据分析"
