@@ -10,8 +10,8 @@ Public Class Frm_Power
     Private ReadOnly ListView1 As New ListView With {.Size = New Size(480, 580), .View = View.Details, .FullRowSelect = True}
     Private WithEvents Timer1 As New Timer With {.Interval = 500}
     ''' <summary>The names the calibration page gives the readings it shows.</summary>
-    Private Shared ReadOnly Names As New Dictionary(Of Integer, String) From {{0, "S1 UA"}, {1, "S1 UB"}, {2, "S1 UC"}, {3, "S1 UAB"}, {4, "S1 UBC"}, {5, "S1 UCA"},
-        {20, "S2 UA"}, {21, "S2 UB"}, {22, "S2 UC"}, {23, "S2 UAB"}, {24, "S2 UBC"}, {25, "S2 UCA"}, {40, "IA"}, {41, "IB"}, {42, "IC"}}
+    Private Shared ReadOnly Names As New Dictionary(Of Integer, String) From {{0, "S1 UAB"}, {1, "S1 UBC"}, {2, "S1 UCA"}, {3, "S1 UA"}, {4, "S1 UB"}, {5, "S1 UC"},
+        {20, "S2 UAB"}, {21, "S2 UBC"}, {22, "S2 UCA"}, {23, "S2 UA"}, {24, "S2 UB"}, {25, "S2 UC"}, {40, "IA"}, {41, "IB"}, {42, "IC"}}
     Public Sub New()
         Controls.Add(ListView1)
         ClientSize = New Size(500, 600)
