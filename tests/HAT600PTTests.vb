@@ -79,6 +79,24 @@ Public Class HAT600PTTests
         Assert.False(WriteConfigThroughTheWorkLoop(0, 999)) ' the password dialog is cancelled
     End Sub
 
+    <Fact>
+    Public Sub A_value_changed_on_a_register_page_survives_leaving_the_page()
+        Dim contr As New HAT600PT.HAT600PT("HAT600PT")
+        OpenPage(contr, "交流设置延时").Item(1, 12).Value = "230" ' 2012, rated voltage
+        Assert.Equal("230", OpenPage(contr, "交流设置选项").Item(1, 12).Value.ToString)
+        Common.fr.Close()
+    End Sub
+
+    ''' <summary>Opens the page of a tree node in a main window, as a click on the node does, and gives its grid.</summary>
+    Private Function OpenPage(ByVal contr As HAT600PT.HAT600PT, ByVal node As String) As DataGridView
+        If Common.Frm_MDI Is Nothing Then Common.Frm_MDI = New Form With {.IsMdiContainer = True} : Common.Frm_MDI.Show()
+        Common.TopLable = New Label
+        Dim tv As New TreeView
+        contr.LoadTree(tv)
+        contr.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find(node, True)(0)))
+        Return Common.fr.Controls.OfType(Of DataGridView).Single
+    End Function
+
     ''' <summary>
     ''' Sets the device stand-in's permission (3408) and password (3403) registers, asks the work loop of a new
     ''' HAT600PT to write its configuration (ComCmd.WConfig, step 4) and tells whether the rated voltage (2012,

@@ -79,7 +79,7 @@ Public Class Frm_Registers
         End If
     End Sub
 
-    Private Sub Frm_Registers_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Registers_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If Live IsNot Nothing Then ComCmd.RMonitorConfig = False
         WriteValue()
     End Sub
