@@ -75,8 +75,12 @@ Public Class HAT600PTTests
 
     <Fact>
     Public Sub A_wrong_device_password_left_unconfirmed_refuses_the_write()
-        Common.inPw = New Frm_InputPassword
         Assert.False(WriteConfigThroughTheWorkLoop(0, 999)) ' the password dialog is cancelled
+    End Sub
+
+    <Fact>
+    Public Sub The_password_typed_for_the_device_is_the_one_read_from_it()
+        Assert.True(WriteConfigThroughTheWorkLoop(0, 1234, "1234")) ' 3403 holds 1234, as after a read and a write
     End Sub
 
     <Fact>
@@ -100,10 +104,45 @@ Public Class HAT600PTTests
     ''' <summary>
     ''' Sets the device stand-in's permission (3408) and password (3403) registers, asks the work loop of a new
     ''' HAT600PT to write its configuration (ComCmd.WConfig, step 4) and tells whether the rated voltage (2012,
-    ''' 220 by default) reached the device. Message boxes and dialogs that come up are closed (cancelled).
+    ''' 220 by default) reached the device. What is given is typed into the device password dialog; the message
+    ''' boxes and dialogs that come up are closed (cancelled).
     ''' </summary>
-    Private Function WriteConfigThroughTheWorkLoop(ByVal rcc As UShort, ByVal password As UShort) As Boolean
-        Dim port As Integer = 15502
+    Private Function WriteConfigThroughTheWorkLoop(ByVal rcc As UShort, ByVal password As UShort, Optional ByVal typed As String = Nothing) As Boolean
+        Dim written As Boolean
+        OnTheStandIn(Sub(contr)
+                         Assert.True(New BigConfig({rcc}, 3408, 1, "RCC").WriteConfig(0, 0))
+                         Assert.True(New BigConfig({password}, 3403, 1, "PW").WriteConfig(0, 0))
+
+                         Dim closer As New Timer With {.Interval = 200, .Enabled = True}
+                         AddHandler closer.Tick, Sub()
+                                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                                         If TypeOf f Is HAT600PT.InPW AndAlso typed IsNot Nothing Then
+                                                             f.Controls.OfType(Of TextBox).Single.Text = typed
+                                                             f.AcceptButton.PerformClick()
+                                                         ElseIf f.Modal Then
+                                                             f.Close()
+                                                         End If
+                                                     Next
+                                                 End Sub
+                         Common.ComCmd.WConfig = True
+                         Common.WorkNum = 3
+                         For i As Integer = 1 To 20 ' the first write reads the character table first (steps 13-15, 2-4)
+                             contr.Main_Cycle()
+                             If Not Common.ComCmd.WConfig Then Exit For
+                         Next
+                         closer.Dispose()
+                         Assert.False(Common.ComCmd.WConfig)
+
+                         Dim rated As New BigConfig(Nothing, 2012, 1, "check")
+                         Assert.True(rated.ReadModValue())
+                         written = rated.ConfigList(0).ModValue = 220
+                     End Sub)
+        Return written
+    End Function
+
+    ''' <summary>Runs body with a new HAT600PT and the program connected over Modbus TCP to the device stand-in as HAT600PT.</summary>
+    Private Sub OnTheStandIn(ByVal body As Action(Of HAT600PT.HAT600PT))
+        Dim port As Integer = 16100
         Dim dev As New ProcessStartInfo("mono", """" & IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..\..\..\stubs\DeviceStandIn\bin\Debug\DeviceStandIn.exe".Replace("\", IO.Path.DirectorySeparatorChar))) & """ --model HAT600PT") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         dev.EnvironmentVariables("MODBUS_TCP_PORT") = port.ToString
         dev.EnvironmentVariables("USB_LINK_PORT") = (port + 1).ToString
@@ -115,30 +154,12 @@ Public Class HAT600PTTests
                 Assert.True(Common.TCPClient.Connect())
                 Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
                 Common.ProgressBar = New ToolStripProgressBar
-                Dim contr As New HAT600PT.HAT600PT("HAT600PT")
-                Assert.True(New BigConfig({rcc}, 3408, 1, "RCC").WriteConfig(0, 0))
-                Assert.True(New BigConfig({password}, 3403, 1, "PW").WriteConfig(0, 0))
-
-                Dim closer As New Timer With {.Interval = 200, .Enabled = True}
-                AddHandler closer.Tick, Sub()
-                                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                                If f.Modal Then f.Close()
-                                            Next
-                                        End Sub
-                Common.ComCmd.WConfig = True
-                Common.WorkNum = 3
-                contr.Main_Cycle()
-                closer.Dispose()
-                Assert.False(Common.ComCmd.WConfig)
-
-                Dim rated As New BigConfig(Nothing, 2012, 1, "check")
-                Assert.True(rated.ReadModValue())
-                Return rated.ConfigList(0).ModValue = 220
+                body(New HAT600PT.HAT600PT("HAT600PT"))
             Finally
                 Common.TCPClient.DisConnect()
                 Common.TCP_IP = False
                 p.Kill() : p.WaitForExit()
             End Try
         End Using
-    End Function
+    End Sub
 End Class

@@ -562,12 +562,13 @@ L12:
         If ReadWriteData(NorleNix.Common.ModAddr, 3, 3403, 1, , , 100) = False Then Exit Function
         Define_HAT600PT.ContrPassword = Define_HAT600PT.InData(0)
         If Define_HAT600PT.ContrPassword <> Define_HAT600PT.SoftPassword Then
-            NorleNix.Common.inPw.TopMost = True
-            If NorleNix.Common.inPw.ShowDialog(NorleNix.Common.Frm_MDI) = DialogResult.OK Then
-                ReadModulePassword = ReadPWResult.密码正确
-            Else
-                ReadModulePassword = ReadPWResult.密码错误
-            End If
+            Using dlg As New InPW
+                If dlg.ShowDialog(NorleNix.Common.Frm_MDI) = DialogResult.OK Then
+                    ReadModulePassword = ReadPWResult.密码正确
+                Else
+                    ReadModulePassword = ReadPWResult.密码错误
+                End If
+            End Using
         Else
             ReadModulePassword = ReadPWResult.密码正确
         End If
