@@ -574,6 +574,22 @@ L12:
         End If
     End Function
 
+    ''' <summary>
+    ''' The configuration read from the device as the family's monitoring page (003's frmWatch) indexes it: the
+    ''' blocks 2000-3600 end to end, as 003's PY_ table lays them out; 0 past them.
+    ''' </summary>
+    Public Function ModConfig(ByVal i As Integer) As UShort
+        For Each b As BigConfig In {BigConfig_2000, BigConfig_2200, BigConfig_2400, BigConfig_2600, BigConfig_2800, BigConfig_3000, BigConfig_3200, BigConfig_3400, BigConfig_3600}
+            If i < b.ConfigList.Count Then Return b.ConfigList(i).ModValue
+            i -= b.ConfigList.Count
+        Next
+        Return 0
+    End Function
+
+    Public Function BitState(ByVal Data As UShort, ByVal D As UShort) As Boolean
+        Return BitByteN(Data, D)
+    End Function
+
     '强制回复密码
     Sub RestoreInitPassword()
         Define_HAT600PT.IFWriteContrPassword = False

@@ -46,6 +46,7 @@ Public Module WorkMain_HAT600PT
                     ExitButtonShow(False)
                     If Com_Err = False Then
                         Com_Refresh = True
+                        If ReadWriteData(ModAddr, 3, 9900, 19) Then InData.CopyTo(ModuleData, 0)
                     End If
 
                 Case 2
