@@ -1,8 +1,0 @@
-''' <summary>Date/time and accumulated data: the monitor registers from 1000 (RealTimeData).</summary>
-Public Class Frm_DateTime_1
-    Inherits Frm_Registers
-    Public Sub New()
-        Live = Function() RealTimeData
-        LiveAddr = 1000
-    End Sub
-End Class
