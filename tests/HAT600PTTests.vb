@@ -91,6 +91,25 @@ Public Class HAT600PTTests
         Common.fr.Close()
     End Sub
 
+    <Fact>
+    Public Sub A_module_address_changed_on_the_communication_page_reaches_3401()
+        OnTheStandIn(Sub(contr)
+                         Assert.True(New BigConfig({318US}, 3403, 1, "PW").WriteConfig(0, 0))
+                         Dim grid As DataGridView = OpenPage(contr, "通讯设置")
+                         grid.CurrentCell = grid.Item(1, 1) ' 3401
+                         grid.BeginEdit(True)
+                         grid.EditingControl.Text = "7"
+                         grid.EndEdit()
+                         Common.fr.Close()
+                         Common.ComCmd.ReadUcode = False
+                         Common.WorkNum = 1
+                         contr.Main_Cycle()
+                         Dim addr As New BigConfig(Nothing, 3401, 1, "check")
+                         Assert.True(addr.ReadModValue())
+                         Assert.Equal(7, CInt(addr.ConfigList(0).ModValue))
+                     End Sub)
+    End Sub
+
     ''' <summary>Opens the page of a tree node in a main window, as a click on the node does, and gives its grid.</summary>
     Private Function OpenPage(ByVal contr As HAT600PT.HAT600PT, ByVal node As String) As DataGridView
         If Common.Frm_MDI Is Nothing Then Common.Frm_MDI = New Form With {.IsMdiContainer = True} : Common.Frm_MDI.Show()

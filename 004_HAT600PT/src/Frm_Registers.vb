@@ -12,7 +12,7 @@ Public Class Frm_Registers
     Protected Live As Func(Of UShort())
     Protected LiveAddr As Integer
 
-    Private ReadOnly DataGridView1 As New DataGridView With {.Location = New Drawing.Point(10, 10), .Size = New Drawing.Size(300, 700), .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill,
+    Protected ReadOnly DataGridView1 As New DataGridView With {.Location = New Drawing.Point(10, 10), .Size = New Drawing.Size(300, 700), .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill,
         .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersVisible = False}
     Private WithEvents Timer1 As New Timer With {.Interval = 1000}
 
