@@ -75,17 +75,93 @@ Public Class HAT600PTTests
 
     <Fact>
     Public Sub A_wrong_device_password_left_unconfirmed_refuses_the_write()
-        Common.inPw = New Frm_InputPassword
         Assert.False(WriteConfigThroughTheWorkLoop(0, 999)) ' the password dialog is cancelled
     End Sub
+
+    <Fact>
+    Public Sub The_password_typed_for_the_device_is_the_one_read_from_it()
+        Assert.True(WriteConfigThroughTheWorkLoop(0, 1234, "1234")) ' 3403 holds 1234, as after a read and a write
+    End Sub
+
+    <Fact>
+    Public Sub A_value_changed_on_a_register_page_survives_leaving_the_page()
+        Dim contr As New HAT600PT.HAT600PT("HAT600PT")
+        OpenPage(contr, "交流设置延时").Item(1, 12).Value = "230" ' 2012, rated voltage
+        Assert.Equal("230", OpenPage(contr, "交流设置选项").Item(1, 12).Value.ToString)
+        Common.fr.Close()
+    End Sub
+
+    <Fact>
+    Public Sub A_module_address_changed_on_the_communication_page_reaches_3401()
+        OnTheStandIn(Sub(contr)
+                         Assert.True(New BigConfig({318US}, 3403, 1, "PW").WriteConfig(0, 0))
+                         Dim grid As DataGridView = OpenPage(contr, "通讯设置")
+                         grid.CurrentCell = grid.Item(1, 1) ' 3401
+                         grid.BeginEdit(True)
+                         grid.EditingControl.Text = "7"
+                         grid.EndEdit()
+                         Common.fr.Close()
+                         Common.ComCmd.ReadUcode = False
+                         Common.WorkNum = 1
+                         contr.Main_Cycle()
+                         Dim addr As New BigConfig(Nothing, 3401, 1, "check")
+                         Assert.True(addr.ReadModValue())
+                         Assert.Equal(7, CInt(addr.ConfigList(0).ModValue))
+                     End Sub)
+    End Sub
+
+    ''' <summary>Opens the page of a tree node in a main window, as a click on the node does, and gives its grid.</summary>
+    Private Function OpenPage(ByVal contr As HAT600PT.HAT600PT, ByVal node As String) As DataGridView
+        If Common.Frm_MDI Is Nothing Then Common.Frm_MDI = New Form With {.IsMdiContainer = True} : Common.Frm_MDI.Show()
+        Common.TopLable = New Label
+        Dim tv As New TreeView
+        contr.LoadTree(tv)
+        contr.TreeViewEvents(New TreeViewEventArgs(tv.Nodes.Find(node, True)(0)))
+        Return Common.fr.Controls.OfType(Of DataGridView).Single
+    End Function
 
     ''' <summary>
     ''' Sets the device stand-in's permission (3408) and password (3403) registers, asks the work loop of a new
     ''' HAT600PT to write its configuration (ComCmd.WConfig, step 4) and tells whether the rated voltage (2012,
-    ''' 220 by default) reached the device. Message boxes and dialogs that come up are closed (cancelled).
+    ''' 220 by default) reached the device. What is given is typed into the device password dialog; the message
+    ''' boxes and dialogs that come up are closed (cancelled).
     ''' </summary>
-    Private Function WriteConfigThroughTheWorkLoop(ByVal rcc As UShort, ByVal password As UShort) As Boolean
-        Dim port As Integer = 15502
+    Private Function WriteConfigThroughTheWorkLoop(ByVal rcc As UShort, ByVal password As UShort, Optional ByVal typed As String = Nothing) As Boolean
+        Dim written As Boolean
+        OnTheStandIn(Sub(contr)
+                         Assert.True(New BigConfig({rcc}, 3408, 1, "RCC").WriteConfig(0, 0))
+                         Assert.True(New BigConfig({password}, 3403, 1, "PW").WriteConfig(0, 0))
+
+                         Dim closer As New Timer With {.Interval = 200, .Enabled = True}
+                         AddHandler closer.Tick, Sub()
+                                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                                                         If TypeOf f Is HAT600PT.InPW AndAlso typed IsNot Nothing Then
+                                                             f.Controls.OfType(Of TextBox).Single.Text = typed
+                                                             f.AcceptButton.PerformClick()
+                                                         ElseIf f.Modal Then
+                                                             f.Close()
+                                                         End If
+                                                     Next
+                                                 End Sub
+                         Common.ComCmd.WConfig = True
+                         Common.WorkNum = 3
+                         For i As Integer = 1 To 20 ' the first write reads the character table first (steps 13-15, 2-4)
+                             contr.Main_Cycle()
+                             If Not Common.ComCmd.WConfig Then Exit For
+                         Next
+                         closer.Dispose()
+                         Assert.False(Common.ComCmd.WConfig)
+
+                         Dim rated As New BigConfig(Nothing, 2012, 1, "check")
+                         Assert.True(rated.ReadModValue())
+                         written = rated.ConfigList(0).ModValue = 220
+                     End Sub)
+        Return written
+    End Function
+
+    ''' <summary>Runs body with a new HAT600PT and the program connected over Modbus TCP to the device stand-in as HAT600PT.</summary>
+    Private Sub OnTheStandIn(ByVal body As Action(Of HAT600PT.HAT600PT))
+        Dim port As Integer = 16100
         Dim dev As New ProcessStartInfo("mono", """" & IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..\..\..\stubs\DeviceStandIn\bin\Debug\DeviceStandIn.exe".Replace("\", IO.Path.DirectorySeparatorChar))) & """ --model HAT600PT") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         dev.EnvironmentVariables("MODBUS_TCP_PORT") = port.ToString
         dev.EnvironmentVariables("USB_LINK_PORT") = (port + 1).ToString
@@ -97,30 +173,12 @@ Public Class HAT600PTTests
                 Assert.True(Common.TCPClient.Connect())
                 Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
                 Common.ProgressBar = New ToolStripProgressBar
-                Dim contr As New HAT600PT.HAT600PT("HAT600PT")
-                Assert.True(New BigConfig({rcc}, 3408, 1, "RCC").WriteConfig(0, 0))
-                Assert.True(New BigConfig({password}, 3403, 1, "PW").WriteConfig(0, 0))
-
-                Dim closer As New Timer With {.Interval = 200, .Enabled = True}
-                AddHandler closer.Tick, Sub()
-                                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                                If f.Modal Then f.Close()
-                                            Next
-                                        End Sub
-                Common.ComCmd.WConfig = True
-                Common.WorkNum = 3
-                contr.Main_Cycle()
-                closer.Dispose()
-                Assert.False(Common.ComCmd.WConfig)
-
-                Dim rated As New BigConfig(Nothing, 2012, 1, "check")
-                Assert.True(rated.ReadModValue())
-                Return rated.ConfigList(0).ModValue = 220
+                body(New HAT600PT.HAT600PT("HAT600PT"))
             Finally
                 Common.TCPClient.DisConnect()
                 Common.TCP_IP = False
                 p.Kill() : p.WaitForExit()
             End Try
         End Using
-    End Function
+    End Sub
 End Class

@@ -12,7 +12,7 @@ Public Class Frm_Registers
     Protected Live As Func(Of UShort())
     Protected LiveAddr As Integer
 
-    Private ReadOnly DataGridView1 As New DataGridView With {.Location = New Drawing.Point(10, 10), .Size = New Drawing.Size(300, 700), .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill,
+    Protected ReadOnly DataGridView1 As New DataGridView With {.Location = New Drawing.Point(10, 10), .Size = New Drawing.Size(300, 700), .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill,
         .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersVisible = False}
     Private WithEvents Timer1 As New Timer With {.Interval = 1000}
 
@@ -79,7 +79,7 @@ Public Class Frm_Registers
         End If
     End Sub
 
-    Private Sub Frm_Registers_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Registers_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If Live IsNot Nothing Then ComCmd.RMonitorConfig = False
         WriteValue()
     End Sub
