@@ -43,7 +43,7 @@ Public Class Frm_Config
 
     Private Sub ReadValue()
         For k As Integer = 0 To DataGridView1.Rows.Count - 1
-            DataGridView1.Item(1, k).Value = IIf(Live, RealTimeData(First + k), IndataConfig(First + k))
+            DataGridView1.Item(1, k).Value = If(Live, RealTimeData(First + k), IndataConfig(First + k))
         Next
     End Sub
 
