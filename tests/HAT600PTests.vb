@@ -147,6 +147,17 @@ Public Class HAT600PTests
     End Sub
 
     <Fact>
+    Public Sub Write_config_puts_the_module_block_at_3400()
+        ConnectStandIn("HAT600PS", 16000)
+        HAT600P.Define.IndataConfig.CopyTo(HAT600P.Define.ModConfig, 0)
+        HAT600P.Define.IndataConfig(HAT600P.Define.PY_Module + 10) = 55
+        Assert.True(HAT600P.Main_Work.WriteConfig())
+        Assert.True(HAT600P.Common.ReadWriteData(1, 3, 3410, 1))
+        Assert.Equal(55, CInt(HAT600P.Define.InData(0)))
+        Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
+    End Sub
+
+    <Fact>
     Public Sub The_model_read_from_the_device_creates_its_controller()
         Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
         ConnectStandIn("HAT660S", 15702)

@@ -1100,7 +1100,7 @@ Retry:
             ElseIf i < &HE7 Then
                 Addr = CType(&HC80 + i, UInt16) - &HAB
             ElseIf i < 276 Then
-                Addr = CType(&HCE8 + i, UInt16) - &HE7
+                Addr = CType(&HD48 + i, UInt16) - &HE7
             ElseIf i < 342 Then
                 Addr = CType(&HE10 + i, UInt16) - 276
             ElseIf i < 442 Then
