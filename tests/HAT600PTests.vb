@@ -158,6 +158,29 @@ Public Class HAT600PTests
     End Sub
 
     <Fact>
+    Public Sub The_black_box_node_lists_the_records_read_from_the_device_and_clears_them()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        Main.Show()
+        Main.FirstConnect = True
+        ConnectStandIn("HAT600PS", 16010)
+        Assert.True(HAT600P.Common.ReadWriteData(1, 6, 30000, 1))      ' one record: automatic S1 close
+        Assert.True(HAT600P.Common.ReadWriteData(1, 6, 30002, 1))
+        Assert.True(HAT600P.Common.ReadWriteData(1, 6, 3403, 318))     ' the device password
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes.Find("数据分析", True)(0)
+        Dim grid As DataGridView = Common.fr.Controls.OfType(Of DataGridView).Single
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True} ' closes the "read/cleared" messages
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Main AndAlso Not f.IsMdiChild).ToList.ForEach(Sub(f) f.Close())
+        Common.ComCmd.ReadMoreEventLog_Big = True : Common.WorkNum = 13
+        HAT600P.Main_Work.Main_Cycle()
+        Assert.Equal("自动执行S1合闸", grid.Item(0, 0).Value)
+        Common.ComCmd.ClrMoreEventLog = True : Common.WorkNum = 14
+        HAT600P.Main_Work.Main_Cycle()
+        Assert.Equal(0, grid.Rows.Count)
+        closer.Dispose()
+        Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
+    End Sub
+
+    <Fact>
     Public Sub The_model_read_from_the_device_creates_its_controller()
         Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
         ConnectStandIn("HAT660S", 15702)

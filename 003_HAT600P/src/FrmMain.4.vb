@@ -163,6 +163,10 @@ Partial Public Class FrmMain
                 fr = New Frm_Config(PY_Net, PY_Reserved - PY_Net)
             Case "历史记录"
                 fr = New Frm_Event
+            Case "数据分析"
+                fr = New Frm_DataAnalysis
+            Case "数据校准"
+                fr = New frmAdjust
             Case "电力监控1", "电力监控2", "谐波分析"
                 fr = New Frm_Config(0, RealTimeData.Length, True)
             Case "模块校准", "日期/时间及累计数据"

@@ -660,6 +660,7 @@ Module Main_Work
                             If ClearMoreEvent() = False Then
                                 RaiseEvent Ev_MsgboxShow(Info(info_Text.清除历史记录失败))
                             Else
+                                If TypeOf fr Is Frm_DataAnalysis Then CType(fr, Frm_DataAnalysis).ClearLog_Handler()
                                 RaiseEvent Ev_MsgboxShow(Info(info_Text.清除历史记录成功))
                             End If
                             ComCmd.ClrMoreEventLog = False

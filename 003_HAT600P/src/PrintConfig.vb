@@ -1,6 +1,6 @@
 ''' <summary>File > Print: prints the configuration (IndataConfig) as "register = value" lines.</summary>
-Module PrintConfig
-    Sub Print()
+NotInheritable Class PrintConfig
+    Shared Sub Print()
         Dim lines As New List(Of String)
         Dim starts() As Integer = {2000, 2200, 2400, 2600, 2800, 3000, 3200, 3400, 3600, 5000}
         Dim offsets() As Integer = {PY_ACVolt, PY_ATS, PY_Gens, PY_Timer, PY_Load, PY_Input, PY_Output, PY_Module, PY_Net, PY_Reserved, PY_Total}
@@ -30,4 +30,4 @@ Module PrintConfig
             MsgBox(Info(Parameter.info_Text.打印发生错误), MsgBoxStyle.Exclamation, Info(Parameter.info_Text.错误))
         End Try
     End Sub
-End Module
+End Class

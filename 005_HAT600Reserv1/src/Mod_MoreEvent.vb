@@ -47,6 +47,8 @@ Module Mod_MoreEvent
                                              "UA2", "UB2", "UC2", _
                                              "IA", "IB", "IC", _
                                              "Fre.1", "Fre.2", "PF", "kW"}
+    ''' <summary>The curve page's items (Frm_ReadLog), in the order of Frm_Data's rows.</summary>
+    Public Display_Item_All() As String = {"UA1", "UB1", "UC1", "UA2", "UB2", "UC2", "IA", "IB", "IC", "Fre.1", "Fre.2", "TkW", "PF"}
 
 
     Structure _MoreEventRecord_Small

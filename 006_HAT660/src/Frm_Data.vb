@@ -1,4 +1,3 @@
-Imports HAT660.ParaSet_660
 Imports NorleNix
 Imports NorleNix.Common
 
@@ -185,7 +184,7 @@ Public Class Frm_Data
                     ' A cell without a value writes nothing, not even padding, so the later fields
                     ' on that line shift left.
                     If point.Value Is Nothing Then
-                        Common.debugPrint("空引用", False)
+                        NorleNix.Common.debugPrint("空引用", False)
                         Continue For
                     End If
                     Dim s As String = point.Value.ToString
