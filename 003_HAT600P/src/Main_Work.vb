@@ -377,6 +377,7 @@ Module Main_Work
                     If ComCmd.ReadEventLog = False Then Exit Sub
                     If ReadEventlogF() Then
                         ComCmd.ReadEventLog = False
+                        If TypeOf fr Is Frm_Event Then CType(fr, Frm_Event).UI_ReadLog()
                         RaiseEvent Ev_ProgressBarShow(-1)
                         RaiseEvent Ev_MsgboxShow(Info(info_Text.读历史记录成功))
                     Else
@@ -418,6 +419,7 @@ Module Main_Work
                             If ClearEvent() = False Then
                                 RaiseEvent Ev_MsgboxShow(Info(info_Text.清除历史记录失败))
                             Else
+                                If TypeOf fr Is Frm_Event Then CType(fr, Frm_Event).ClearDatagridView()
                                 RaiseEvent Ev_MsgboxShow(Info(info_Text.清除历史记录成功))
                             End If
                             ComCmd.ClrEventLog = False
