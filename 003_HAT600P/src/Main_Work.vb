@@ -183,7 +183,10 @@ Module Main_Work
                             ContrConfigName = ContrMonitorName
                         End If
 
+                        ' Raised as FrmMain does around Label2, so that the model box, which follows the label, asks nothing.
+                        CType(Frm_MDI, FrmMain).ComboBox1.Tag = True
                         SetLabelText(LableModeName, ContrConfigName)
+                        CType(Frm_MDI, FrmMain).ComboBox1.Tag = False
 
                         RaiseEvent Ev_ProgressBarShow(100)
                         ReadValueFlag = True
