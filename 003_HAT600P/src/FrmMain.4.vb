@@ -39,6 +39,7 @@ Partial Public Class FrmMain
         ContrMonitorName = ContrConfigName
         SetContrClass(Define.CurrentContr, True)
         ContrMonitorName = monitorName
+        打印PToolStripMenuItem.Visible = CurrentContr Is Nothing
         ChangeLanguage()
         ComboBox1.Tag = True
         Label2.Text = ContrConfigName
@@ -107,6 +108,7 @@ Partial Public Class FrmMain
             CurrentContr = Nothing
             InitConfig.CopyTo(IndataConfig, 0)
         End If
+        打印PToolStripMenuItem.Visible = CurrentContr Is Nothing ' Print is the family's (PrintConfig)
         ChangeLanguage()
         ComCheck()
         ToolStripTextBox4.Visible = False
