@@ -127,6 +127,16 @@ Public Class HAT600PTests
         Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
     End Sub
 
+    ''' <summary>The window shown on HAT600PS, connected to its stand-in, which holds the device password.</summary>
+    Private Sub ShowOnStandIn(ByVal port As Integer)
+        Main.Show() ' Load takes the model of the settings
+        HAT600P.My.MyProject.Forms.FrmMain.TimerMain.Enabled = False ' Load's SysInit made the default window, whose polling would run between the steps
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        Main.FirstConnect = True
+        ConnectStandIn("HAT600PS", port)
+        Assert.True(HAT600P.Common.ReadWriteData(1, 6, 3403, 318))
+    End Sub
+
     <Fact>
     Public Sub Read_config_fills_the_HAT600P_family_configuration_from_the_device()
         Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
@@ -143,6 +153,7 @@ Public Class HAT600PTests
         Assert.False(Common.ComCmd.RConfig)
         Assert.Equal(33, CInt(HAT600P.Define.IndataConfig(HAT600P.Define.PY_Gens)))
         Assert.Equal(1234, CInt(HAT600P.Define.IndataConfig(234)))     ' the device password stays hidden
+        closer.Dispose() ' it would close the windows of the next tests
         Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
     End Sub
 
@@ -159,13 +170,9 @@ Public Class HAT600PTests
 
     <Fact>
     Public Sub The_black_box_node_lists_the_records_read_from_the_device_and_clears_them()
-        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
-        Main.Show()
-        Main.FirstConnect = True
-        ConnectStandIn("HAT600PS", 16010)
+        ShowOnStandIn(16010)
         Assert.True(HAT600P.Common.ReadWriteData(1, 6, 30000, 1))      ' one record: automatic S1 close
         Assert.True(HAT600P.Common.ReadWriteData(1, 6, 30002, 1))
-        Assert.True(HAT600P.Common.ReadWriteData(1, 6, 3403, 318))     ' the device password
         Main.TreeView1.SelectedNode = Main.TreeView1.Nodes.Find("数据分析", True)(0)
         Dim grid As DataGridView = Common.fr.Controls.OfType(Of DataGridView).Single
         Dim closer As New Timer With {.Interval = 200, .Enabled = True} ' closes the "read/cleared" messages
@@ -177,6 +184,19 @@ Public Class HAT600PTests
         HAT600P.Main_Work.Main_Cycle()
         Assert.Equal(0, grid.Rows.Count)
         closer.Dispose()
+        Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub The_communication_page_sends_a_changed_module_address_through_the_work_loop()
+        ShowOnStandIn(16020)
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes.Find("通讯设置", True)(0)
+        Assert.True(Common.ComCmd.OnCommunicationSet)
+        Common.fr.Controls.OfType(Of DataGridView).Single.Item(1, 1).Value = "5" ' 3401
+        Common.WorkNum = 1
+        HAT600P.Main_Work.Main_Cycle()
+        Assert.True(HAT600P.Common.ReadWriteData(1, 3, 3401, 1))
+        Assert.Equal(5, CInt(HAT600P.Define.InData(0)))
         Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
     End Sub
 

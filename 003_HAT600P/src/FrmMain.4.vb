@@ -159,8 +159,10 @@ Partial Public Class FrmMain
                 fr = New Frm_Config(PY_Input, PY_Output - PY_Input)
             Case "输出口", "输出口设置", "自定义组合输出1-2", "自定义组合输出3-4", "自定义组合输出5-6"
                 fr = New Frm_Config(PY_Output, PY_Module - PY_Output)
-            Case "模块设置", "通讯设置"
+            Case "模块设置"
                 fr = New Frm_Config(PY_Module, PY_Net - PY_Module)
+            Case "通讯设置"
+                fr = New Frm_Config(PY_Module, PY_Net - PY_Module, False, True)
             Case "网络设置"
                 fr = New Frm_Config(PY_Net, PY_Reserved - PY_Net)
             Case "历史记录"

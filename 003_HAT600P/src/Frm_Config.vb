@@ -2,19 +2,21 @@
 ''' The plainest page of a HAT600P-family tree node whose form no file holds: one row per register,
 ''' named by its address. A configuration page edits IndataConfig(First..First+Count-1), which Write
 ''' sends to the device (ReadValue/WriteValue as Frm_Gen does); a monitoring page shows the live
-''' registers from 1000 (RealTimeData) and asks the work loop for them (RMonitorConfig) while open.
+''' registers from 1000 (RealTimeData) and asks the work loop for them (RMonitorConfig) while open;
+''' the communication page shows the 3400 block as the work loop reads it (OnCommunicationSet, into
+''' ModConfig) while open and sends a changed module address (3401) through WriteModaddr.
 ''' </summary>
 Public Class Frm_Config
     Inherits Form
 
     Private ReadOnly First, Count As Integer
-    Private ReadOnly Live As Boolean
-    Private ReadOnly DataGridView1 As New DataGridView With {.Location = New Point(10, 10), .Size = New Size(300, 700), .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill,
+    Private ReadOnly Live, Comm As Boolean
+    Private WithEvents DataGridView1 As New DataGridView With {.Location = New Point(10, 10), .Size = New Size(300, 700), .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill,
         .AllowUserToAddRows = False, .AllowUserToDeleteRows = False, .RowHeadersVisible = False}
     Private WithEvents Timer1 As New Timer With {.Interval = 1000}
 
-    Public Sub New(ByVal first As Integer, ByVal count As Integer, Optional ByVal live As Boolean = False)
-        Me.First = first : Me.Count = count : Me.Live = live
+    Public Sub New(ByVal first As Integer, ByVal count As Integer, Optional ByVal live As Boolean = False, Optional ByVal comm As Boolean = False)
+        Me.First = first : Me.Count = count : Me.Live = live : Me.Comm = comm
     End Sub
 
     ''' <summary>Register of IndataConfig index i: the block's start register plus the offset in the block.</summary>
@@ -31,31 +33,35 @@ Public Class Frm_Config
         DataGridView1.Columns(0).ReadOnly = True
         DataGridView1.Columns(1).ReadOnly = Live
         For k As Integer = First To First + Count - 1
-            DataGridView1.Rows.Add(IIf(Live, 1000 + k, Register(k)), "")
+            DataGridView1.Rows(DataGridView1.Rows.Add(IIf(Live, 1000 + k, Register(k)), "")).ReadOnly = Comm And k <> PY_Module + 1
         Next
         Controls.Add(DataGridView1)
-        If Live Then
-            ComCmd.RMonitorConfig = True
-            Timer1.Enabled = True
-        End If
+        If Live Then ComCmd.RMonitorConfig = True
+        ComCmd.OnCommunicationSet = Comm
+        Timer1.Enabled = Live Or Comm
         ReadValue()
     End Sub
 
     Private Sub ReadValue()
         For k As Integer = 0 To DataGridView1.Rows.Count - 1
-            DataGridView1.Item(1, k).Value = If(Live, RealTimeData(First + k), IndataConfig(First + k))
+            DataGridView1.Item(1, k).Value = If(Live, RealTimeData(First + k), If(Comm, ModConfig(First + k), IndataConfig(First + k)))
         Next
     End Sub
 
     Private Sub WriteValue()
-        If Live Then Exit Sub
+        If Live Or Comm Then Exit Sub
         For k As Integer = 0 To DataGridView1.Rows.Count - 1
             IndataConfig(First + k) = CUShort(Val(DataGridView1.Item(1, k).Value))
         Next
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
-        ReadValue()
+        If Not DataGridView1.IsCurrentCellInEditMode Then ReadValue()
+    End Sub
+
+    Private Sub DataGridView1_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
+        Dim v As Double = Val(DataGridView1.Item(1, e.RowIndex).Value)
+        If Comm And First + e.RowIndex = PY_Module + 1 And v <> ModConfig(PY_Module + 1) Then WriteModaddr = CByte(v)
     End Sub
 
     Private Sub Frm_Config_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
@@ -70,6 +76,7 @@ Public Class Frm_Config
 
     Private Sub Frm_Config_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         If Live Then ComCmd.RMonitorConfig = False
+        ComCmd.OnCommunicationSet = False
         WriteValue()
     End Sub
 End Class
