@@ -39,6 +39,7 @@ Partial Public Class FrmMain
         ContrMonitorName = ContrConfigName
         SetContrClass(Define.CurrentContr, True)
         ContrMonitorName = monitorName
+        打印PToolStripMenuItem.Visible = CurrentContr Is Nothing
         ChangeLanguage()
         ComboBox1.Tag = True
         Label2.Text = ContrConfigName
@@ -107,6 +108,7 @@ Partial Public Class FrmMain
             CurrentContr = Nothing
             InitConfig.CopyTo(IndataConfig, 0)
         End If
+        打印PToolStripMenuItem.Visible = CurrentContr Is Nothing ' Print is the family's (PrintConfig)
         ChangeLanguage()
         ComCheck()
         ToolStripTextBox4.Visible = False
@@ -157,12 +159,18 @@ Partial Public Class FrmMain
                 fr = New Frm_Config(PY_Input, PY_Output - PY_Input)
             Case "输出口", "输出口设置", "自定义组合输出1-2", "自定义组合输出3-4", "自定义组合输出5-6"
                 fr = New Frm_Config(PY_Output, PY_Module - PY_Output)
-            Case "模块设置", "通讯设置"
+            Case "模块设置"
                 fr = New Frm_Config(PY_Module, PY_Net - PY_Module)
+            Case "通讯设置"
+                fr = New Frm_Config(PY_Module, PY_Net - PY_Module, False, True)
             Case "网络设置"
                 fr = New Frm_Config(PY_Net, PY_Reserved - PY_Net)
             Case "历史记录"
                 fr = New Frm_Event
+            Case "数据分析"
+                fr = New Frm_DataAnalysis
+            Case "数据校准"
+                fr = New frmAdjust
             Case "电力监控1", "电力监控2", "谐波分析"
                 fr = New Frm_Config(0, RealTimeData.Length, True)
             Case "模块校准", "日期/时间及累计数据"

@@ -183,7 +183,10 @@ Module Main_Work
                             ContrConfigName = ContrMonitorName
                         End If
 
+                        ' Raised as FrmMain does around Label2, so that the model box, which follows the label, asks nothing.
+                        CType(Frm_MDI, FrmMain).ComboBox1.Tag = True
                         SetLabelText(LableModeName, ContrConfigName)
+                        CType(Frm_MDI, FrmMain).ComboBox1.Tag = False
 
                         RaiseEvent Ev_ProgressBarShow(100)
                         ReadValueFlag = True
@@ -377,6 +380,7 @@ Module Main_Work
                     If ComCmd.ReadEventLog = False Then Exit Sub
                     If ReadEventlogF() Then
                         ComCmd.ReadEventLog = False
+                        If TypeOf fr Is Frm_Event Then CType(fr, Frm_Event).UI_ReadLog()
                         RaiseEvent Ev_ProgressBarShow(-1)
                         RaiseEvent Ev_MsgboxShow(Info(info_Text.读历史记录成功))
                     Else
@@ -418,6 +422,7 @@ Module Main_Work
                             If ClearEvent() = False Then
                                 RaiseEvent Ev_MsgboxShow(Info(info_Text.清除历史记录失败))
                             Else
+                                If TypeOf fr Is Frm_Event Then CType(fr, Frm_Event).ClearDatagridView()
                                 RaiseEvent Ev_MsgboxShow(Info(info_Text.清除历史记录成功))
                             End If
                             ComCmd.ClrEventLog = False
@@ -660,6 +665,7 @@ Module Main_Work
                             If ClearMoreEvent() = False Then
                                 RaiseEvent Ev_MsgboxShow(Info(info_Text.清除历史记录失败))
                             Else
+                                If TypeOf fr Is Frm_DataAnalysis Then CType(fr, Frm_DataAnalysis).ClearLog_Handler()
                                 RaiseEvent Ev_MsgboxShow(Info(info_Text.清除历史记录成功))
                             End If
                             ComCmd.ClrMoreEventLog = False
@@ -1100,7 +1106,7 @@ Retry:
             ElseIf i < &HE7 Then
                 Addr = CType(&HC80 + i, UInt16) - &HAB
             ElseIf i < 276 Then
-                Addr = CType(&HCE8 + i, UInt16) - &HE7
+                Addr = CType(&HD48 + i, UInt16) - &HE7
             ElseIf i < 342 Then
                 Addr = CType(&HE10 + i, UInt16) - 276
             ElseIf i < 442 Then
