@@ -480,6 +480,7 @@ Partial Public Class FrmMain
                     If Define.CurrentContr IsNot Nothing Then
                         If NorleNix.Common.fr IsNot Nothing Then NorleNix.Common.fr.Close() : NorleNix.Common.fr = Nothing
                         InitValue(0) = NorleNix.Common.ContrConfigName
+                        打印PToolStripMenuItem.Visible = False ' Print is the family's (PrintConfig)
                         ChangeLanguage()
                         ComboBox1.Tag = True : Label2.Text = NorleNix.Common.ContrConfigName : ComboBox1.Tag = False
                     End If

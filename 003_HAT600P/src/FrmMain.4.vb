@@ -202,6 +202,7 @@ Partial Public Class FrmMain
                     SetContrClass(Define.CurrentContr, True)
                     ContrMonitorName = monitorName
                     InitValue(0) = conName
+                    打印PToolStripMenuItem.Visible = False ' Print is the family's (PrintConfig)
                     ChangeLanguage()
                     Label2.Text = conName
             End Select
