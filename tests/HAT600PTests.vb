@@ -127,22 +127,50 @@ Public Class HAT600PTests
         Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
     End Sub
 
+    ''' <summary>Raises a command of the family's work loop and runs the loop from its step until the command is done, closing the message it ends with.</summary>
+    Private Sub RunUntilDone(ByRef command As Boolean, ByVal [step] As Integer)
+        HAT600P.Mod_RWWord.ZK.StrWord = "中"                              ' the font table as read from the device
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Main).ToList.ForEach(Sub(f) f.Close())
+        command = True : Common.WorkNum = [step] - 1
+        For i = 1 To 40
+            If Not command Then Exit For
+            HAT600P.Main_Work.Main_Cycle()
+        Next
+    End Sub
+
     <Fact>
     Public Sub Read_config_fills_the_HAT600P_family_configuration_from_the_device()
         Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
         ConnectStandIn("HAT600PS", 15712)
         Assert.True(HAT600P.Common.ReadWriteData(1, 6, 2400, 33))      ' genset start delay
-        HAT600P.Mod_RWWord.ZK.StrWord = "中"                              ' the font table as read from the device
-        Dim closer As New Timer With {.Interval = 200, .Enabled = True} ' closes the "read complete" message
-        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot Main).ToList.ForEach(Sub(f) f.Close())
-        Common.ComCmd.RConfig = True : Common.WorkNum = 2
-        For i = 1 To 40
-            If Not Common.ComCmd.RConfig Then Exit For
-            HAT600P.Main_Work.Main_Cycle()
-        Next
+        RunUntilDone(Common.ComCmd.RConfig, 3)
         Assert.False(Common.ComCmd.RConfig)
         Assert.Equal(33, CInt(HAT600P.Define.IndataConfig(HAT600P.Define.PY_Gens)))
         Assert.Equal(1234, CInt(HAT600P.Define.IndataConfig(234)))     ' the device password stays hidden
+        Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub A_picture_opened_from_a_file_is_written_when_its_box_is_ticked()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        ConnectStandIn("HAT600PS", 16300)
+        Assert.True(HAT600P.Common.ReadWriteData(1, 6, 3403, HAT600P.Define.SoftPassword))
+        Dim picture = Enumerable.Range(0, 1056).Select(Function(i) CByte(i * 7 And &HFF)).ToArray
+        PicDefine.ListPicDataStr.Clear() : PicDefine.ListPicDataStr.AddRange(picture.Select(Function(b) CUInt(b)))
+        Dim file = Path.Combine(Path.GetTempPath(), "picture16300.hgm")
+        Assert.True(HAT600P.Common.SaveFile(file))
+        Assert.True(HAT600P.Common.LoadConfigs(file))
+        Dim warning As New HAT600P.FrmWarning
+        warning.Show()
+        Assert.True(warning.CheckBox1.Enabled)
+        warning.CheckBox1.Checked = True
+        warning.AcceptButton.PerformClick()
+        warning.Close()
+        RunUntilDone(Common.ComCmd.WConfig, 4)
+        Dim line = StandIn.StandardOutput.ReadLineAsync() ' the stand-in tells what it flashed
+        Assert.True(line.Wait(5000))
+        Assert.Equal("flash: 1056 bytes written " & BitConverter.ToString(picture), line.Result)
         Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
     End Sub
 

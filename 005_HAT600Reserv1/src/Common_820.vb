@@ -616,21 +616,8 @@ ErrProcess:
             Return False
         End If
         Thread.Sleep(100)
-        ' The first 4096 characters are 2048 bytes. &H803F800 is &H803F000 + 2048, so the second
-        ' part lands right after the first.
-        Dim ContentStr As String = Left(TmpStr, 4096)
-        If Not ReadWritePic(0, &HA, &H803F000, Len(ContentStr) / 2, ContentStr) Then
-            Return False
-        End If
-        Thread.Sleep(100)
-        If Not ReadWritePic(0, &H9, &H803F800, 1) Then
-            Return False
-        End If
-        Thread.Sleep(100)
-        ' This needs an image of at least 2048 bytes. A shorter one makes the length negative, and
-        ' Right throws.
-        ContentStr = Right(TmpStr, Len(TmpStr) - 4096)
-        If Not ReadWritePic(0, &HA, &H803F800, Len(ContentStr) / 2, ContentStr) Then
+        ' The whole picture, 1056 bytes, goes to &H803F000 as the HAT600P family writes it.
+        If Not ReadWritePic(0, &HA, &H803F000, Len(TmpStr) / 2, TmpStr) Then
             Return False
         End If
         Thread.Sleep(100)

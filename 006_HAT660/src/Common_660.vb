@@ -595,12 +595,12 @@ L12:
         End If
     End Function
     ''' <summary>
-    ''' Uploads the startup picture in two halves with function 9 and &amp;HA packets. Any failed
+    ''' Uploads the startup picture with function 9 and &amp;HA packets. Any failed
     ''' step stops the upload and returns False.
     ''' </summary>
     Public Function WritePicture() As Boolean
         Call WorkMain_660.SetProgressBarValue(0) '把值置零
-        Dim S As String = "", TemS As String
+        Dim S As String = ""
         For i = 0 To NorleNix.PicDefine.PicData.GetLength(0) - 1
             For j = 0 To NorleNix.PicDefine.PicData.GetLength(1) - 1
                 ' Each element becomes two hex digits. Right keeps only the last two, so values
@@ -612,16 +612,8 @@ L12:
         System.Threading.Thread.Sleep(100)
         If ReadWritePic(&H0, &H9, &H803F000, 1, "0", , 100) = False Then Return False
         System.Threading.Thread.Sleep(100)
-        ' The first 4096 hex characters, which are 2048 bytes, go to &H803F000. The rest go to
-        ' &H803F800, exactly &H800 = 2048 bytes further on.
-        TemS = Left$(S, 4096)
-        If ReadWritePic(&H0, &HA, &H803F000, Len(TemS) / 2, TemS, , 100) = False Then Return False
-        System.Threading.Thread.Sleep(100)
-        If ReadWritePic(&H0, &H9, &H803F800, 1, "0", , 100) = False Then Return False
-        System.Threading.Thread.Sleep(100)
-        ' S must hold at least 4096 characters, or Right gets a negative length and throws.
-        TemS = Right(S, Len(S) - 4096)
-        If ReadWritePic(&H0, &HA, &H803F800, Len(TemS) / 2, TemS, , 100) = False Then Return False
+        ' The whole picture, 1056 bytes, goes to &H803F000 as the HAT600P family writes it.
+        If ReadWritePic(&H0, &HA, &H803F000, Len(S) / 2, S, , 100) = False Then Return False
         System.Threading.Thread.Sleep(100)
         If ReadWritePic(&H0, &H9, &H803F800, 2, "0", , 100) = False Then Return False
         Call WorkMain_660.SetProgressBarValue(-1)

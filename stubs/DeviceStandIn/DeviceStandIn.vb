@@ -17,6 +17,7 @@ Module DeviceStandIn
     ReadOnly Regs(65535) As UShort
     ReadOnly Coils(65535) As Boolean
     ReadOnly Flash(&H3FFFF) As Byte ' flash at &H8000000..&H803FFFF
+    ReadOnly Flashed As New List(Of Byte) ' the bytes written to flash since the last unlock
 
     Sub Main(args() As String)
         Dim i = Array.IndexOf(args, "--model")
@@ -176,13 +177,17 @@ Module DeviceStandIn
                     r.AddRange(p.Skip(1).Take(4))
                 Case 9 ' flash: 32-bit address, 16-bit command (0 unlock, 1 erase the 2048-byte page, 2 lock); echo
                     Dim fa = ((CInt(p(2)) << 16) Or (CInt(p(3)) << 8) Or p(4)) And &H3F800
+                    If p(5) * 256 + p(6) = 0 Then Flashed.Clear()
                     If p(5) * 256 + p(6) = 1 Then
                         For i = fa To fa + 2047 : Flash(i) = &HFF : Next
                     End If
+                    ' The lock tells on standard output what was written since the unlock.
+                    If p(5) * 256 + p(6) = 2 Then Console.WriteLine("flash: " & Flashed.Count & " bytes written " & BitConverter.ToString(Flashed.ToArray()))
                     r.AddRange(p.Skip(1).Take(6))
                 Case 10 ' flash: 32-bit address, 1-byte length, the bytes; reply address and length
                     Dim fa = ((CInt(p(2)) << 16) Or (CInt(p(3)) << 8) Or p(4)) And &H3FFFF
                     Array.Copy(p, 6, Flash, fa, Math.Min(p(5), Flash.Length - fa))
+                    Flashed.AddRange(p.Skip(6).Take(p(5)))
                     r.AddRange(p.Skip(1).Take(5))
                 Case Else ' illegal function
                     r(0) = p(0) Or &H80 : r.Add(1)
