@@ -764,7 +764,7 @@ Partial Class FrmMain
         Me.BtnCancel.AutoSize = True
         Me.BtnCancel.Font = New System.Drawing.Font("宋体", 10.5!)
         Me.BtnCancel.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.BtnCancel.Location = New System.Drawing.Point(546, 770)
+        Me.BtnCancel.Location = New System.Drawing.Point(546, 738)
         Me.BtnCancel.Name = "BtnCancel"
         Me.BtnCancel.Size = New System.Drawing.Size(49, 24)
         Me.BtnCancel.TabIndex = 19
