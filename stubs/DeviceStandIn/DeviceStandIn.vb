@@ -1,6 +1,6 @@
 ' Stand-in for the genset/ATS controller (HAT600P family, HAT600PT, HAT660, HAT820, HAT880) the program talks to.
-' It holds 65536 registers, 65536 coils and the flash pages in memory (all 0 but the identity block at 9900 and the
-' built-in character table) and answers the Modbus function codes
+' It holds 65536 registers, 65536 coils and the flash pages in memory (all 0 but the identity block at 9900, the
+' descriptions and the built-in character table) and answers the Modbus function codes
 ' 1, 3, 4, 5, 6, 16 and the flash codes 9, 10, 12 from what it holds, on:
 '   Modbus TCP at 127.0.0.1:502, or port MODBUS_TCP_PORT (MBAP; PDU = the RTU frame without address byte and CRC),
 '   the serial device given by --serial (RTU frames, e.g. one end of a socat pty pair),
@@ -37,6 +37,9 @@ Module DeviceStandIn
             Flash(&H3C000 + 2 * (c - 32)) = c
         Next
         Regs(20000) = 95 : Regs(20001) = 95
+        ' The descriptions (3415-3444; HAT820 and HAT880 have two, 3415-3434) hold spaces, as the program's defaults
+        ' fill them.
+        For a = 3415 To If(model.StartsWith("HAT8"), 3434, 3444) : Regs(a) = &H2020 : Next
         i = Array.IndexOf(args, "--serial")
         If i >= 0 AndAlso i + 1 < args.Length Then
             Dim line As New FileStream(args(i + 1), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
