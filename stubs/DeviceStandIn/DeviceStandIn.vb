@@ -1,6 +1,6 @@
 ' Stand-in for the genset/ATS controller (HAT600P family, HAT600PT, HAT660, HAT820, HAT880) the program talks to.
-' It holds 65536 registers, 65536 coils and the flash pages in memory (all 0 but the identity block at 9900 and the
-' built-in character table) and answers the Modbus function codes
+' It holds 65536 registers, 65536 coils and the flash pages in memory (all 0 but the identity block at 9900, the
+' descriptions and the built-in character table) and answers the Modbus function codes
 ' 1, 3, 4, 5, 6, 16 and the flash codes 9, 10, 12 from what it holds, on:
 '   Modbus TCP at 127.0.0.1:502, or port MODBUS_TCP_PORT (MBAP; PDU = the RTU frame without address byte and CRC),
 '   the serial device given by --serial (RTU frames, e.g. one end of a socat pty pair),
@@ -17,6 +17,7 @@ Module DeviceStandIn
     ReadOnly Regs(65535) As UShort
     ReadOnly Coils(65535) As Boolean
     ReadOnly Flash(&H3FFFF) As Byte ' flash at &H8000000..&H803FFFF
+    ReadOnly Flashed As New List(Of Byte) ' the bytes written to flash since the last unlock
 
     Sub Main(args() As String)
         Dim i = Array.IndexOf(args, "--model")
@@ -36,6 +37,9 @@ Module DeviceStandIn
             Flash(&H3C000 + 2 * (c - 32)) = c
         Next
         Regs(20000) = 95 : Regs(20001) = 95
+        ' The descriptions (3415-3444; HAT820 and HAT880 have two, 3415-3434) hold spaces, as the program's defaults
+        ' fill them.
+        For a = 3415 To If(model.StartsWith("HAT8"), 3434, 3444) : Regs(a) = &H2020 : Next
         i = Array.IndexOf(args, "--serial")
         If i >= 0 AndAlso i + 1 < args.Length Then
             Dim line As New FileStream(args(i + 1), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
@@ -176,13 +180,17 @@ Module DeviceStandIn
                     r.AddRange(p.Skip(1).Take(4))
                 Case 9 ' flash: 32-bit address, 16-bit command (0 unlock, 1 erase the 2048-byte page, 2 lock); echo
                     Dim fa = ((CInt(p(2)) << 16) Or (CInt(p(3)) << 8) Or p(4)) And &H3F800
+                    If p(5) * 256 + p(6) = 0 Then Flashed.Clear()
                     If p(5) * 256 + p(6) = 1 Then
                         For i = fa To fa + 2047 : Flash(i) = &HFF : Next
                     End If
+                    ' The lock tells on standard output what was written since the unlock.
+                    If p(5) * 256 + p(6) = 2 Then Console.WriteLine("flash: " & Flashed.Count & " bytes written " & BitConverter.ToString(Flashed.ToArray()))
                     r.AddRange(p.Skip(1).Take(6))
                 Case 10 ' flash: 32-bit address, 1-byte length, the bytes; reply address and length
                     Dim fa = ((CInt(p(2)) << 16) Or (CInt(p(3)) << 8) Or p(4)) And &H3FFFF
                     Array.Copy(p, 6, Flash, fa, Math.Min(p(5), Flash.Length - fa))
+                    Flashed.AddRange(p.Skip(6).Take(p(5)))
                     r.AddRange(p.Skip(1).Take(5))
                 Case Else ' illegal function
                     r(0) = p(0) Or &H80 : r.Add(1)
