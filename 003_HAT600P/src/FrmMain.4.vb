@@ -89,6 +89,14 @@ Partial Public Class FrmMain
         ' the program (when it runs as itself) would keep running without it: it ends here, keeping the settings as on exit.
         If Reflection.Assembly.GetEntryAssembly() Is GetType(FrmMain).Assembly Then
             My.Settings.Save()
+            ' The tool strips' hosted boxes and the forms are disposed first: one left to the finalizer thread at
+            ' exit kills the program there (Mono disposes neither with the window).
+            For Each host As ToolStripItem In {PortToolStripComboBox, ModAddrToolStripComboBox, ToolStripComboBox1, ToolStripComboBox2, ToolStripTextBox4, ToolStripProgressBar1}
+                host.Dispose()
+            Next
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                f.Dispose()
+            Next
             Environment.Exit(0)
         End If
     End Sub
