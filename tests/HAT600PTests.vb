@@ -254,6 +254,8 @@ Public Class HAT600PTests
         Main.ComTimer_Handler()
         Assert.Equal("HAT660S", Common.ContrMonitorName)
         Assert.IsType(Of HAT660.HAT660)(HAT600P.Define.CurrentContr)
+        Assert.Equal("HAT660S", HAT600P.Define.InitValue(0))                  ' Save and 写入语言包 choose by it
+        Assert.Single(Main.TreeView1.Nodes.Find("选项", True))               ' HAT660's tree (the family's key is 交流设置选项)
         Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
     End Sub
 
