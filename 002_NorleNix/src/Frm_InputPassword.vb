@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' The password dialog behind Common.inPw. The typed password, encoded as OperateSet stores passwords (each character
 ''' as Hex(Asc(c) + 6)), is compared with OperatePW: the engineer's (1, 0) gives OperatePower 4, the technician's
 ''' (0, 0) gives 1, 2 or 3 for the rights (0, 1) holds (0 configuration and calibration, 1 configuration, 2
