@@ -110,6 +110,23 @@ Public Class HAT600PTTests
                      End Sub)
     End Sub
 
+    <Fact>
+    Public Sub A_remote_command_the_device_refuses_switches_no_coil()
+        OnTheStandIn(Sub(contr)
+                         Dim closer As New Timer With {.Interval = 200, .Enabled = True} ' closes the refusal message
+                         AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.Close())
+                         For Each rcc As UShort In {0US, 1US} ' 3408 = 0: remote control allowed; 1: refused
+                             Assert.True(New BigConfig({rcc}, 3408, 1, "RCC").WriteConfig(0, 0))
+                             Common.RemoteContorlFlag = 1 : Common.ComCmd.RemoteControl = 1 : Common.WorkNum = 8 ' close S1 (coil 15000), step 9
+                             contr.Main_Cycle()
+                             Common.TCPClient.WriteAsyncData(14999, 8, 1, Nothing) ' read coils 14999-15006
+                             Do Until Common.TCPClient.ReadSuccess : Application.DoEvents() : Loop
+                             Assert.Equal(2, CInt(Common.TCPClient.ReadData(0))) ' 15000 on, and never 14999
+                         Next
+                         closer.Dispose()
+                     End Sub)
+    End Sub
+
     ''' <summary>Opens the page of a tree node in a main window, as a click on the node does, and gives its grid.</summary>
     Private Function OpenPage(ByVal contr As HAT600PT.HAT600PT, ByVal node As String) As DataGridView
         If Common.Frm_MDI Is Nothing Then Common.Frm_MDI = New Form With {.IsMdiContainer = True} : Common.Frm_MDI.Show()

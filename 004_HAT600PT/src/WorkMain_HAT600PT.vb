@@ -387,6 +387,7 @@ Public Module WorkMain_HAT600PT
                             ComCmd.RemoteControl = 0
                             MsgBox(Info(ParaSet_HAT600PT.info_Text.操作失败下位机不允许远程控制), MsgBoxStyle.Information, Info(ParaSet_HAT600PT.info_Text.提示))
                     End Select
+                    If ComCmd.RemoteControl = 0 Then Exit Select
                     ' RemoteControl is a 1-based command index. With flag 0, function 5 sends
                     ' 0 to coil 15000 + index - 1. With -1, RemoteContorlValue goes to holding
                     ' register index - 1. Any other value sends &HFF00. Example: index 3 with
