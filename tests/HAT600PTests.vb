@@ -131,6 +131,35 @@ Public Class HAT600PTests
         Assert.Equal(typed, CInt(HAT660.Define_660.BigConfig_2000.ConfigList(10).IndataValue))
     End Sub
 
+    <Fact>
+    Public Sub The_language_pack_typed_for_a_HAT600PT_reaches_its_flash_through_its_own_work_loop()
+        Main.Show()
+        HAT600P.My.MyProject.Forms.FrmMain.TimerMain.Enabled = False
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PT, "HAT600PT", False)
+        ConnectStandIn("HAT600PT", 16400)
+        Common.ComCmd.ReadUcode = True : Common.WorkNum = 12
+        HAT600P.Define.CurrentContr.Main_Cycle()                            ' step 13: the device's character table
+        Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
+        Environment.SetEnvironmentVariable("USB_LINK_PORT", "16401")
+        Common.TCP_IP = False : Common.USB_Com = True                       ' the flash is written over USB
+        Main.写入语言包ToolStripMenuItem.PerformClick()
+        Common.fr.Controls.OfType(Of TextBox).Single.Lines = {"Mains OK", "Gen Run"}
+        Common.fr.Controls.OfType(Of Button).Single.PerformClick()
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}   ' closes "模块配置写入完成"
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.Close())
+        Common.WorkNum = 9
+        For i = 1 To 3
+            HAT600P.Define.CurrentContr.Main_Cycle()                        ' steps 10 to 12
+        Next
+        closer.Dispose()
+        Assert.False(Common.ComCmd.WriteLangString)
+        Assert.True(HAT600P.Mod_RWWord.ReadWriteZiKu(0, 9, &H8038000, 2)) ' the lock: the stand-in tells what was flashed
+        Dim line = StandIn.StandardOutput.ReadLineAsync()
+        Assert.True(line.Wait(5000))
+        Assert.Equal("flash: 40 bytes written FA-2D-FA-21-FA-29-FA-2E-FA-33-FA-00-FA-2F-FA-2B-FA-00-FA-00-" &
+                     "FA-27-FA-25-FA-2E-FA-00-FA-32-FA-35-FA-2E-FA-00-FA-00-FA-00", line.Result)
+    End Sub
+
     ''' <summary>Starts the device stand-in for a model on test ports and talks to it over Modbus TCP.</summary>
     Private Sub ConnectStandIn(ByVal model As String, ByVal port As Integer)
         Dim dir = Path.GetDirectoryName(New Uri(GetType(HAT600PTests).Assembly.CodeBase).LocalPath)

@@ -380,6 +380,8 @@ Partial Public Class FrmMain
             NorleNix.Common.fr = New HAT600Reserv1.Frm_WriteLanguage820
         ElseIf Define.InitValue(0) = "HAT660S" Or Define.InitValue(0) = "HAT660B" Or Define.InitValue(0) = "HAT660BI" Then
             NorleNix.Common.fr = New HAT660.Frm_WriteLanguage
+        ElseIf Define.InitValue(0) = "HAT600PT" Then
+            NorleNix.Common.fr = New HAT600PT.Frm_WriteLanguage
         Else
             ' This is the Visual Basic default instance of the form, not a new one; after it has
             ' been closed and disposed, the next access creates a fresh one.
