@@ -13,11 +13,14 @@ NotInheritable Class PrintConfig
         Dim n As Integer = 0
         Dim doc As New Printing.PrintDocument
         AddHandler doc.PrintPage, Sub(s As Object, e As Printing.PrintPageEventArgs)
-                                      Dim y As Single = e.MarginBounds.Top
+                                      ' The page is drawn in points (Mono's printing draws in points whatever the unit);
+                                      ' the margins are in hundredths of an inch.
+                                      e.Graphics.PageUnit = GraphicsUnit.Point
+                                      Dim y As Single = e.MarginBounds.Top * 0.72F
                                       Using f As New Font("宋体", 10)
-                                          While n < lines.Count And y + f.Height < e.MarginBounds.Bottom
-                                              e.Graphics.DrawString(lines(n), f, Brushes.Black, e.MarginBounds.Left, y)
-                                              y += f.Height
+                                          While n < lines.Count And y + f.GetHeight(e.Graphics) < e.MarginBounds.Bottom * 0.72F
+                                              e.Graphics.DrawString(lines(n), f, Brushes.Black, e.MarginBounds.Left * 0.72F, y)
+                                              y += f.GetHeight(e.Graphics)
                                               n += 1
                                           End While
                                       End Using
