@@ -61,7 +61,23 @@ Public Class Frm_Config
 
     Private Sub DataGridView1_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridView1.CellValueChanged
         Dim v As Double = Val(DataGridView1.Item(1, e.RowIndex).Value)
-        If Comm And First + e.RowIndex = PY_Module + 1 And v <> ModConfig(PY_Module + 1) Then WriteModaddr = CByte(v)
+        If Comm And First + e.RowIndex = PY_Module + 1 And v <> ModConfig(PY_Module + 1) Then
+            ' An address that is no byte goes no further: the cell shows the device's address again.
+            If v < 0 Or v > 255 Then DataGridView1.Item(1, e.RowIndex).Value = ModConfig(PY_Module + 1) Else WriteModaddr = CByte(v)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Enter ends the edit. Under Mono a key that comes while the work loop waits in DoEvents skips the
+    ''' grid's own Enter handling and reaches the edit box.
+    ''' </summary>
+    Private Sub DataGridView1_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DataGridView1.EditingControlShowing
+        RemoveHandler e.Control.KeyDown, AddressOf EditingControl_KeyDown
+        AddHandler e.Control.KeyDown, AddressOf EditingControl_KeyDown
+    End Sub
+
+    Private Sub EditingControl_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then DataGridView1.EndEdit()
     End Sub
 
     Private Sub Frm_Config_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.VisibleChanged
