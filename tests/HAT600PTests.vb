@@ -54,8 +54,8 @@ Public Class HAT600PTests
 
     <Fact>
     Public Sub A_tree_node_opens_its_page_inside_the_main_window()
+        Main.Show() ' Load takes the model of the settings
         Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
-        Main.Show()
         Main.TreeView1.SelectedNode = Main.TreeView1.Nodes.Find("发电机组设置", True)(0)
         Assert.IsType(Of HAT600P.Frm_Gen)(Common.fr)
         Assert.Same(Main, Common.fr.MdiParent)
@@ -64,8 +64,8 @@ Public Class HAT600PTests
 
     <Fact>
     Public Sub A_register_page_edits_the_configuration_that_Write_sends()
+        Main.Show() ' Load takes the model of the settings
         Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
-        Main.Show()
         Main.TreeView1.SelectedNode = Main.TreeView1.Nodes.Find("负载设置", True)(0)
         Dim grid As DataGridView = Common.fr.Controls.OfType(Of DataGridView).Single
         Assert.Equal("2803", CStr(grid.Item(0, 3).Value))
@@ -158,6 +158,29 @@ Public Class HAT600PTests
         Assert.True(line.Wait(5000))
         Assert.Equal("flash: 40 bytes written FA-2D-FA-21-FA-29-FA-2E-FA-33-FA-00-FA-2F-FA-2B-FA-00-FA-00-" &
                      "FA-27-FA-25-FA-2E-FA-00-FA-32-FA-35-FA-2E-FA-00-FA-00-FA-00", line.Result)
+    End Sub
+
+    ''' <summary>Prints to the PDF printer that .ci/run makes the default (cups-pdf, into /tmp/cups-pdf).</summary>
+    <Fact>
+    Public Sub Print_puts_every_line_of_the_configuration_on_a_page()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        Dim started = Date.Now, folder = Directory.CreateDirectory("/tmp/cups-pdf")
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}   ' closes "打印完毕"
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Text = HAT600P.Common.Info(HAT600P.ParaSet_HAT600PT.info_Text.提示)).ToList.ForEach(Sub(f) f.Close())
+        HAT600P.PrintConfig.Print()
+        closer.Dispose()
+        Dim text As String = ""
+        For i = 1 To 100                                                    ' cups-pdf writes the file a moment later
+            Threading.Thread.Sleep(200)
+            Dim pdf = folder.GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= started.AddSeconds(-1)).FirstOrDefault
+            If pdf Is Nothing Then Continue For
+            Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            text = p.StandardOutput.ReadToEnd() : p.WaitForExit()
+            If p.ExitCode = 0 Then Exit For
+        Next
+        Dim registers = text.Replace(vbFormFeed, "").Split({vbLf}, StringSplitOptions.None).Where(Function(l) l Like "#* = #*").Select(Function(l) CInt(l.Split(" "c)(0))).ToArray
+        Assert.Equal(HAT600P.Define.PY_Total, registers.Length)
+        Assert.Equal(registers.OrderBy(Function(r) r), registers)
     End Sub
 
     ''' <summary>Starts the device stand-in for a model on test ports and talks to it over Modbus TCP.</summary>
