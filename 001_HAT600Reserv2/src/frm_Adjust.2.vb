@@ -73,9 +73,9 @@ Partial Public Class frm_Adjust
         If RealTimeData(41) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
         ' Example: entering 50.0 with JZCSData(14) = 1000 and a reading of 500 gives 50.0 * 10 *
-        ' 1000 / 500 = 1000. Convert.ToUInt16 rounds to the nearest whole number, ties to even. It
-        ' throws OverflowException above 65535 or below zero, before the range check runs.
-        JZDataBuf(0) = System.Convert.ToUInt16((CDec(NumericUpDown18.Value) * 10) * JZCSData(14) / CDec(RealTimeData(41)))
+        ' 1000 / 500 = 1000. Convert.ToUInt16 rounds to the nearest whole number, ties to even. A
+        ' result above 65535 is held at 65535 so the range check rejects it; below zero it throws.
+        JZDataBuf(0) = System.Convert.ToUInt16(Math.Min((CDec(NumericUpDown18.Value) * 10) * JZCSData(14) / CDec(RealTimeData(41)), 65535D))
         ' The accepted band 700 to 1300 is 1000 plus or minus 30%, and 1000 is what the reset
         ' buttons write. A factor outside the band is never queued.
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
@@ -94,7 +94,7 @@ Partial Public Class frm_Adjust
 
         If RealTimeData(42) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = System.Convert.ToUInt16((CDec(NumericUpDown17.Value) * 10) * JZCSData(15) / CDec(RealTimeData(42)))
+        JZDataBuf(0) = System.Convert.ToUInt16(Math.Min((CDec(NumericUpDown17.Value) * 10) * JZCSData(15) / CDec(RealTimeData(42)), 65535D))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 15 + Addr_Adjust_9000
             Me.Err.SetError(Me.NumericUpDown17, "")
@@ -135,7 +135,7 @@ Partial Public Class frm_Adjust
         If RealTimeData(40) = 0 Then
             JZDataBuf(0) = 65535
         Else
-            JZDataBuf(0) = System.Convert.ToUInt16((CDec(NumericUpDown13.Value) * 10) * JZCSData(13) / CDec(RealTimeData(40)))
+            JZDataBuf(0) = System.Convert.ToUInt16(Math.Min((CDec(NumericUpDown13.Value) * 10) * JZCSData(13) / CDec(RealTimeData(40)), 65535D))
             If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
                 Me.Err.SetError(Me.NumericUpDown13, "")
             Else
@@ -150,7 +150,7 @@ Partial Public Class frm_Adjust
         If RealTimeData(41) = 0 Then
             JZDataBuf(1) = 65535
         Else
-            JZDataBuf(1) = System.Convert.ToUInt16((CDec(NumericUpDown18.Value) * 10) * JZCSData(14) / CDec(RealTimeData(41)))
+            JZDataBuf(1) = System.Convert.ToUInt16(Math.Min((CDec(NumericUpDown18.Value) * 10) * JZCSData(14) / CDec(RealTimeData(41)), 65535D))
             If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
                 Me.Err.SetError(Me.NumericUpDown18, "")
             Else
@@ -163,7 +163,7 @@ Partial Public Class frm_Adjust
         If RealTimeData(42) = 0 Then
             JZDataBuf(2) = 65535
         Else
-            JZDataBuf(2) = System.Convert.ToUInt16((CDec(NumericUpDown17.Value) * 10) * JZCSData(15) / CDec(RealTimeData(42)))
+            JZDataBuf(2) = System.Convert.ToUInt16(Math.Min((CDec(NumericUpDown17.Value) * 10) * JZCSData(15) / CDec(RealTimeData(42)), 65535D))
             If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
                 Me.Err.SetError(Me.NumericUpDown17, "")
             Else
@@ -190,7 +190,7 @@ Partial Public Class frm_Adjust
 
         If RealTimeData(80) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = System.Convert.ToUInt16((CDec(NumericUpDown14.Value) * 10) * JZCSData(17) / CDec(RealTimeData(80)))
+        JZDataBuf(0) = System.Convert.ToUInt16(Math.Min((CDec(NumericUpDown14.Value) * 10) * JZCSData(17) / CDec(RealTimeData(80)), 65535D))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 17 + Addr_Adjust_9000
             Me.Err.SetError(Me.NumericUpDown14, "")
@@ -220,7 +220,7 @@ Partial Public Class frm_Adjust
 
         If RealTimeData(80) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = System.Convert.ToUInt16((CDec(NumericUpDown14.Value) * 10) * JZCSData(17) / CDec(RealTimeData(80)))
+        JZDataBuf(0) = System.Convert.ToUInt16(Math.Min((CDec(NumericUpDown14.Value) * 10) * JZCSData(17) / CDec(RealTimeData(80)), 65535D))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 17 + Addr_Adjust_9000
         Else
