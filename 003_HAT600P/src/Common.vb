@@ -494,8 +494,8 @@ Module Common
             Dim ret As Boolean
             ret = TCPClient.Connect()
 
-            Com_Err = 0
-            OpenCom = True
+            Com_Err = Not ret
+            OpenCom = ret
             Exit Function
         End If
         If ComPort = "USB" Then
@@ -1077,6 +1077,7 @@ ReadWriteData_Error:
         Catch ex As Exception
             Com.DropDownWidth = MaxWidth
         End Try
+        g.Dispose()
     End Sub
 
     ''' <summary>
@@ -1231,6 +1232,7 @@ ReadWriteData_Error:
 
             Do
 ReadLabel:
+                rtn = False
                 ComCmd.WritePicture = False
                 Thread.Sleep(100)
                 If Com_Err Then GoTo ReadWriteData_Error
@@ -1371,7 +1373,7 @@ ReadLabel:
                 If USB_Com Then
                     Do While (True)
                         ' An all-zero reply is read once more after 200 ms. After 2 s with no
-                        ' report, the loop ends and the buffer is checked as it stands.
+                        ' report, the chunk is tried again.
                         If ReadReport(cArrBytesSend) Then
                             '处理LINUX系统读取存在全0的可能 
                             If cArrBytesSend(1) = 0 And cArrBytesSend(2) = 0 And cArrBytesSend(3) = 0 And cArrBytesSend(4) = 0 And cArrBytesSend(5) = 0 And cArrBytesSend(6) = 0 Then
@@ -1384,7 +1386,12 @@ ReadLabel:
                         Else
                             If ((Now.Ticks - Nums1) > 20000000) Then
                                 debugPrint("接收超时", False)
-                                Exit Do
+                                ReTryNum = ReTryNum - 1
+                                If ReTryNum > 0 Then
+                                    GoTo ReadLabel
+                                Else
+                                    GoTo ReadWriteData_Error
+                                End If
                             End If
                         End If
                     Loop
@@ -1595,10 +1602,10 @@ ReadWriteData_Error:
                 Dim j As Integer = System.Text.Encoding.Default.GetBytes(Left(sender.Text, i)).Length
                 If j = MaxByte Then
                     sender.Text = Left(sender.Text, i)
-                    Exit Sub
+                    Exit For
                 ElseIf j > MaxByte Then
                     sender.Text = Left(sender.Text, i - 1)
-                    Exit Sub
+                    Exit For
                 End If
             Next i
 
