@@ -58,7 +58,7 @@ Partial Public Class FrmMain
     Private Sub HAT660BToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HAT660BToolStripMenuItem.Click
         ' Only OK replaces the controller. Cancel leaves the tree, the labels and the
         ' communication state as they were.
-        If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
+        If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
             打印PToolStripMenuItem.Visible = False
             If fr IsNot Nothing Then
                 fr.Close()
@@ -80,7 +80,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub HAT660BIToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HAT660BIToolStripMenuItem.Click
-        If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
+        If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
             打印PToolStripMenuItem.Visible = False
             If fr IsNot Nothing Then
                 fr.Close()
@@ -99,7 +99,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub HAT660SToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HAT660SToolStripMenuItem.Click
-        If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
+        If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
             打印PToolStripMenuItem.Visible = False
             If fr IsNot Nothing Then
                 fr.Close()
@@ -118,7 +118,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub HAT600PTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HAT600PTToolStripMenuItem.Click, HAT600PTToolStripMenuItem1.Click
-        If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
+        If (MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok) Then
             打印PToolStripMenuItem.Visible = False
             If fr IsNot Nothing Then
                 fr.Close()

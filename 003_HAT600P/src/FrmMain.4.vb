@@ -106,7 +106,7 @@ Partial Public Class FrmMain
     ''' the HAT660 menu handlers do for theirs; ask shows the "new" confirmation first.
     ''' </summary>
     Friend Sub NewContr(ByVal id As Enum_ContrName, ByVal name As String, ByVal ask As Boolean)
-        If ask AndAlso MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
+        If ask AndAlso MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Common.Info(Parameter.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
         If fr IsNot Nothing Then fr.Close()
         InitValue(0) = name
         ContrConfigName = name
