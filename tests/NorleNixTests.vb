@@ -70,5 +70,11 @@ Public Class NorleNixTests
             s.OK_Button.PerformClick()
         End Using
         Assert.Equal("676869", Common.OperatePW(0, 0))
+        Common.OperatePW(0, 1) = "2"                                  ' the technician's rights 2 come back unchanged
+        Using s As New HAT600P.OperateSet
+            s.Show()
+            s.OK_Button.PerformClick()
+        End Using
+        Assert.Equal("2", CStr(Common.OperatePW(0, 1)))
     End Sub
 End Class

@@ -111,8 +111,8 @@ Public Class OperateSet
             CheckBox1.Checked = True
             CheckBox2.Checked = False
         ElseIf NorleNix.Common.OperatePW(0, 1) = 2 Then
-            CheckBox1.Checked = False
             CheckBox2.Checked = True
+            CheckBox1.Checked = False
         End If
     End Sub
 
