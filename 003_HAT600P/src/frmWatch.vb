@@ -342,6 +342,7 @@ Partial Public Class frmWatch
                 End If
             Else
                 Label57.Text = GetStr(UseStr.警告报警) + "(0)" '"警告(0)"
+                Label57.BackColor = Color.White
             End If
 
             ' The same list is reused for faults, so it must be cleared first or warnings would
@@ -394,6 +395,7 @@ Partial Public Class frmWatch
                 End If
             Else
                 Label10.Text = GetStr(UseStr.故障报警) + "(0)" '"故障(0)"
+                Label10.BackColor = Color.White
             End If
 
             ' The generator button captions are set only in STANDBY mode; in other modes they keep
