@@ -341,6 +341,7 @@ Public Class HAT600PT
 
         ' Cleared while the file is written and set again only after the writer closes.
         ReadValueFlag = False
+        Try
 
         fr.Enabled = False
         fr.Enabled = True
@@ -494,7 +495,9 @@ Public Class HAT600PT
             writer.Flush()
             bool = True
         End Using
-        ReadValueFlag = True
+        Finally
+            ReadValueFlag = True
+        End Try
         Return bool
     End Function
 
