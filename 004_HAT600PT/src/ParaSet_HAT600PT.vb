@@ -30,7 +30,7 @@ Module ParaSet_HAT600PT
     Public ACMainUse_TW() As String = {"S1優先", "S2優先"}
     Public ACMainUse_E() As String = {"S1 Master", "S2 Master"}
     Public ACSystemType_C() As String = {"S1市电S2发电", "S1发电S2市电", "S1市电S2市电", "S1发电S2发电"}
-    Public ACSystemType_TW() As String = {"S1市電S2發電", "S1發電S2市電", "S1市電S2市電", "S1發電S2市電"}
+    Public ACSystemType_TW() As String = {"S1市電S2發電", "S1發電S2市電", "S1市電S2市電", "S1發電S2發電"}
     Public ACSystemType_E() As String = {"S1Mains S2Gen", "S1Gen S2Mains", "S1Mains S2Mains", "S1Gen S2Gen"}
     Public ATSZTZF_C() As String = {"自投不自复", "自投自复"}
     Public ATSZTZF_TW() As String = {"自投不自復", "自投自復"}
@@ -129,7 +129,7 @@ Module ParaSet_HAT600PT
                                  "21號", "22號", "23號", "24號", "25號", "26號", "27號", "28號", "29號", "30號", _
                                  "31號"}
     Public Day_E() As String = {"1st", "2nd", "3rd", "4th", "5th", "6th", "7th", "8th", "9th", "10th", _
-                                "11th", "12st", "13nd", "14rd", "15th", "16th", "17th", "18th", "19th", "20th", _
+                                "11th", "12th", "13th", "14th", "15th", "16th", "17th", "18th", "19th", "20th", _
                                 "21st", "22nd", "23rd", "24th", "25th", "26th", "27th", "28th", "29th", "30th", _
                                 "31st"}
 
@@ -243,7 +243,7 @@ Module ParaSet_HAT600PT
     Public info_Text_E() As String = {"The communication failure!", "Read data failure!", "The download data failure!", "Document type mistake!", "Open the document come amiss!", "Info", "Warn", "Error", "The data reads to complete", "The data writes in to complete", "COM Err", _
      "COM OK", "This time operation will from delete all " & vbCrLf & "clearance logs thoroughly in the module, " & vbCrLf & "do you make sure to do like this?", "Character does not exist, please choose other characters!", "The error is too big, can not write!", " Critical failure ", " Warning alarm ", " ELRCTRICAL TRIP ", "About", "The options already exist.", _
      "You make sure config to write in the module? " & vbCrLf & "The not professional personnel pleases not the operation!", "Two input anticoincidence!", "Application is running ", "Do you make sure to exit the HAT600?", "The password err!", "Save completely!", "Save failure", "Save", "This operation will create new file. Are you sure to do like this?", _
-     "Print completely!", "Print fail!", "Read eventlog completely.", "Read eventlog Fail!", "Clear eventlog failed!", "Clear eventlog completely!", "Nothing to save!", "Save eventlog completely!", "Communication has been connected." & vbCrLf & _
+     "Print fail!", "Print completely!", "Read eventlog completely.", "Read eventlog Fail!", "Clear eventlog failed!", "Clear eventlog completely!", "Nothing to save!", "Save eventlog completely!", "Communication has been connected." & vbCrLf & _
      "Read the configuration or not?", "The GB document doesn't exist,please contact the manufacturer!", "Controller Description", "Please select the suitable model", "Writing failed! Remote configuration for the module is not permitted. ", "Operation failed! Remote control for the module is not permitted.", "Character library out of limit,some characters not written!"}
     ''' <summary>
     ''' Members take the default values 0 to 43 in declaration order and are used as indexes into
@@ -329,7 +329,7 @@ Module ParaSet_HAT600PT
                                  "21號", "22號", "23號", "24號", "25號", "26號", "27號", "28號", "29號", "30號", _
                                  "31號"}
     Public Str_Day_E() As String = {"1st", "2nd", "3rd", "4th", "5th", "6th", "7th", "8th", "9th", "10th", _
-                                    "11th", "12st", "13nd", "14rd", "15th", "16th", "17th", "18th", "19th", "20th", _
+                                    "11th", "12th", "13th", "14th", "15th", "16th", "17th", "18th", "19th", "20th", _
                                     "21st", "22nd", "23rd", "24th", "25th", "26th", "27th", "28th", "29th", "30th", _
                                     "31st"}
 
