@@ -272,7 +272,7 @@ UsbReTry:
             End If
             ' After a chunk, ByteStart and DataLeng move on by tmplen1 registers. ByteNum is
             ' cleared so the next reply length is recomputed.
-            If DataLeng > tmplen1 And FunNum <> 1 And FunNum <> 5 And FunNum <> 6 Then
+            If DataLeng > tmplen1 And FunNum = 3 Then
                 ByteStart += tmplen1
                 DataLeng -= tmplen1
                 ByteNum = 0
@@ -330,6 +330,7 @@ ErrProcess:
         TotalLen = ByteLen
         d = 0
         TotalDL = ByteLen
+        On Error GoTo ErrProcess
         Com_Hold = True
         Do
 
@@ -353,7 +354,7 @@ ErrProcess:
                 WorkMain_820.SetProgressBarValue(Value)
             End If
 UsbReTry:
-
+            Result = False
             ComCmd.WritePicture = False
             If Com_Err Then GoTo ErrProcess
             If FunNum = &H9 Then
@@ -442,7 +443,11 @@ UsbReTry:
                     End If
                     If (Now.Ticks - LongStart > 20 * 1000000) Then
                         debugPrint("接收超时", False)
-                        Exit Do
+                        ReTryNum -= 1
+                        If (ReTryNum > 0) Then
+                            GoTo UsbReTry
+                        End If
+                        GoTo ErrProcess
                     End If
                 Loop
             Else
@@ -707,10 +712,10 @@ ErrProcess:
                 str = System.Text.Encoding.Default.GetBytes(Left(sender.Text, i)).Length
                 If str = MaxByte Then
                     sender.Text = Left(sender.Text, i)
-                    Exit Sub
+                    Exit For
                 ElseIf str > MaxByte Then
                     sender.Text = Left(sender.Text, i - 1)
-                    Exit Sub
+                    Exit For
                 End If
             Next
         End If
