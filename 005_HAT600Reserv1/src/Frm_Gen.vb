@@ -187,6 +187,7 @@ Public Class Frm_Gen
 
     Private Sub EditConfig_4_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_4.CValueChange, EditConfig_12.CValueChange
         Me.EditConfig_4.CView = NorleNix.SharedFun.DisplayTime_min(Me.EditConfig_4.CValue)
+        Me.EditConfig_12.CView = NorleNix.SharedFun.DisplayTime_min(Me.EditConfig_12.CValue)
     End Sub
 
     ''' <summary>
