@@ -102,10 +102,10 @@ Module    Mod_Event
             Return True
         End If
 
-        ReDim EventRecord(TotalNum - 1)
         ' Records start right after the two header words and are read in one request of 19 words
         ' each; for example, 200 records take 3800 words.
         If ReadWriteData(ModAddr, 3, EventAddr + 2, NeedLen * TotalNum, 0, 10, 90) = False Then Return False
+        ReDim EventRecord(TotalNum - 1)
         i = 0
         For Startindex = 0 To (TotalNum * NeedLen - 1) Step NeedLen
 
