@@ -235,6 +235,7 @@ Partial Public Class frm_Adjust
     End Sub
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         ShowPassWordInPutAdjust()
+        If ComCmd.WriteJZData Then Exit Sub
         If (RealTimeData(20) = 0) Or (JZCSFlag = False) Then Exit Sub
         ReDim JZDataBuf(0)
         ' This factor goes to offset +4, the same address as slot 0 of S2's Set All batch.
