@@ -160,14 +160,14 @@ Public Class Frm_Data
                 ' characters, so PadRight(8 - 4 + 2 = 6) adds 4 spaces for 8 bytes.
                 Dim len2 As Integer = System.Text.Encoding.Default.GetBytes(s).Length
                 If i = 0 Then
-                    Print(Writer, DataGridView1.Columns(i).HeaderText.PadRight(8 - len2 + Len(s)))
+                    Print(Writer, s.PadRight(8 - len2 + Len(s)))
                 Else
                     ' The two voltage state columns get 18 bytes, column 0 gets 8 and every other
                     ' column gets 10. The data rows below use the same widths.
                     If i = ColumnS1电压情况.Index Or i = ColumnS2电压情况.Index Then
-                        Print(Writer, DataGridView1.Columns(i).HeaderText.PadRight(18 - len2 + Len(s)))
+                        Print(Writer, s.PadRight(18 - len2 + Len(s)))
                     Else
-                        Print(Writer, DataGridView1.Columns(i).HeaderText.PadRight(10 - len2 + Len(s)))
+                        Print(Writer, s.PadRight(10 - len2 + Len(s)))
                     End If
                 End If
             Next
