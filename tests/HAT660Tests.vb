@@ -335,7 +335,8 @@ Public Class HAT660Tests
             Dim chart = f.Controls.OfType(Of AxTeeChart.AxTChart).Single
             Assert.Equal("UB1", chart.Series(1).Title)
             Assert.Equal(129.0, chart.Series(1).PointValue(19))
-            Assert.Equal(-18.0, chart.Axis.Left.Minimum, 3)
+            Assert.Equal(-1, s.Series2)                         ' ticking a saved row on load takes no second slot
+            Assert.Equal(-22.0, chart.Axis.Left.Minimum, 3)
             Assert.Equal(330.0, chart.Axis.Left.Maximum, 3)
         End Using
     End Sub

@@ -5,6 +5,7 @@ Public Class Frm_ReadLog
     Dim FileName As String
     Dim MinY, MaxY As Integer
     Dim DisplayData(,) As Double
+    Dim Restoring As Boolean
     Private Sub Frm_ReadLog_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The caller must put a Double(,) in Tag before the form loads. Row i holds the readings
         ' for list item i, and each column is one sample.
@@ -35,6 +36,7 @@ Public Class Frm_ReadLog
             My.Settings.Save()
         End If
 
+        Restoring = True
         Try
             ' -1 means the slot is empty.
             If My.Settings.Series0 <> -1 Then '线程0有数据
@@ -67,12 +69,22 @@ Public Class Frm_ReadLog
                 Me.AxTChart1.Series(2).Clear()
             End If
         Catch ex As Exception
-            ' A saved index past the end of the list throws here. The slots then fall back to the
-            ' first three items, but this load does not redraw them.
-            My.Settings.Series0 = 0
-            My.Settings.Series1 = 1
-            My.Settings.Series2 = 2
+            ' A saved index past the end of the list throws here. The slots are then emptied and
+            ' saved, every item is unticked and every series is cleared.
+            My.Settings.Series0 = -1
+            My.Settings.Series1 = -1
+            My.Settings.Series2 = -1
+            My.Settings.Save()
+            For Each ResetItem As ListViewItem In Me.ListView1.Items
+                ResetItem.Checked = False
+            Next
+            For SeriesIndex As Integer = 0 To 2
+                Me.AxTChart1.Series(SeriesIndex).Active = False
+                Me.AxTChart1.Series(SeriesIndex).Clear()
+            Next
         End Try
+        Restoring = False
+        SetTChart_MaxMin()
 
 
         ' With no curve chosen, Series0 stays active but empty, so the chart still shows fixed
@@ -90,6 +102,7 @@ Public Class Frm_ReadLog
     End Sub
 #Region "ListView1"
     Private Sub ListView1_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles ListView1.ItemChecked
+        If Restoring Then Exit Sub
         Me.ListView1.SelectedItems.Clear()
 
         e.Item.Selected = True
@@ -188,6 +201,7 @@ Public Class Frm_ReadLog
     Private Sub SetTChart_MaxMin()
         Dim Index As Integer
 
+        If Restoring Then Exit Sub
         If IsNothing(DisplayData) Then Exit Sub
         If DisplayData.Length = 0 Then Exit Sub
 
@@ -223,11 +237,11 @@ Public Class Frm_ReadLog
             End If
         Next
 
-        ' With data from 50 to 1200, MinY stays 0 and becomes -20, so the axis runs from -18 to
-        ' 1320. With data from 0 to 250, the axis runs from -18 to 330.
+        ' With data from 50 to 1200, MinY stays 0 and becomes -20, so the axis runs from -22 to
+        ' 1320. With data from 0 to 250, the axis runs from -22 to 330.
         If MinY = 0 Then MinY = -20
         If MaxY < 300 Then MaxY = 300
-        Me.AxTChart1.Axis.Left.SetMinMax(MinY * 0.9, MaxY * 1.1)
+        Me.AxTChart1.Axis.Left.SetMinMax(MinY * 1.1, MaxY * 1.1)
         ' Only samples -1 to 20 are in view, whatever the row length.
         Me.AxTChart1.Axis.Bottom.SetMinMax(-1, 20)
 
