@@ -130,8 +130,12 @@ Public Class HAT660Tests
                 Assert.True(Common.TCPClient.Connect())
                 Do While Common.TCPClient.AsynConnecting : Threading.Thread.Sleep(20) : Loop
                 Common.ProgressBar = New ToolStripProgressBar
-                ' one record: fault 3 (S2 open failure) on 2026-12-15 08:30:45 with UA1 = 230 V
-                Assert.True(New BigConfig({1, 1, (2 << 8) Or 3, (12 << 8) Or 26, (8 << 8) Or 15, (45 << 8) Or 30, 230}, 10000, 7, "log").WriteConfig(0, 0))
+                ' two records of 19 words, oldest first: an operation (3, 11: 遥控操作MS1合闸), then fault 3 (S2 open
+                ' failure) on 2026-12-15 08:30:45 with UA1 = 230 V
+                Dim words(25) As UShort
+                words(0) = 2 : words(1) = 1 : words(2) = (3 << 8) Or 11
+                Array.Copy(New UShort() {(2 << 8) Or 3, (12 << 8) Or 26, (8 << 8) Or 15, (45 << 8) Or 30, 230}, 0, words, 21, 5)
+                Assert.True(New BigConfig(words, 10000, words.Length, "log").WriteConfig(0, 0))
                 Dim contr As New HAT660.HAT660("HAT660S")
                 Dim page As New HAT660.Frm_Event
                 Common.fr = page
@@ -153,6 +157,7 @@ Public Class HAT660Tests
                 Assert.Equal("S2分闸失败", r.EventItem)
                 Assert.Equal("2026-12-15 08:30:45", r.EventTime)
                 Assert.Equal("230", r.VA1)
+                Assert.Equal("遥控操作MS1合闸", HAT660.Mod_Event.EventRecord(1).EventItem)
                 Dim grid = page.Controls.OfType(Of DataGridView).Single
                 Assert.Equal("S2分闸失败", grid.Rows(0).Cells(1).Value)
                 page.Close()

@@ -72,10 +72,10 @@ Module Mod_Event
             ReDim EventRecord(0)
             Return True
         End If
-        ReDim EventRecord(EventNum - 1)
         ' The records start right after the two header registers. For example, 10 records read 190
         ' registers. EventLen * EventNum is Short, so the product must stay below 32768.
         If Not Common_660.ReadWriteData(NorleNix.Common.ModAddr, 3, EventAddr + 2, EventLen * EventNum, 0, 10, 90) Then Return False
+        ReDim EventRecord(EventNum - 1)
         j = 0
         For i = 0 To EventNum * EventLen - 1 Step EventLen          ''前一半个字节为类型，低一半事件号
             ' The high byte of the first register is the event type. The low byte indexes that
@@ -88,6 +88,8 @@ Module Mod_Event
                     EventRecord(j).EventItem = Common_660.GetDisplayStr(警告_Info_C, 警告_Info_TW, 警告_Info_E, InData(i + CType(Event_Index.事件, UInt16)) And &HFF)
                 Case 2
                     EventRecord(j).EventItem = Common_660.GetDisplayStr(故障_Info__C, 故障_Info_TW, 故障_Info_E, InData(i + CType(Event_Index.事件, UInt16)) And &HFF)
+                Case 3
+                    EventRecord(j).EventItem = Common_660.GetDisplayStr(操作_Info_C, 操作_Info_TW, 操作_Info_E, InData(i + CType(Event_Index.事件, UInt16)) And &HFF)
             End Select
             With EventRecord(j)
                 ' Each time register holds two fields: low byte then high byte. 年月 is year then
