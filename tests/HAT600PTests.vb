@@ -156,8 +156,8 @@ Public Class HAT600PTests
         Assert.True(HAT600P.Mod_RWWord.ReadWriteZiKu(0, 9, &H8038000, 2)) ' the lock: the stand-in tells what was flashed
         Dim line = StandIn.StandardOutput.ReadLineAsync()
         Assert.True(line.Wait(5000))
-        Assert.Equal("flash: 40 bytes written FA-2D-FA-21-FA-29-FA-2E-FA-33-FA-00-FA-2F-FA-2B-FA-00-FA-00-" &
-                     "FA-27-FA-25-FA-2E-FA-00-FA-32-FA-35-FA-2E-FA-00-FA-00-FA-00", line.Result)
+        Assert.Equal("flash: 40 bytes written FA-2D-FA-41-FA-49-FA-4E-FA-53-FA-00-FA-2F-FA-2B-FA-00-FA-00-" &
+                     "FA-27-FA-45-FA-4E-FA-00-FA-32-FA-55-FA-4E-FA-00-FA-00-FA-00", line.Result)
     End Sub
 
     ''' <summary>Prints to the PDF printer that .ci/run makes the default (cups-pdf, into /tmp/cups-pdf).</summary>
@@ -225,10 +225,12 @@ Public Class HAT600PTests
         Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
         ConnectStandIn("HAT600PS", 15712)
         Assert.True(HAT600P.Common.ReadWriteData(1, 6, 2400, 33))      ' genset start delay
+        Assert.True(HAT600P.Common.ReadWriteData(1, 6, 3424, &HFA41))  ' description 1 ends "A" and half a two-byte code
         RunUntilDone(Common.ComCmd.RConfig, 3)
         Assert.False(Common.ComCmd.RConfig)
         Assert.Equal(33, CInt(HAT600P.Define.IndataConfig(HAT600P.Define.PY_Gens)))
         Assert.Equal(1234, CInt(HAT600P.Define.IndataConfig(234)))     ' the device password stays hidden
+        Assert.Equal("A", HAT600P.Define.Config_string.控制器描述1)
         Common.TCPClient.DisConnect() : Common.TCPClient = Nothing
     End Sub
 
