@@ -517,8 +517,8 @@ Module ParaSet_660
                                            , "19號", "20號", "21號", "22號", "23號", "24號" _
                                            , "25號", "26號", "27號", "28號", "29號", "30號", "31號"}
     Public Day_E() As String = New String() {"1st", "2nd", "3rd", "4th", "5th", "6th" _
-                                           , "7th", "8th", "9th", "10th", "11th", "12st" _
-                                           , "13nd", "14rd", "15th", "16th", "17th", "18th" _
+                                           , "7th", "8th", "9th", "10th", "11th", "12th" _
+                                           , "13th", "14th", "15th", "16th", "17th", "18th" _
                                            , "19th", "20th", "21st", "22nd", "23rd", "24th" _
                                            , "25th", "26th", "27th", "28th", "29th", "30th", "31st"}
 
@@ -786,7 +786,7 @@ Module ParaSet_660
                                                   "Print Error!", "User defined labels of the following new characters, you can write " & vbCrLf & "through USB connection, or you choose another character instead of.", "Input display string as:Maintenance Time.", _
                                                   "Input output remark,as:Preheat", "Please select the suitable model", "Ensure sensor COM was soundly grounded!", "File error,please contact the manufacturer", "The module's test software has not been upload yet.", _
                                                   "Network Timeout", "Enter remarks(e.g. Bus Closed Failure).", "Trip Alarm", "Module Status", "Input display string", "Confirmed to delete?", "Please input curve name", _
-                                                  "X coordinate value of the point is not less than the previous", "Confirmed to delete?", "Picture only can be written in via USB connection.", "Communication has been connected." & vbCrLf & "Read the configuration or not?", "Only half line text can be placed!", "Save failure"}
+                                                  "X coordinate value of the point cannot be less than the previous", "Confirmed to delete?", "Picture only can be written in via USB connection.", "Communication has been connected." & vbCrLf & "Read the configuration or not?", "Only half line text can be placed!", "Save failure"}
     ''' <summary>
     ''' Enum members count from 0 in declaration order, and each value is the index of its message
     ''' in info_Text_C, info_Text_TW and info_Text_E. All four hold 74 items, so the last index is
@@ -910,8 +910,8 @@ Module ParaSet_660
                                                         "25號", "26號", "27號", "28號", "29號", "30號", "31號"}
 
     Public Str_Day_E() As String = New String() {"1st", "2nd", "3rd", "4th", "5th", "6th", _
-                                                      "7th", "8th", "9th", "10th", "11th", "12st", _
-                                                       "13nd", "14rd", "15th", "16th", "17th", "18th", _
+                                                      "7th", "8th", "9th", "10th", "11th", "12th", _
+                                                       "13th", "14th", "15th", "16th", "17th", "18th", _
                                                         "19th", "20th", "21st", "22nd", "23rd", "24th", _
                                                         "25th", "26th", "27th", "28th", "29th", "30th", "31st"}
 
