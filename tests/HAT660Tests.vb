@@ -70,6 +70,15 @@ Public Class HAT660Tests
             contr.TreeViewEvents(New TreeViewEventArgs(New TreeNode("数据校准") With {.Name = "数据校准"}))
             Assert.IsType(Of HAT660.frmAdjust)(Common.fr)
             Assert.True(Common.ComCmd.ReadJZData)
+            ' 230 V entered against a live reading of 1 V: the factor is far out of band, so it is refused and nothing is queued
+            Dim page = CType(Common.fr, HAT660.frmAdjust)
+            HAT660.Define_660.RealTimeData(3) = 1 : HAT660.Define_660.JZCSData(7) = 1000 : Common.JZCSFlag = True : Common.ComCmd.WriteJZData = 0
+            page.NumericUpDown1.Value = 230
+            Dim closer As New Timer With {.Interval = 200, .Enabled = True}   ' closes "误差太大"
+            AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.Close())
+            page.Button1.PerformClick()
+            closer.Dispose()
+            Assert.Equal(0, CInt(Common.ComCmd.WriteJZData))
         Finally
             Common.fr.Close()
             Common.fr = Nothing

@@ -219,9 +219,9 @@ Partial Public Class frmAdjust
         ReDim JZDataBuf(0)
         ' The factor is the entered reference times JZCSData(7), divided by the reading shown in
         ' Label111. For example, if JZCSData(7) is 1000, entering 231 against a reading of 220
-        ' gives 1050. Converting to UShort rounds the result, and a result outside 0..65535 raises
-        ' an overflow before the range check.
-        JZDataBuf(0) = CType(CType(NumericUpDown1.Value, Decimal) * JZCSData(7) / RealTimeData(3), UShort)
+        ' gives 1050. Converting to UShort rounds the result, and a result outside 0..65535 is held
+        ' at the nearer end so that the range check rejects it.
+        JZDataBuf(0) = CType(Math.Min(Math.Max(CType(NumericUpDown1.Value, Decimal) * JZCSData(7) / RealTimeData(3), 0), 65535), UShort)
         ' Only factors from 700 to 1300 are written. Anything outside that range gets a message
         ' and is not sent.
         If (JZDataBuf(0) >= 700) And (JZDataBuf(0) <= 1300) Then
