@@ -259,6 +259,7 @@ Partial Public Class frmAdjust
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         ' Like the other handlers, this one queues 9004 with a one-word buffer, and 9004 pairs
         ' with JZCSData(4).
+        If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(20) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
         JZDataBuf(0) = CInt(NumericUpDown10.Value * JZCSData(4) / RealTimeData(20))
