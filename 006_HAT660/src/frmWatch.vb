@@ -295,6 +295,7 @@ Partial Public Class frmWatch
             End If
         Else
             Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+            Label57.BackColor = Color.White
         End If
 
 
@@ -381,6 +382,7 @@ Partial Public Class frmWatch
             End If
         Else
             Label10.Text = GetStr(UseStr.故障报警) & "(0)"
+            Label10.BackColor = Color.White
         End If
 
         ' Input functions come from every second entry of BigConfig_3000, indices 0 to 12, for
