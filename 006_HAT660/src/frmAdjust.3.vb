@@ -14,7 +14,7 @@ Partial Public Class frmAdjust
         ' JZCSData(8) = 1000 and live reading 220 give 1045.45, stored as 1045. A very small live
         ' reading can push the quotient past the Integer range, and then CInt throws instead of
         ' being caught by the range check.
-        JZDataBuf(0) = CInt(NumericUpDown2.Value * JZCSData(8) / RealTimeData(4))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown2.Value * JZCSData(8) / RealTimeData(4), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ' The command number is 9000 plus the JZCSData index used in the ratio, here 8. Every
             ' single-value handler on this form keeps that pairing.
@@ -31,7 +31,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(5) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = CInt(NumericUpDown3.Value * JZCSData(9) / RealTimeData(5))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown3.Value * JZCSData(9) / RealTimeData(5), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9009
             Err.SetError(NumericUpDown3, "")
@@ -86,7 +86,7 @@ Partial Public Class frmAdjust
         If RealTimeData(3) = 0 Then
             JZDataBuf(6) = &HFFFF
         Else
-            JZDataBuf(6) = CInt(NumericUpDown1.Value * JZCSData(7) / RealTimeData(3))
+            JZDataBuf(6) = CInt(Math.Min(NumericUpDown1.Value * JZCSData(7) / RealTimeData(3), 65535))
             If JZDataBuf(6) >= 700 And JZDataBuf(6) <= 1300 Then
                 Err.SetError(NumericUpDown1, "")
             Else
@@ -103,7 +103,7 @@ Partial Public Class frmAdjust
         If RealTimeData(4) = 0 Then
             JZDataBuf(7) = &HFFFF
         Else
-            JZDataBuf(7) = CInt(NumericUpDown2.Value * JZCSData(8) / RealTimeData(4))
+            JZDataBuf(7) = CInt(Math.Min(NumericUpDown2.Value * JZCSData(8) / RealTimeData(4), 65535))
             If JZDataBuf(7) >= 700 And JZDataBuf(7) <= 1300 Then
                 Err.SetError(NumericUpDown2, "")
             Else
@@ -116,7 +116,7 @@ Partial Public Class frmAdjust
         If RealTimeData(5) = 0 Then
             JZDataBuf(8) = &HFFFF
         Else
-            JZDataBuf(8) = CInt(NumericUpDown3.Value * JZCSData(9) / RealTimeData(5))
+            JZDataBuf(8) = CInt(Math.Min(NumericUpDown3.Value * JZCSData(9) / RealTimeData(5), 65535))
             If JZDataBuf(8) >= 700 And JZDataBuf(8) <= 1300 Then
                 Err.SetError(NumericUpDown3, "")
             Else
@@ -136,7 +136,7 @@ Partial Public Class frmAdjust
         If RealTimeData(0) = 0 Then
             JZDataBuf(0) = &HFFFF
         Else
-            JZDataBuf(0) = CInt(NumericUpDown4.Value * JZCSData(1) / RealTimeData(0))
+            JZDataBuf(0) = CInt(Math.Min(NumericUpDown4.Value * JZCSData(1) / RealTimeData(0), 65535))
             If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown4, "")
             Else
@@ -148,7 +148,7 @@ Partial Public Class frmAdjust
         If RealTimeData(1) = 0 Then
             JZDataBuf(1) = &HFFFF
         Else
-            JZDataBuf(1) = CInt(NumericUpDown5.Value * JZCSData(2) / RealTimeData(1))
+            JZDataBuf(1) = CInt(Math.Min(NumericUpDown5.Value * JZCSData(2) / RealTimeData(1), 65535))
             If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown5, "")
             Else
@@ -161,7 +161,7 @@ Partial Public Class frmAdjust
         If RealTimeData(2) = 0 Then
             JZDataBuf(2) = &HFFFF
         Else
-            JZDataBuf(2) = CInt(NumericUpDown6.Value * JZCSData(3) / RealTimeData(2))
+            JZDataBuf(2) = CInt(Math.Min(NumericUpDown6.Value * JZCSData(3) / RealTimeData(2), 65535))
             If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown6, "")
             Else
@@ -182,7 +182,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(0) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = CInt(NumericUpDown4.Value * JZCSData(1) / RealTimeData(0))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown4.Value * JZCSData(1) / RealTimeData(0), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9001
             Err.SetError(NumericUpDown4, "")
@@ -195,7 +195,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(1) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = CInt(NumericUpDown5.Value * JZCSData(2) / RealTimeData(1))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown5.Value * JZCSData(2) / RealTimeData(1), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9002
             Err.SetError(NumericUpDown5, "")
@@ -208,7 +208,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(2) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = CInt(NumericUpDown6.Value * JZCSData(3) / RealTimeData(2))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown6.Value * JZCSData(3) / RealTimeData(2), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9003
             Err.SetError(NumericUpDown6, "")
@@ -221,7 +221,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(23) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = CInt(NumericUpDown7.Value * JZCSData(10) / RealTimeData(23))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown7.Value * JZCSData(10) / RealTimeData(23), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9010
             Err.SetError(NumericUpDown7, "")
@@ -234,7 +234,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(24) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = CInt(NumericUpDown12.Value * JZCSData(11) / RealTimeData(24))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown12.Value * JZCSData(11) / RealTimeData(24), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9011
             Err.SetError(NumericUpDown12, "")
@@ -247,7 +247,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(25) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = CInt(NumericUpDown11.Value * JZCSData(12) / RealTimeData(25))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown11.Value * JZCSData(12) / RealTimeData(25), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9012
             Err.SetError(NumericUpDown11, "")
@@ -262,7 +262,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(20) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = CInt(NumericUpDown10.Value * JZCSData(4) / RealTimeData(20))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown10.Value * JZCSData(4) / RealTimeData(20), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9004
             Err.SetError(NumericUpDown10, "")
@@ -275,7 +275,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(21) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = CInt(NumericUpDown9.Value * JZCSData(5) / RealTimeData(21))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown9.Value * JZCSData(5) / RealTimeData(21), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9005
             Err.SetError(NumericUpDown9, "")
@@ -288,7 +288,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData Then Exit Sub
         If RealTimeData(22) = 0 Or JZCSFlag = 0 Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = CInt(NumericUpDown8.Value * JZCSData(6) / RealTimeData(22))
+        JZDataBuf(0) = CInt(Math.Min(NumericUpDown8.Value * JZCSData(6) / RealTimeData(22), 65535))
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9006
             Err.SetError(NumericUpDown8, "")
@@ -310,7 +310,7 @@ Partial Public Class frmAdjust
         If RealTimeData(23) = 0 Then
             JZDataBuf(6) = &HFFFF
         Else
-            JZDataBuf(6) = CInt(NumericUpDown7.Value * JZCSData(10) / RealTimeData(23))
+            JZDataBuf(6) = CInt(Math.Min(NumericUpDown7.Value * JZCSData(10) / RealTimeData(23), 65535))
             If JZDataBuf(6) >= 700 And JZDataBuf(6) <= 1300 Then
                 Err.SetError(NumericUpDown7, "")
             Else
@@ -324,7 +324,7 @@ Partial Public Class frmAdjust
         If RealTimeData(24) = 0 Then
             JZDataBuf(7) = &HFFFF
         Else
-            JZDataBuf(7) = CInt(NumericUpDown12.Value * JZCSData(11) / RealTimeData(24))
+            JZDataBuf(7) = CInt(Math.Min(NumericUpDown12.Value * JZCSData(11) / RealTimeData(24), 65535))
             If JZDataBuf(7) >= 700 And JZDataBuf(7) <= 1300 Then
                 Err.SetError(NumericUpDown12, "")
             Else
@@ -337,7 +337,7 @@ Partial Public Class frmAdjust
         If RealTimeData(25) = 0 Then
             JZDataBuf(8) = &HFFFF
         Else
-            JZDataBuf(8) = CInt(NumericUpDown11.Value * JZCSData(12) / RealTimeData(25))
+            JZDataBuf(8) = CInt(Math.Min(NumericUpDown11.Value * JZCSData(12) / RealTimeData(25), 65535))
             If JZDataBuf(8) >= 700 And JZDataBuf(8) <= 1300 Then
                 Err.SetError(NumericUpDown11, "")
             Else
@@ -356,7 +356,7 @@ Partial Public Class frmAdjust
         If RealTimeData(20) = 0 Then
             JZDataBuf(0) = &HFFFF
         Else
-            JZDataBuf(0) = CInt(NumericUpDown10.Value * JZCSData(4) / RealTimeData(20))
+            JZDataBuf(0) = CInt(Math.Min(NumericUpDown10.Value * JZCSData(4) / RealTimeData(20), 65535))
             If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown10, "")
             Else
@@ -368,7 +368,7 @@ Partial Public Class frmAdjust
         If RealTimeData(21) = 0 Then
             JZDataBuf(1) = &HFFFF
         Else
-            JZDataBuf(1) = CInt(NumericUpDown9.Value * JZCSData(5) / RealTimeData(21))
+            JZDataBuf(1) = CInt(Math.Min(NumericUpDown9.Value * JZCSData(5) / RealTimeData(21), 65535))
             If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown9, "")
             Else
@@ -381,7 +381,7 @@ Partial Public Class frmAdjust
         If RealTimeData(22) = 0 Then
             JZDataBuf(2) = &HFFFF
         Else
-            JZDataBuf(2) = CInt(NumericUpDown8.Value * JZCSData(6) / RealTimeData(22))
+            JZDataBuf(2) = CInt(Math.Min(NumericUpDown8.Value * JZCSData(6) / RealTimeData(22), 65535))
             If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown8, "")
             Else

@@ -210,7 +210,7 @@ Partial Public Class frmAdjust
         ' The factor is entered value × 10 × stored factor ÷ live reading. For example, 500
         ' entered, stored 1000 and reading 5000 give 500 × 10 × 1000 / 5000 = 1000. The window
         ' below accepts 700 to 1300 around the default of 1000.
-        JZDataBuf(0) = NumericUpDown13.Value * 10 * JZCSData(13) / RealTimeData(40)
+        JZDataBuf(0) = Math.Min(NumericUpDown13.Value * 10 * JZCSData(13) / RealTimeData(40), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ' Only an in-range factor is queued. Out of range, the buffer keeps the rejected
             ' value, but no code is set, so nothing is written.
@@ -227,7 +227,7 @@ Partial Public Class frmAdjust
         If RealTimeData(41) = 0 Or Not NorleNix.Common.JZCSFlag Then Return
         ReDim JZDataBuf(0)
         ' Same formula as I1, using stored factor 14 and reading 41. Queued under 9014.
-        JZDataBuf(0) = NumericUpDown18.Value * 10 * JZCSData(14) / RealTimeData(41)
+        JZDataBuf(0) = Math.Min(NumericUpDown18.Value * 10 * JZCSData(14) / RealTimeData(41), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9014
             Err.SetError(NumericUpDown18, "")
@@ -240,7 +240,7 @@ Partial Public Class frmAdjust
         If RealTimeData(42) = 0 Or Not NorleNix.Common.JZCSFlag Then Return
         ReDim JZDataBuf(0)
         ' Same formula as I1, using stored factor 15 and reading 42. Queued under 9015.
-        JZDataBuf(0) = NumericUpDown17.Value * 10 * JZCSData(15) / RealTimeData(42)
+        JZDataBuf(0) = Math.Min(NumericUpDown17.Value * 10 * JZCSData(15) / RealTimeData(42), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9015
             Err.SetError(NumericUpDown17, "")
@@ -270,7 +270,7 @@ Partial Public Class frmAdjust
         If RealTimeData(40) = 0 Then
             JZDataBuf(0) = &HFFFF
         Else
-            JZDataBuf(0) = NumericUpDown13.Value * 10 * JZCSData(13) / RealTimeData(40)
+            JZDataBuf(0) = Math.Min(NumericUpDown13.Value * 10 * JZCSData(13) / RealTimeData(40), 65535)
             If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown13, "")
             Else
@@ -285,7 +285,7 @@ Partial Public Class frmAdjust
         If RealTimeData(41) = 0 Then
             JZDataBuf(1) = &HFFFF
         Else
-            JZDataBuf(1) = NumericUpDown18.Value * 10 * JZCSData(14) / RealTimeData(41)
+            JZDataBuf(1) = Math.Min(NumericUpDown18.Value * 10 * JZCSData(14) / RealTimeData(41), 65535)
             If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown18, "")
             Else
@@ -298,7 +298,7 @@ Partial Public Class frmAdjust
         If RealTimeData(42) = 0 Then
             JZDataBuf(2) = &HFFFF
         Else
-            JZDataBuf(2) = NumericUpDown17.Value * 10 * JZCSData(15) / RealTimeData(42)
+            JZDataBuf(2) = Math.Min(NumericUpDown17.Value * 10 * JZCSData(15) / RealTimeData(42), 65535)
             If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown17, "")
             Else
