@@ -183,7 +183,7 @@ L11:
 
         If ByteNum = 0 Then
             ReadWriteData = ComChkRight
-            Exit Function
+            GoTo L1
         End If
 
         If NorleNix.Common.TCP_IP = False Then ReDim ComData(ByteNum - 1)
@@ -281,7 +281,7 @@ L0:
         ' Moves on to the next chunk: 250 registers over serial go out as 100, 100 and 50 at
         ' offsets 0, 100 and 200. ByteNum is cleared so the reply length of the shorter last chunk
         ' is computed again.
-        If DataLeng > UnitLen And FunNum <> &H1 And FunNum <> &H5 And FunNum <> &H6 Then
+        If DataLeng > UnitLen And FunNum = &H3 Then
             DataCount = DataCount + UnitLen
             DataLeng = DataLeng - UnitLen
             ByteNum = 0
@@ -359,6 +359,7 @@ L10:
         End If
 
 L11:
+        CRC_OK = False
         NorleNix.Common.ComCmd.WritePicture = False
         If NorleNix.Common.Com_Err Then GoTo L12
         If FunNum = &H9 Then
@@ -446,7 +447,9 @@ L11:
                 End If
                 If Now.Ticks - Begin_Time > 20000000 Then
                     NorleNix.Common.debugPrint("接收超时")
-                    GoTo L0
+                    ReTryNum -= 1
+                    If ReTryNum > 0 Then GoTo L11
+                    GoTo L12
                 End If
             Loop While True
         Else
