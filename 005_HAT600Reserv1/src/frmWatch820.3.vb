@@ -285,8 +285,7 @@ Partial Public Class frmWatch820
                 Next
             End If
             ' While warnings exist, the header swaps between yellow and white on each tick, so it
-            ' blinks at the timer interval. With no warnings, only the text is reset and the back
-            ' colour is left as it was.
+            ' blinks at the timer interval. With no warnings, the text and the back colour are reset.
             If ListBox1.Items.Count > 0 Then
                 Label57.Text = GetStr(UseStr.警告报警) & "(" & ListBox1.Items.Count & ")"
                 If Label57.BackColor <> Color.Yellow Then
@@ -296,6 +295,7 @@ Partial Public Class frmWatch820
                 End If
             Else
                 Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+                Label57.BackColor = Color.White
             End If
             lstr.Clear()
 
@@ -337,6 +337,7 @@ Partial Public Class frmWatch820
                 End If
             Else
                 Label10.Text = GetStr(UseStr.故障报警) & "(0)"
+                Label10.BackColor = Color.White
             End If
 
             ' Input function labels use the even ConfigList entries 0 to 16 of BigConfig_3000, one
