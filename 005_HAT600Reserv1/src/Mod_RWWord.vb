@@ -56,7 +56,7 @@ Module Mod_RWWord
             ' The Chinese glyph area is five 2048-byte pages. They must be erased before
             ' WriteFlashZK programs them, and WriteFlashZK locks the same pages afterwards.
             For jj = 0 To 4 '汉字区域清除
-                If ZK.StrDefaultNum > 256 And jj < 3 Then Continue For '如果是默认，跳过前6K
+                If ZK.StrDefaultNum >= 256 And jj < 3 Then Continue For '如果是默认，跳过前6K
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "ClrFlashZK擦除", False)
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "ClrFlashZK擦除&H803C800 + " & jj & " 后2k ", False)
                 If ReadWriteZiKu(0, 9, ZK.ChinesePoint_Addr + (2048 * jj), 1) = False Then
@@ -124,7 +124,7 @@ Module Mod_RWWord
         ElseIf ZK.WriteOther Then
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "WriteFlashZK写字符", False)
             ' ByteNum must already hold hex data when WriteOther is set; it is not built here.
-            If ReadWriteZiKu(0, 10, ZK.OtherChar_Addr, Len(ZK.ByteNum), ZK.ByteNum) = False Then
+            If ReadWriteZiKu(0, 10, ZK.OtherChar_Addr, Len(ZK.ByteNum) / 2, ZK.ByteNum) = False Then
                 WorkNum = 0
                 Exit Sub
             End If
@@ -281,7 +281,7 @@ Module Mod_RWWord
 
     Public Sub WriteFlashString()
         Dim j, k, Num As Integer
-        Num = Len(ZK.MenuString) / 2 / 2048
+        Num = Len(ZK.MenuString) \ 2 \ 2048
         If ((Len(ZK.MenuString) / 2 Mod 2048) = 0) Then
 
             If ReadWriteZiKu(0, 9, ZK.StringPosition_Addr, 0) = False Then
@@ -357,6 +357,11 @@ Module Mod_RWWord
                         Exit For
                     ElseIf j > 20 Then '只有小于等于20字节
                         DataGridstr = Left(DataGridstr, i - 1)
+                        If Not LabelStr Then
+                            For j = Text.Encoding.Default.GetBytes(DataGridstr).Length To 19
+                                DataGridstr = DataGridstr + " "
+                            Next
+                        End If
                         Exit For
                     End If
                 Next
@@ -378,19 +383,19 @@ Module Mod_RWWord
                     Else
                         '增加的中文不能判断是2200个中的，那么添加到中文库
                         '_ZK.StrWord中没有此字符，增加到_ZK.StrWord中
-                        If InStr(ZK.StrWord, strChar) = 0 Then
+                        If InStr(1, ZK.StrWord, strChar, CompareMethod.Binary) = 0 Then
                             ZK.StrWord = ZK.StrWord + strChar
                             ZK.WriteNewChinese = True
                         End If
                     End If
                 End If
                 If Not LabelStr Then
-                    If InStr(ZK.StrWord, strChar) > 0 Then '如果是_ZK.StrWord中的字符，里面的字符是唯一的
+                    If InStr(1, ZK.StrWord, strChar, CompareMethod.Binary) > 0 Then '如果是_ZK.StrWord中的字符，里面的字符是唯一的
                         ' A character from StrWord is stored as two bytes, 64000 plus its
                         ' zero-based index. The third character gives 64002 = &HFA02, written FA
                         ' 02. string_Conversion_B decodes this, so both must keep the same base.
                         ' Four hex digits reach only index 1535.
-                        StrByte = StrByte + Hex(InStr(ZK.StrWord, strChar) + 64000 - 1)
+                        StrByte = StrByte + Hex(InStr(1, ZK.StrWord, strChar, CompareMethod.Binary) + 64000 - 1)
                     Else
                         StrByte = StrByte + Right("0" + Hex(Asc(strChar)), 2)
                     End If
@@ -427,12 +432,12 @@ Module Mod_RWWord
             For j = 1 To StrLen
                 StrChar = Mid(inString, j, 1)
                 If AscW(StrChar) >= 250 Or Asc(StrChar) < 0 Then
-                    Pos = InStr(ZK.StrWord, StrChar)
+                    Pos = InStr(1, ZK.StrWord, StrChar, CompareMethod.Binary)
                     If Pos > 0 Then
                         StrByte = StrByte + Hex(64000 + Pos - 1)
                     Else
                         ZK.StrWord = ZK.StrWord + StrChar
-                        Pos = InStr(ZK.StrWord, StrChar)
+                        Pos = InStr(1, ZK.StrWord, StrChar, CompareMethod.Binary)
                         StrByte = StrByte + Hex(64000 + Pos - 1)
                         ZK.WriteNewChinese = True
                     End If
@@ -489,7 +494,10 @@ Module Mod_RWWord
         Next
         StrChar = ""
         For j = 0 To 19
-            If StrByte(j) >= 250 Then
+            If StrByte(j) >= 250 And j = 19 Then
+                ' A two-byte code cut off at the last byte shows as a space.
+                StrChar = StrChar + " "
+            ElseIf StrByte(j) >= 250 Then
                 ' This reverses the 64000 + index code. FA 02 gives (250 - 250) * 256 + 2 + 1 = 3,
                 ' the one-based position in StrWord. A position past its length shows as a space.
                 Pos = (StrByte(j) - 250) * 256 + StrByte(j + 1) + 1
@@ -532,6 +540,7 @@ Module Mod_RWWord
         ' Com_Hold stays set for the whole exchange and is cleared only at the end, which every
         ' exit path reaches.
         Com_Hold = True
+        Try
 
 
         Do
@@ -659,6 +668,7 @@ Module Mod_RWWord
 
 
                 If USB_Com Then
+                    Dim UsbTimedOut As Boolean = False
                     Do While True
 
                         If USB_HID_820.ReadReport(SendByte) Then Exit Do
@@ -666,10 +676,12 @@ Module Mod_RWWord
                         ' False and ends the call without a retry.
                         If (Now.Ticks - StartTime) > 20000000 Then   '两秒内没有接收完成
                             debugPrint("接收超时", False)
+                            UsbTimedOut = True
                             Exit Do
                         End If
 
                     Loop
+                    If UsbTimedOut Then Exit Do
 
                 Else
                     Do While COM.BytesToRead <> SendByte.Length
@@ -739,7 +751,9 @@ Module Mod_RWWord
             ComData_Err = False
         End If
 
-        Com_Hold = False
+        Finally
+            Com_Hold = False
+        End Try
         Return RetOk
     End Function
 
