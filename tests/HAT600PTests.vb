@@ -134,6 +134,7 @@ Public Class HAT600PTests
     <Fact>
     Public Sub The_language_pack_typed_for_a_HAT600PT_reaches_its_flash_through_its_own_work_loop()
         Main.Show()
+        Main.FirstConnect = True ' no "read the configuration?" prompt from the status timer
         HAT600P.My.MyProject.Forms.FrmMain.TimerMain.Enabled = False
         Main.NewContr(HAT600P.Enum_ContrName.HAT600PT, "HAT600PT", False)
         ConnectStandIn("HAT600PT", 16400)
