@@ -15,5 +15,5 @@ mono stubs/DeviceStandIn/bin/Debug/DeviceStandIn.exe --model "$model" --serial /
 device=$!
 trap 'kill $device $cable 2>/dev/null' EXIT
 sleep 1
-run=(env MONO_IOMAP=all LD_PRELOAD="$PWD/stubs/SerialLines/ptylines.so" mono 003_HAT600P/src/bin/Debug/HAT600P.exe)
+run=(env MONO_IOMAP=all LD_PRELOAD="$PWD/stubs/SerialLines/ptylines.so" mono HAT600P/src/bin/Debug/HAT600P.exe)
 if [ -n "${DISPLAY:-}" ]; then "${run[@]}"; else xvfb-run -a -s "-screen 0 1280x900x24" "${run[@]}"; fi

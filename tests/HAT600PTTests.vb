@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports System.Xml
 
-''' <summary>The HAT600PT controller part (004): its tree, its .hgm files and its work loop's device checks.</summary>
+''' <summary>The HAT600PT controller part (HAT600PT): its tree, its .hgm files and its work loop's device checks.</summary>
 Public Class HAT600PTTests
 
     <Fact>

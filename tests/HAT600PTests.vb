@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Windows.Forms
 
-''' <summary>The program (003): its main window's start, model choice, tree, languages, status bar and detection.</summary>
+''' <summary>The program (HAT600P): its main window's start, model choice, tree, languages, status bar and detection.</summary>
 Public Class HAT600PTests
     Implements IDisposable
 

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports System.Xml
 
-''' <summary>The HAT660 controller part (006): its tree and pages, its .hgm files, its work loop and its rules.</summary>
+''' <summary>The HAT660 controller part (HAT660): its tree and pages, its .hgm files, its work loop and its rules.</summary>
 Public Class HAT660Tests
 
     <Fact>

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports System.Xml
 
-''' <summary>The HAT820 controller part (005): its tree, its pages, its .hgm files and its work loop's rights check.</summary>
+''' <summary>The HAT820 controller part (HAT600Reserv1): its tree, its pages, its .hgm files and its work loop's rights check.</summary>
 Public Class HAT820Tests
 
     <Fact>

@@ -1,5 +1,5 @@
 ' Stand-in for the TeeChart ActiveX chart (AxTeeChart.AxTChart and its TeeChart.ISeries), which is not to be had here.
-' A plain control with the members 006_HAT660's Frm_ReadLog calls: three series of points drawn as lines
+' A plain control with the members HAT660's Frm_ReadLog calls: three series of points drawn as lines
 ' within the axis limits, a legend of the active series' titles, and OnAfterDraw after each paint.
 Namespace TeeChart
     Public Class ISeries

@@ -894,7 +894,7 @@ ReadWriteData_Error:
     ''' Shifts the 16-bit pair VH:VL right by one bit, carrying VH's low bit into VL's top bit.
     ''' </summary>
     ''' <summary>
-    ''' NorleNix.Common's CRC bytes under this module's name, as the linked 006 Mod_RWWord writes
+    ''' NorleNix.Common's CRC bytes under this module's name, as the linked HAT660 Mod_RWWord writes
     ''' Common.CRCH / Common.CRCL.
     ''' </summary>
     Public Property CRCH As Byte
@@ -1563,7 +1563,7 @@ ReadWriteData_Error:
     End Function
 
     ''' <summary>
-    ''' Fills InitConfig with the defaults of the linked 004 Initvalue_HAT600PT.vb, whose blocks
+    ''' Fills InitConfig with the defaults of the linked HAT600PT Initvalue_HAT600PT.vb, whose blocks
     ''' 2000-3600 lie at PY_ACVolt..PY_Net in the same order; the 5000 block stays 0.
     ''' </summary>
     Sub IndataConfig_Init()

@@ -46,8 +46,8 @@ Module Define
     End Structure
     Public Config_string As _Config_string
     ''' <summary>
-    ''' The blocks of the linked 004 Initvalue_HAT600PT.vb (defaults, IndataConfig_Init). BigConfig_3400
-    ''' is where the linked 006 Mod_RWWord packs the three descriptions (offsets 15, 25, 35);
+    ''' The blocks of the linked HAT600PT Initvalue_HAT600PT.vb (defaults, IndataConfig_Init). BigConfig_3400
+    ''' is where the linked HAT660 Mod_RWWord packs the three descriptions (offsets 15, 25, 35);
     ''' Main_Work copies them to and from IndataConfig.
     ''' </summary>
     Public BigConfig_2000, BigConfig_2200, BigConfig_2400, BigConfig_2600, BigConfig_2800, BigConfig_3000, BigConfig_3200, BigConfig_3400, BigConfig_3600 As BigConfig

@@ -147,7 +147,7 @@ UsbReTry:
                     GoTo ErrProcess
                 End If
             ElseIf TCP_IP = True Then
-                ' Over TCP/IP the request goes as Modbus TCP (as 003's ReadWriteData sends it).
+                ' Over TCP/IP the request goes as Modbus TCP (as HAT600P's ReadWriteData sends it).
                 If TCPClient Is Nothing OrElse TCPClient.Connected = False Then GoTo ErrProcess
                 TCPClient.WriteAsyncData(StartAddr + ByteStart, tmplen, FunNum, Nothing)
             Else

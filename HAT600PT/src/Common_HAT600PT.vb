@@ -578,8 +578,8 @@ L12:
     End Function
 
     ''' <summary>
-    ''' The configuration read from the device as the family's monitoring page (003's frmWatch) indexes it: the
-    ''' blocks 2000-3600 end to end, as 003's PY_ table lays them out; 0 past them.
+    ''' The configuration read from the device as the family's monitoring page (HAT600P's frmWatch) indexes it: the
+    ''' blocks 2000-3600 end to end, as HAT600P's PY_ table lays them out; 0 past them.
     ''' </summary>
     Public Function ModConfig(ByVal i As Integer) As UShort
         For Each b As BigConfig In {BigConfig_2000, BigConfig_2200, BigConfig_2400, BigConfig_2600, BigConfig_2800, BigConfig_3000, BigConfig_3200, BigConfig_3400, BigConfig_3600}

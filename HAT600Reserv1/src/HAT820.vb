@@ -1,6 +1,6 @@
 Imports NorleNix
 ''' <summary>
-''' The HAT820 controller as the program sees it (003 SetContrClass): its tree, its pages, its .hgm files and its
+''' The HAT820 controller as the program sees it (HAT600P SetContrClass): its tree, its pages, its .hgm files and its
 ''' work loop, in the style of HAT660.
 ''' </summary>
 Public Class HAT820

@@ -7,7 +7,7 @@ Partial Public Class frm_Adjust
         InitializeOwnGroups()
     End Sub
 
-    ' The part that builds this shared layout adds its own groups here (005: the temperature sensor group).
+    ' The part that builds this shared layout adds its own groups here (HAT600Reserv1: the temperature sensor group).
     Partial Private Sub InitializeOwnGroups()
     End Sub
 
@@ -22,7 +22,7 @@ Partial Public Class frm_Adjust
         End Try
     End Sub
 
-    ' As 006's frmAdjust: the factors are read while the page is open; every button waits for JZCSFlag.
+    ' As HAT660's frmAdjust: the factors are read while the page is open; every button waits for JZCSFlag.
     Private Sub frm_Adjust_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If Version_No = 0 Then InitXSValue() ' the shared reference values are unset (0) until the page first opens
         LoadXSValue()
@@ -39,7 +39,7 @@ Partial Public Class frm_Adjust
         SaveXSValue()
     End Sub
 
-    ' As 006's frmAdjust: the live readings the factors are set against, "---" and no buttons while the link
+    ' As HAT660's frmAdjust: the live readings the factors are set against, "---" and no buttons while the link
     ' fails or another model is connected.
     Friend WithEvents Timer1 As New System.Windows.Forms.Timer With {.Interval = 500, .Enabled = True}
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick

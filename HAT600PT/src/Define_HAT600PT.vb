@@ -3,7 +3,7 @@ Module Define_HAT600PT
     Public Const EventCount As UShort = 398    '事件记录个数
 
     Public RealTimeByteData(10) As UShort                    'HX_RealTimeByteData(2):通道1控态-通道9控态
-    ''' <summary>The same status words under the name the family's monitoring page (003's frmWatch) reads.</summary>
+    ''' <summary>The same status words under the name the family's monitoring page (HAT600P's frmWatch) reads.</summary>
     Public BitData() As UShort = RealTimeByteData
     ''' <summary>The identity block (19 words from 9900) the work loop reads when it starts; frmWatch shows its versions.</summary>
     Public ModuleData(18) As UShort

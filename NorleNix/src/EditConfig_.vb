@@ -5,7 +5,7 @@
 Public Class EditConfig_
     Inherits System.Windows.Forms.UserControl
 
-    ''' <summary>正常显示 shows the number; 显示时间 also shows the seconds as time. The 005 pages' names map onto them.</summary>
+    ''' <summary>正常显示 shows the number; 显示时间 also shows the seconds as time. The HAT600Reserv1 pages' names map onto them.</summary>
     Public Enum CVType
         正常显示 = 0
         显示时间 = 1

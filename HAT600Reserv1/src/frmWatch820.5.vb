@@ -176,7 +176,7 @@ Partial Public Class frmWatch820
         SendRemote(1, 12)
     End Sub
 
-    ' Output n on (BtnA_n) or off (BtnB_n): command 12 + n, as 003's frmWatch numbers its outputs.
+    ' Output n on (BtnA_n) or off (BtnB_n): command 12 + n, as HAT600P's frmWatch numbers its outputs.
     Private Sub BtnOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
             BtnA_1.Click, BtnA_2.Click, BtnA_3.Click, BtnA_4.Click, BtnA_5.Click, BtnA_6.Click, BtnA_7.Click, BtnA_8.Click, BtnA_9.Click, BtnA_10.Click, BtnA_11.Click, BtnA_12.Click, _
             BtnB_1.Click, BtnB_2.Click, BtnB_3.Click, BtnB_4.Click, BtnB_5.Click, BtnB_6.Click, BtnB_7.Click, BtnB_8.Click, BtnB_9.Click, BtnB_10.Click, BtnB_11.Click, BtnB_12.Click

@@ -8,7 +8,7 @@ Module Define_820
     Public ReadModdataCount As Integer   '完成上一轮读到当前《+
     ''' <summary>
     ''' The number in brackets is the last index, not the length, so this holds 13 words (0 to 12):
-    ''' HAT820 reads 10 status words into it, HAT880 (001, which links this file) 13.
+    ''' HAT820 reads 10 status words into it, HAT880 (HAT600Reserv2, which links this file) 13.
     ''' The same applies to every array declared here.
     ''' </summary>
     Public RealTimeByteData(12) As UShort

@@ -1,6 +1,6 @@
 Imports System.Xml
 ''' <summary>
-''' The .hgm configuration file of HAT820 and HAT880 (001 links this file): the layout HAT660.SaveFile writes.
+''' The .hgm configuration file of HAT820 and HAT880 (HAT600Reserv2 links this file): the layout HAT660.SaveFile writes.
 ''' </summary>
 Module HgmFile
     ' The blocks a .hgm file holds, in file order.

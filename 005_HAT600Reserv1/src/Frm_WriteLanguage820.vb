@@ -1,4 +1,0 @@
-''' <summary>Write language pack for HAT820 (FrmMain's language item): the program's Frm_WriteLanguage (003, linked).</summary>
-Public Class Frm_WriteLanguage820
-    Inherits Frm_WriteLanguage
-End Class
