@@ -113,6 +113,21 @@ Public Class HAT600PTests
         Main.TmrAlarm.Stop()
     End Sub
 
+    <Fact>
+    Public Sub Accepting_the_read_on_first_connection_switches_to_the_connected_model()
+        HAT600P.Define.CurrentContr = New HAT660.HAT660("HAT660S")
+        Common.ContrConfigName = "HAT660S" : Common.ContrMonitorName = "HAT600PT"
+        Common.Com_Err = False : Common.ComData_Err = False : Main.FirstConnect = False
+        Dim ok As New Timer With {.Interval = 200, .Enabled = True}      ' answers OK to "通讯已连接，是否读取配置?"
+        AddHandler ok.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.DialogResult = DialogResult.OK)
+        Main.TmrWork_Tick(Nothing, Nothing)
+        ok.Dispose()
+        Main.TmrAlarm.Stop()
+        Assert.IsType(Of HAT600PT.HAT600PT)(HAT600P.Define.CurrentContr)
+        Assert.Equal("HAT600PT", Common.ContrConfigName)
+        Assert.True(Common.ComCmd.RConfig)
+    End Sub
+
     ''' <summary>The value typed on the open page reaches the data before the write's first dialog, which toggles the page.</summary>
     <Fact>
     Public Sub Write_takes_the_value_typed_on_the_open_page_before_its_dialog()

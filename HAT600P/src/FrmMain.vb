@@ -235,6 +235,8 @@ Partial Public Class FrmMain
                             NewContr(Enum_ContrName.HAT600P, "HAT600P", False)
                         ElseIf contrName = "HAT600PS" Then
                             NewContr(Enum_ContrName.HAT600PS, "HAT600PS", False)
+                        ElseIf contrName = "HAT600PT" Then
+                            NewContr(Enum_ContrName.HAT600PT, "HAT600PT", False)
                         End If
                         ComboBox1.Tag = False
                     End If
