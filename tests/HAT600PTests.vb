@@ -63,6 +63,23 @@ Public Class HAT600PTests
     End Sub
 
     <Fact>
+    Public Sub The_genset_page_loads_and_keeps_its_values_beside_a_start_mode_it_does_not_list()
+        Main.Show()
+        Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)
+        HAT600P.Define.IndataConfig(72) = 33 : HAT600P.Define.IndataConfig(74) = 7 ' start delay, start mode
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}   ' closes a "ReadValue() Error!"
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.Close())
+        Main.TreeView1.SelectedNode = Main.TreeView1.Nodes.Find("发电机组设置", True)(0)
+        Dim delay = CType(Common.fr.Controls.Find("EditConfig_1", True)(0), EditConfig_)
+        Assert.Equal(33, CInt(delay.CValue))
+        delay.CValue = 34
+        Common.fr.Close()
+        closer.Dispose()
+        Assert.Equal(34, CInt(HAT600P.Define.IndataConfig(72)))
+        Assert.Equal(7, CInt(HAT600P.Define.IndataConfig(74)))
+    End Sub
+
+    <Fact>
     Public Sub A_register_page_edits_the_configuration_that_Write_sends()
         Main.Show() ' Load takes the model of the settings
         Main.NewContr(HAT600P.Enum_ContrName.HAT600PS, "HAT600PS", False)

@@ -33,7 +33,7 @@ Public Class HAT660Tests
         End Try
     End Sub
 
-    ''' <summary>A node opens its page inside the main window, maximised, as FrmMain's AfterSelect asks.</summary>
+    ''' <summary>A node opens its page inside the main window, maximised, as FrmMain's AfterSelect asks; the genset page keeps its values beside a start mode it does not list.</summary>
     <Fact>
     Public Sub TreeViewEvents_opens_the_page_of_a_node_inside_the_main_window()
         Dim main As New Form With {.IsMdiContainer = True}
@@ -52,6 +52,25 @@ Public Class HAT660Tests
             contr.TreeViewEvents(New TreeViewEventArgs(tv.Nodes("模块监控").Nodes("历史记录")))
             Assert.IsType(Of HAT660.Frm_Event)(Common.fr)
             Assert.True(first.IsDisposed)
+            ' the genset page beside a start mode it does not list
+            HAT660.Define_660.BigConfig_2400.ConfigList(0).IndataValue = 33 : HAT660.Define_660.BigConfig_2400.ConfigList(2).IndataValue = 7
+            Common.ReadValueFlag = True                                       ' as after a read from the device
+            Dim errors As Integer
+            Dim closer As New Timer With {.Interval = 200, .Enabled = True}   ' counts and closes a "ReadValue() Error!"; a listed mode ends the reads each dialog's Enabled toggle starts
+            AddHandler closer.Tick, Sub()
+                                        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList
+                                            errors += 1 : HAT660.Define_660.BigConfig_2400.ConfigList(2).IndataValue = 0 : f.Close()
+                                        Next
+                                    End Sub
+            contr.TreeViewEvents(New TreeViewEventArgs(tv.Nodes("模块配置").Nodes("发电机设置")))
+            Assert.Equal(0, errors)
+            Dim delay = CType(Common.fr.Controls.Find("EditConfig_1", True)(0), EditConfig_)
+            Assert.Equal(33, CInt(delay.CValue))
+            delay.CValue = 34
+            Common.fr.Close()
+            closer.Dispose()
+            Assert.Equal(34, CInt(HAT660.Define_660.BigConfig_2400.ConfigList(0).IndataValue))
+            Assert.Equal(7, CInt(HAT660.Define_660.BigConfig_2400.ConfigList(2).IndataValue))
         Finally
             Common.fr = Nothing
             main.Close()

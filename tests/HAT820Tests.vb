@@ -40,6 +40,26 @@ Public Class HAT820Tests
     End Sub
 
     <Fact>
+    Public Sub The_genset_page_loads_and_keeps_its_values_beside_a_start_mode_it_does_not_list()
+        Common.Frm_MDI = New Form With {.IsMdiContainer = True} : Common.TopLable = New Label
+        Common.Frm_MDI.Show()
+        Dim contr As New HAT600Reserv1.HAT820("HAT820", True)
+        Dim tv As New TreeView
+        contr.LoadTree(tv)
+        HAT600Reserv1.Define_820.BigConfig_2400.ConfigList(0).IndataValue = 33 : HAT600Reserv1.Define_820.BigConfig_2400.ConfigList(2).IndataValue = 9
+        Dim closer As New Timer With {.Interval = 200, .Enabled = True}   ' closes a "ReadValue() Error!"
+        AddHandler closer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.Close())
+        contr.TreeViewEvents(New TreeViewEventArgs(tv.Nodes(0).Nodes("发电机设置")))
+        Dim delay = CType(Common.fr.Controls.Find("EditConfig_1", True)(0), EditConfig_)
+        Assert.Equal(33, CInt(delay.CValue))
+        delay.CValue = 34
+        Common.fr.Close() : Common.fr = Nothing
+        closer.Dispose() : Common.Frm_MDI.Close() : Common.Frm_MDI = Nothing
+        Assert.Equal(34, CInt(HAT600Reserv1.Define_820.BigConfig_2400.ConfigList(0).IndataValue))
+        Assert.Equal(9, CInt(HAT600Reserv1.Define_820.BigConfig_2400.ConfigList(2).IndataValue))
+    End Sub
+
+    <Fact>
     Public Sub SaveFile_then_LoadFile_round_trips_a_changed_value()
         Dim contr As New HAT600Reserv1.HAT820("HAT820", True)
         Dim file As String = Path.Combine(Path.GetTempPath(), "hat820_test.hgm")

@@ -35,9 +35,8 @@ Public Class Frm_Gen
     ''' </summary>
     Private Sub ReadValue()
         Try
-            ' This runs first. A stored index outside the item list throws here and none of the
-            ' other fields are loaded.
-            ComboBox1.SelectedIndex = IndataConfig(74) ' ‘S1发电S2发电开机方式’
+            ' This runs first. A stored index outside the item list leaves the box empty.
+            ComboBox1.SelectedIndex = If(IndataConfig(74) < ComboBox1.Items.Count, IndataConfig(74), -1) ' ‘S1发电S2发电开机方式’
             EditConfig_1.CValue = IndataConfig(72) '开机延时时间
             EditConfig_2.CValue = IndataConfig(73) '停机延时时间
             EditConfig_3.CValue = IndataConfig(75) ' ‘S1发电循环运行时间 ‘
@@ -67,8 +66,8 @@ Public Class Frm_Gen
     ''' </summary>
     Private Sub WriteValue()
         Try
-            ' With no item selected, this stores -1.
-            IndataConfig(74) = ComboBox1.SelectedIndex  ' ‘S1发电S2发电开机方式’
+            ' With no item selected, the stored value is kept.
+            If ComboBox1.SelectedIndex >= 0 Then IndataConfig(74) = ComboBox1.SelectedIndex  ' ‘S1发电S2发电开机方式’
             IndataConfig(72) = EditConfig_1.CValue    '开机延时时间
             IndataConfig(73) = EditConfig_2.CValue    '停机延时时间
             IndataConfig(75) = EditConfig_3.CValue  ' ‘S1发电循环运行时间 ‘

@@ -30,8 +30,8 @@ Public Class Frm_Gen
     Private Sub ReadValue()
         Try
             ' The start-mode index must be within the items added in Load; an index out of range
-            ' throws, and the catch then skips every value after it.
-            Me.ComboBox1.SelectedIndex = Define_820.BigConfig_2400.ConfigList(2).IndataValue
+            ' leaves the box empty.
+            Me.ComboBox1.SelectedIndex = If(Define_820.BigConfig_2400.ConfigList(2).IndataValue < Me.ComboBox1.Items.Count, Define_820.BigConfig_2400.ConfigList(2).IndataValue, -1)
             Me.EditConfig_1.CValue = Define_820.BigConfig_2400.ConfigList(0).IndataValue
             Me.EditConfig_2.CValue = Define_820.BigConfig_2400.ConfigList(1).IndataValue
             Me.EditConfig_3.CValue = Define_820.BigConfig_2400.ConfigList(3).IndataValue
@@ -63,8 +63,8 @@ Public Class Frm_Gen
     ''' </summary>
     Private Sub WriteValue()
         Try
-            ' With no item selected, SelectedIndex is -1 and that is stored.
-            Define_820.BigConfig_2400.ConfigList(2).IndataValue = Me.ComboBox1.SelectedIndex
+            ' With no item selected, SelectedIndex is -1 and the stored value is kept.
+            If Me.ComboBox1.SelectedIndex >= 0 Then Define_820.BigConfig_2400.ConfigList(2).IndataValue = Me.ComboBox1.SelectedIndex
             Define_820.BigConfig_2400.ConfigList(0).IndataValue = Me.EditConfig_1.CValue
             Define_820.BigConfig_2400.ConfigList(1).IndataValue = Me.EditConfig_2.CValue
             Define_820.BigConfig_2400.ConfigList(3).IndataValue = Me.EditConfig_3.CValue

@@ -36,9 +36,8 @@ Public Class Frm_Gen
     ''' </summary>
     Private Sub ReadValue()
         Try
-            ' An index outside the combo's item range throws here, so none of the delay fields
-            ' below are loaded and they keep their old values.
-            ComboBox1.SelectedIndex = Define_660.BigConfig_2400.ConfigList(2).IndataValue
+            ' An index outside the combo's item range leaves the box empty.
+            ComboBox1.SelectedIndex = If(Define_660.BigConfig_2400.ConfigList(2).IndataValue < ComboBox1.Items.Count, Define_660.BigConfig_2400.ConfigList(2).IndataValue, -1)
             EditConfig_1.CValue = Define_660.BigConfig_2400.ConfigList(0).IndataValue
             EditConfig_2.CValue = Define_660.BigConfig_2400.ConfigList(1).IndataValue
             EditConfig_3.CValue = Define_660.BigConfig_2400.ConfigList(3).IndataValue
@@ -52,8 +51,8 @@ Public Class Frm_Gen
 
     Private Sub WriteValue()
         Try
-            ' With nothing selected this stores -1 in slot 2.
-            Define_660.BigConfig_2400.ConfigList(2).IndataValue = ComboBox1.SelectedIndex
+            ' With nothing selected slot 2 keeps its value.
+            If ComboBox1.SelectedIndex >= 0 Then Define_660.BigConfig_2400.ConfigList(2).IndataValue = ComboBox1.SelectedIndex
             Define_660.BigConfig_2400.ConfigList(0).IndataValue = EditConfig_1.CValue
             Define_660.BigConfig_2400.ConfigList(1).IndataValue = EditConfig_2.CValue
             Define_660.BigConfig_2400.ConfigList(3).IndataValue = EditConfig_3.CValue
