@@ -131,7 +131,7 @@ Public Class HAT600PTests
     End Sub
 
     <Fact>
-    Public Sub Accepting_the_read_on_first_connection_switches_to_the_connected_model()
+    Public Sub Reading_on_first_connection_or_from_the_menu_switches_to_the_connected_model()
         HAT600P.Define.CurrentContr = New HAT660.HAT660("HAT660S")
         Common.ContrConfigName = "HAT660S" : Common.ContrMonitorName = "HAT600PT"
         Common.Com_Err = False : Common.ComData_Err = False : Main.FirstConnect = False
@@ -143,6 +143,11 @@ Public Class HAT600PTests
         Assert.IsType(Of HAT600PT.HAT600PT)(HAT600P.Define.CurrentContr)
         Assert.Equal("HAT600PT", Common.ContrConfigName)
         Assert.True(Common.ComCmd.RConfig)
+
+        HAT600P.Define.CurrentContr = New HAT660.HAT660("HAT660S")
+        Common.ContrConfigName = "HAT660S" : Common.ContrMonitorName = "HAT600PT"
+        Main.ReadToolStripMenuItem.PerformClick()
+        Assert.IsType(Of HAT600PT.HAT600PT)(HAT600P.Define.CurrentContr)
     End Sub
 
     ''' <summary>The value typed on the open page reaches the data before the write's first dialog, which toggles the page.</summary>

@@ -303,6 +303,7 @@ Partial Public Class FrmMain
 
     Private Sub ReadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadToolStripMenuItem.Click
         ComCmd.RConfig = True
+        ReadToolStripButton_Click(sender, e) ' as the button: the connected model first
     End Sub
 
     Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
